@@ -1,0 +1,59 @@
+<Serializable()> Public Class Tre2Device
+    Inherits obdavio_device
+
+    Public Sub New(ByVal olddevice As obdavio_device, ByVal l_name As String)
+        s_class = "6"
+        s_label = olddevice.s_label
+        olddevice.copyfields(Me)
+        ' Assigned after copyfields, so these values replace any copied ones.
+        s_name = l_name + ":"
+        i_treenode = 2
+        o_stoarage.sides = 0
+        o_stoarage.lenght1 = 8
+
+        ' Only the icon depends on the "TK" prefix; manufacturer is 3 either way.
+        If s_name.StartsWith("TK") Then
+            icon = 16
+            hersteller = 3
+        Else
+            icon = 4
+            hersteller = 3
+        End If
+
+
+    End Sub
+
+    Public Overrides Function show_me() As Boolean
+
+        Dim fenster As New dialog_tre2
+        fenster.myowner = Me
+        set_mdi_client(fenster)
+        ' Without selected storage, data is read from the device first; on failure the window is
+        ' not shown.
+        If (Not o_stoarage.selected) Then
+            If Not o_stoarage.load_from_device Then
+                Return False
+            End If
+        End If
+
+
+        fenster.Show()
+        myfenster = fenster
+        Return True
+
+    End Function
+
+
+    Public Overrides Sub standard()
+
+        o_stoarage.load_standard(Application.StartupPath + "\OBDAVIO Geraete\TRE2\TRE2.eep", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer")
+
+    End Sub
+
+    Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
+        If o_stoarage.b_selected Then
+
+            o_stoarage.alles_geaendert(False)
+        End If
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Class form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox36 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox37 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox38 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox42 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox43 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox44 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents EEPROMSpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusgewähltesGerätToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjekte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjeteOeffnen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjekteNeu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjekteSpeichern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjekteEntfernen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GeräteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GeraeteSuchenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuGeraetHinzufuegen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuLoeschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjektUmbenennen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuGeraetSNrAendern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProjektSpeichernUnter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents LöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeriennummerÄndernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EEPROMSpeichernToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SuchenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HinzufügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UmbenennenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EntfernenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip4 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NeuesProjektAnlegenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProjektÖffnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpertenmodusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EERPOMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AktualisierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KomplettSpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OnlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OfflineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpracheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

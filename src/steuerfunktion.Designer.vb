@@ -1,0 +1,9 @@
+Partial Class steuerfunktion
+
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

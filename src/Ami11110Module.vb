@@ -161,7 +161,7 @@ Public Class Ami11110Module
 
     End Sub
 
-    Public ReadOnly Property AsAddressBits As Integer
+    Public ReadOnly Property AsAddressBits As Integer Implements Itcs_OutdoorStation.AS_Address
         Get
             ' When the storage is not selected, the getter returns the Integer default, 0.
             If o_stoarage.b_selected Then

@@ -16,4 +16,19 @@ Partial Public Class form_main
     ''' </summary>
     Public Delegate Sub MonitorTextCallback(ByVal protokoll As String)
 
+    ''' <summary>Tree group of a device (obdavio_device.i_treenode).</summary>
+    Public Enum TreeView_Controller As Short
+        app_FBI6119 = 2
+    End Enum
+
+    ''' <summary>Picture of a device in ImageList1 (obdavio_device.icon).</summary>
+    Public Enum Icon_Controller As Short
+        FBI61xx = 4
+    End Enum
+
+    ''' <summary>Which setting shows a device in the tree (obdavio_device.hersteller).</summary>
+    Public Enum Hersteller As Integer
+        OBDAVIO = 1
+    End Enum
+
 End Class

@@ -54,3 +54,9 @@
         End If
     End Sub
 End Class
+
+''' <summary>Model of an IvhDevice (IvhDevice.myType).</summary>
+Public Enum EnumIVH3220_3222 As Short
+    IVH3222 = 0
+    IVH4222 = 1
+End Enum

@@ -3,10 +3,12 @@
     Implements Itcs_OutdoorStation
     Implements Itcs_dsgvo
 
-    Public Function get_AS_Address() As Integer Implements Itcs_OutdoorStation.get_AS_Address
-        ' Returns 0 when the storage is not selected.
-        If o_stoarage.b_selected Then get_AS_Address = Bin2Dec(o_stoarage.get_bits(0, "0", 6, 7))
-    End Function
+    Public ReadOnly Property AS_Address As Integer Implements Itcs_OutdoorStation.AS_Address
+        Get
+            ' Returns 0 when the storage is not selected.
+            If o_stoarage.b_selected Then AS_Address = Bin2Dec(o_stoarage.get_bits(0, "0", 6, 7))
+        End Get
+    End Property
 
     Public tasten As Int16 = 0
     Public video As Boolean = False

@@ -114,7 +114,7 @@
         o_stoarage.set_byte(0, "127", 85, False)
     End Sub
 
-    Public Sub reloadme() Implements Itcs_OutdoorStation.reloadme
+    Public Sub reloadme()
         myfenster.Close()
         ' Reopens through show_me so the dialog matches the current memory.
         is_visible = show_me()

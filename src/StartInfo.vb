@@ -2,6 +2,15 @@ Option Compare Text
 
 Public Class StartInfo
     Dim s_psisn As String
+    Private Shared laeuft As Threading.Mutex
+
+    ''' <summary>
+    ''' Marks the program as running for as long as the process lives: a named mutex that an
+    ''' installer can look for.
+    ''' </summary>
+    Private Sub anwendung_laeuft()
+        If laeuft Is Nothing Then laeuft = New Threading.Mutex(False, "CymeLin")
+    End Sub
     Dim s_fkey As String
 
     Private Sub b_demo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_demo.Click
@@ -10,6 +19,7 @@ Public Class StartInfo
             Me.Hide()
             form_main.demo = True
             form_main.ShowDialog()
+            Me.Close()
 
         End If
 
@@ -55,6 +65,7 @@ Public Class StartInfo
                     MessageBox.Show(set_string(603, "Das Programm wurde erfolgreich freigeschaltet"))
                     Me.Hide()
                     form_main.ShowDialog()
+                    Me.Close()
 
                 Catch ex As Exception
                     With Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\OBDAVIO\Konfig\PSI")
@@ -68,6 +79,7 @@ Public Class StartInfo
                     MessageBox.Show(set_string(603, "Das Programm wurde erfolgreich freigeschaltet"))
                     Me.Hide()
                     form_main.ShowDialog()
+                    Me.Close()
 
                 End Try
 
@@ -147,6 +159,7 @@ Public Class StartInfo
 
         Me.Hide()
         form_main.ShowDialog()
+        Me.Close()
 
     End Sub
 

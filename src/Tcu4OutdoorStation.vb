@@ -70,7 +70,7 @@ Public Class Tcu4OutdoorStation
         End While
         o_stoarage.sides = anzahl
     End Sub
-    ReadOnly Property AS_Address() As Integer
+    ReadOnly Property AS_Address() As Integer Implements Itcs_OutdoorStation.AS_Address
         Get
             If Me.o_stoarage.b_selected Then
                 ' Without a selected image the property returns 0.

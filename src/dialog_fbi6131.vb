@@ -14,7 +14,7 @@ Public Class dialog_fbi6131
         myowner.is_visible = False
     End Sub
     Private Sub dialog_tc20x_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim load As Int16
+        Dim load As Char
         ' language_support
         Label6.Text = set_string(111, "Bezeichnung:")
         Label8.Text = set_string(110, "Bemerkung:")

@@ -33,10 +33,10 @@ Public Class dialog_ish
         '#########################################################################################
         'nun beginnt der Teil, der nur für 4000 Geräte gilt:
 
-        Dim oldstatus As Char = Me.myowner.o_stoarage.Status()
+        Dim oldstatus As Char = Me.myowner.o_stoarage.Status
         ' Setting SelectedIndex and Text below fires the change handlers, which call set_bits
         ' again. The previous Status is saved here and restored once loading is done.
-        Me.myowner.o_stoarage.resistent() = True
+        Me.myowner.o_stoarage.resistent = True
 
 
         ' als erstes die Comboboxen initialisieren, die vorwiegend 4-BIT benötigen
@@ -80,8 +80,8 @@ Public Class dialog_ish
         'Das Gerät wird jetzt als Grafik dargestellt
         draw_ish()
 
-        myowner.o_stoarage.Status() = oldstatus
-        myowner.o_stoarage.resistent() = False
+        myowner.o_stoarage.Status = oldstatus
+        myowner.o_stoarage.resistent = False
 
         '############################################################################################################
 

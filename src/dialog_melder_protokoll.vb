@@ -59,28 +59,28 @@ Public Class dialog_melder_protokoll
 
             ' This code shares prefix "1" with the floor call. They differ only in the last two
             ' digits: 80 to BF here, fixed "41" there.
-            tb_melderprotokoll.Text = "1" & tb_sn.hex & Hex(cb_as.SelectedIndex + 128)
+            tb_melderprotokoll.Text = "1" & tb_sn.get_hex() & Hex(cb_as.SelectedIndex + 128)
 
         ElseIf r_internruf.Checked Then
 
             ' The offset of 64 gives 40 to 7F. Shown uses this to tell an internal call (below
             ' 128) from a door call with the same "0" prefix.
-            tb_melderprotokoll.Text = "0" & tb_sn.hex & Hex(cb_as.SelectedIndex + 64)
+            tb_melderprotokoll.Text = "0" & tb_sn.get_hex() & Hex(cb_as.SelectedIndex + 64)
 
 
         ElseIf r_tuerruf.Checked Then
 
-            tb_melderprotokoll.Text = "0" & tb_sn.hex & Hex(cb_as.SelectedIndex + 128)
+            tb_melderprotokoll.Text = "0" & tb_sn.get_hex() & Hex(cb_as.SelectedIndex + 128)
 
         ElseIf r_steuer.Checked Then
 
             ' When read back, a "6" code is prefix, 5 hex digits of serial number and 2 hex digits
             ' of control function.
-            tb_melderprotokoll.Text = "6" & tb_sn.hex & tb_sfk.hex
+            tb_melderprotokoll.Text = "6" & tb_sn.get_hex() & tb_sfk.get_hex()
 
         ElseIf r_etagenruf.Checked Then
 
-            tb_melderprotokoll.Text = "1" & tb_sn.hex & "41"
+            tb_melderprotokoll.Text = "1" & tb_sn.get_hex() & "41"
 
 
         End If

@@ -46,7 +46,7 @@ Public Class dialog_skyline
             If form_main.tastendialog = True Then Exit Sub
             ' Makes drawme paint the key darker. The message-box keys reset it once the modal box
             ' returns. Keys 2 and 3 leave it and tastendialog set for the dialog they open, as
-            ' dialog_sms clears them on close.
+            ' dialog_bildspeichertaste_neu clears them on close.
             isclicked = True
             Refresh()
             Select Case index
@@ -70,11 +70,11 @@ Public Class dialog_skyline
                     Refresh()
 
                 Case 3 ' Bildspeichertaste
-                    ' Names containing IVW3011 get the older dialog. The Exit Sub keeps the newer
-                    ' one from opening as well.
+                    ' Names containing IVW3011 get the same dialog, which hides its SMS part for
+                    ' them. The Exit Sub keeps it from opening twice.
                     If mywindow.myowner.GetName().Contains("IVW3011") Then
                         form_main.tastendialog = True
-                        With New dialog_bildspeichertaste(Me, mywindow.myowner)
+                        With New dialog_bildspeichertaste_neu(Me, mywindow.myowner)
                             .StartPosition = FormStartPosition.CenterScreen
                             .Show(mywindow)
                         End With

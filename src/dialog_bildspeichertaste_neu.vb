@@ -1,4 +1,4 @@
-Public Class dialog_sms
+Public Class dialog_bildspeichertaste_neu
     Public myeeprom As eeprom
     Dim myowner As obdavio_device
     Dim mycontrol As dialog_skyline.skylinetaste

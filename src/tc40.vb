@@ -1,0 +1,53 @@
+''' <summary>
+''' TC40 indoor station, VTC40 with video (bus class "1").
+''' </summary>
+<Serializable()> Public Class tc40
+    Inherits obdavio_device
+
+    Public video As Boolean
+
+    Public Sub New(ByVal olddevice As obdavio_device, ByVal l_video As Boolean)
+        s_class = "1"
+        hersteller = 1
+        s_label = olddevice.s_label
+        olddevice.copyfields(Me)
+        video = l_video
+        If video Then
+            s_name = "VTC40:"
+        Else
+            s_name = "TC40:"
+        End If
+        i_treenode = 0
+        icon = 8
+        o_stoarage.sides = 0
+        o_stoarage.lenght1 = 40
+    End Sub
+
+    Public Overrides Function show_me() As Boolean
+        Dim fenster As New dialog_tc40
+        fenster.myowner = Me
+        set_mdi_client(fenster)
+        ' Without selected storage, data is read from the device first; on failure the window is
+        ' not shown.
+        If Not o_stoarage.selected Then
+            If Not o_stoarage.load_from_device Then Return False
+        End If
+        fenster.Show()
+        myfenster = fenster
+        Return True
+    End Function
+
+    Public Overrides Sub standard()
+        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\TC40\tc40.eep", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer")
+    End Sub
+
+    Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
+        ' The serial number fills 20 bits from bit 3 of cell 0; CInt throws when sn_neu is not
+        ' numeric.
+        If o_stoarage.b_selected Then
+            o_stoarage.set_bits(0, "0", 3, Dec2Bin(CInt(sn_neu)), 20)
+            o_stoarage.alles_geaendert(False)
+        End If
+    End Sub
+
+End Class

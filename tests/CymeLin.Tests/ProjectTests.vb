@@ -1,0 +1,52 @@
+Imports CymeLin
+
+Public Class ProjectTests
+
+    ''' <summary>The main window in demo mode, as StartInfo shows it after the demo choice.</summary>
+    Friend Shared Function Hauptfenster() As form_main
+        Return Ui.Run(Function()
+                          Dim haupt = CymeLin.My.MyProject.Forms.form_main
+                          If Not haupt.Visible Then
+                              haupt.demo = True
+                              haupt.Show()
+                          End If
+                          Return haupt
+                      End Function)
+    End Function
+
+    <Fact>
+    Public Sub New_project_from_the_menu_appears_in_the_tree()
+        Dim haupt = Hauptfenster()
+        Ui.Post(Sub() haupt.MenuProjekteNeu.PerformClick())
+        Dim eingabe = Fenster(Of OBDAVIOInputBox)()
+        Auf(eingabe, Sub() eingabe.TextBox1.Text = "Neubau Süd")
+        Klick(eingabe.OK_Button)
+
+        Assert.True(Warten(Function() Ui.Run(Function() haupt.o_projektliste.Contains("Neubau Süd"))))
+        Dim knoten = Ui.Run(Function() haupt.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToList())
+        Assert.Contains("Neubau Süd", knoten)
+    End Sub
+
+    <Fact>
+    Public Sub A_project_name_with_a_dot_is_refused()
+        Dim haupt = Hauptfenster()
+        Ui.Post(Sub() haupt.MenuProjekteNeu.PerformClick())
+        Dim eingabe = Fenster(Of OBDAVIOInputBox)()
+        Auf(eingabe, Sub() eingabe.TextBox1.Text = "Haus.alt")
+        Klick(eingabe.OK_Button)
+
+        Assert.Contains("Ungültiger Projektname", Antworten("OK"))
+        Assert.False(Ui.Run(Function() haupt.o_projektliste.Contains("Haus.alt")))
+    End Sub
+
+    <Fact>
+    Public Sub Info_shows_the_program_version()
+        Dim haupt = Hauptfenster()
+        Ui.Post(Sub() haupt.InfoToolStripMenuItem.PerformClick())
+        Dim info = Fenster(Of AboutBox1)()
+        Assert.Contains("1.12", info.LabelVersion.Text)
+        Klick(info.OKButton)
+        Assert.True(Warten(Function() Not info.Visible))
+    End Sub
+
+End Class

@@ -1,0 +1,134 @@
+Imports System.Threading
+
+''' <summary>
+''' Drives the program's windows from a test. Windows live on a thread with a message loop, as in
+''' the program; the test acts on them through Invoke/BeginInvoke and waits for results.
+''' </summary>
+Public Module Ui
+
+    Private ui_thread As Thread
+    Private marshal As Control
+
+    ''' <summary>A thread with its own message loop for tests that create windows directly.</summary>
+    Public Sub Run(ByVal action As Action)
+        Starten()
+        Dim fehler As Exception = Nothing
+        marshal.Invoke(Sub()
+                           Try
+                               action()
+                           Catch ex As Exception
+                               fehler = ex
+                           End Try
+                       End Sub)
+        If fehler IsNot Nothing Then Throw New Exception("on the UI thread", fehler)
+    End Sub
+
+    Public Function Run(Of T)(ByVal f As Func(Of T)) As T
+        Dim ergebnis As T
+        Run(Sub() ergebnis = f())
+        Return ergebnis
+    End Function
+
+    ''' <summary>Starts an action on the UI thread without waiting, for one that opens a modal window.</summary>
+    Public Sub Post(ByVal action As Action)
+        Starten()
+        marshal.BeginInvoke(action)
+    End Sub
+
+    Private Sub Starten()
+        If ui_thread IsNot Nothing Then Return
+        Dim bereit As New ManualResetEvent(False)
+        ui_thread = New Thread(Sub()
+                                   marshal = New Control
+                                   Dim h = marshal.Handle
+                                   bereit.Set()
+                                   Application.Run()
+                               End Sub)
+        ui_thread.SetApartmentState(ApartmentState.STA)
+        ui_thread.IsBackground = True
+        ui_thread.Start()
+        bereit.WaitOne()
+    End Sub
+
+    ''' <summary>Waits until cond holds, up to the given time.</summary>
+    Public Function Warten(ByVal cond As Func(Of Boolean), Optional ByVal sekunden As Integer = 15) As Boolean
+        Dim ende = DateTime.Now.AddSeconds(sekunden)
+        Do
+            Try
+                If cond() Then Return True
+            Catch ex As InvalidOperationException
+            End Try
+            If DateTime.Now > ende Then Return False
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    Private Function Offen() As List(Of Form)
+        For versuch = 1 To 10
+            Try
+                Return Application.OpenForms.Cast(Of Form).ToList()
+            Catch ex As InvalidOperationException
+                Thread.Sleep(20)
+            End Try
+        Next
+        Return New List(Of Form)
+    End Function
+
+    ''' <summary>The first visible window of type T, waiting for it to open.</summary>
+    Public Function Fenster(Of T As Form)(Optional ByVal sekunden As Integer = 15, Optional ByVal auf_thread As Thread = Nothing) As T
+        Dim gefunden As T = Nothing
+        Warten(Function()
+                   gefunden = Offen().OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (auf_thread Is Nothing OrElse f.Invoke(Function() Thread.CurrentThread) Is auf_thread))
+                   Return gefunden IsNot Nothing
+               End Function, sekunden)
+        Assert.True(gefunden IsNot Nothing, GetType(T).Name & " did not open")
+        Return gefunden
+    End Function
+
+    ''' <summary>Clicks a button of the window that owns it, without waiting for the click to end.</summary>
+    Public Sub Klick(ByVal knopf As Button)
+        knopf.BeginInvoke(New Action(AddressOf knopf.PerformClick))
+    End Sub
+
+    ''' <summary>Runs an action on the thread of the given window and waits for it.</summary>
+    Public Sub Auf(ByVal fenster As Control, ByVal action As Action)
+        fenster.Invoke(action)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the open message box with the button of the given text and returns the message.
+    ''' </summary>
+    Public Function Antworten(ByVal knopftext As String, Optional ByVal sekunden As Integer = 15) As String
+        Dim box As Form = Nothing
+        Assert.True(Warten(Function()
+                               box = Offen().FirstOrDefault(Function(f) f.GetType.Name.Contains("MessageBox") And f.Visible)
+                               Return box IsNot Nothing
+                           End Function, sekunden), "no message box")
+        Dim text As String = ""
+        Dim knopf As Button = Nothing
+        box.Invoke(Sub()
+                       For Each c As Control In Alle(box)
+                           If TypeOf c Is Button AndAlso c.Text = knopftext Then knopf = c
+                           If TypeOf c Is Label Then text &= c.Text
+                       Next
+                       text &= box.Text
+                   End Sub)
+        ' Mono's message box draws its text itself; the form keeps it in a private field.
+        Dim feld = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If feld IsNot Nothing Then text = feld.GetValue(box) & text
+        Assert.True(knopf IsNot Nothing, "no button " & knopftext & " in message box " & text)
+        Klick(knopf)
+        Warten(Function() Not box.Visible)
+        Return text
+    End Function
+
+    Private Iterator Function Alle(ByVal c As Control) As IEnumerable(Of Control)
+        For Each k As Control In c.Controls
+            Yield k
+            For Each kk In Alle(k)
+                Yield kk
+            Next
+        Next
+    End Function
+
+End Module

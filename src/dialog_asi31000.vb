@@ -148,6 +148,7 @@ Public Class dialog_asi31000
             dialog_tastenpruefmodus.SP_Testing.PortName = portname
             dialog_tastenpruefmodus.myowner = myowner.myowner
             dialog_tastenpruefmodus.SP_Testing.Open()
+            Empfang_starten(dialog_tastenpruefmodus.SP_Testing)
             Dim DialogResult = dialog_tastenpruefmodus.ShowDialog(Me)
             System.Threading.Thread.Sleep(100)
             ' Close is retried every 50 ms until the port reports closed. The bus is then reopened

@@ -67,6 +67,7 @@ Public Class dialog_key_add
                 ' Item index 0 stands for COM1, so the list order must match the port numbers.
                 key_reader_port.PortName = "COM" & CStr(cb_com.SelectedIndex + 1)
                 key_reader_port.Open()
+                Empfang_starten(key_reader_port)
             Catch
                 MessageBox.Show(set_string(796, "COM Port belegt oder nicht vorhanden"))
                 ' Setting -1 re-enters this handler, which then finds no open port and no
@@ -111,6 +112,7 @@ Public Class dialog_key_add
             Try
                 key_reader_port.PortName = "COM" & CStr(cb_com.SelectedIndex + 1)
                 key_reader_port.Open()
+                Empfang_starten(key_reader_port)
             Catch
                 MessageBox.Show(set_string(796, "COM Port belegt oder nicht vorhanden"))
                 cb_com.SelectedIndex = -1

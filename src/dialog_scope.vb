@@ -98,6 +98,7 @@ Public Class dialog_scope
         SerialPort1.RtsEnable = True
         Console.WriteLine("com port: " + SerialPort1.PortName)
         SerialPort1.Open()
+        Empfang_starten(SerialPort1)
 
         SerialPort1.DiscardInBuffer()
         SerialPort1.WriteTimeout = 1000
@@ -109,6 +110,7 @@ Public Class dialog_scope
             SerialPort1.DtrEnable = True
             SerialPort1.RtsEnable = False
             SerialPort1.Open()
+            Empfang_starten(SerialPort1)
         Catch ex As Exception
             SerialPort1.BaudRate = 9600
             SerialPort1.DtrEnable = False

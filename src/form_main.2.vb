@@ -54,6 +54,9 @@ Partial Public Class form_main
             Return usbPort
         Catch e As ManagementException
             MsgBox(e.Message)
+        Catch e As Exception
+            ' Mono has no WMI; the port is then chosen under Extras › Optionen.
+            Return ""
         End Try
 
     End Function
@@ -70,6 +73,7 @@ Partial Public Class form_main
             Try
                 SP_Bus.PortName = fixcomport
                 SP_Bus.Open()
+                Empfang_starten(SP_Bus)
 
                 SP_Bus.DiscardInBuffer()
                 SP_Bus.WriteTimeout = 1000
@@ -93,6 +97,7 @@ Partial Public Class form_main
                         SP_Bus.PortName = fn
                         Console.WriteLine("com port: " & SP_Bus.PortName)
                         SP_Bus.Open()
+                        Empfang_starten(SP_Bus)
 
                         SP_Bus.DiscardInBuffer()
                         SP_Bus.WriteTimeout = 1000

@@ -11,6 +11,16 @@ Public Class StartInfo
     Private Sub anwendung_laeuft()
         If laeuft Is Nothing Then laeuft = New Threading.Mutex(False, "CymeLin")
     End Sub
+
+    ''' <summary>
+    ''' Ends the program once the main window has closed. Mono posts the quit message of
+    ''' Application.Exit to the main form of the message loop, which an Exit from the main window
+    ''' (Beenden, a new language) has already disposed; without a main form the loop gets it.
+    ''' </summary>
+    Private Sub beenden()
+        My.Application.ApplicationContext.MainForm = Nothing
+        Application.Exit()
+    End Sub
     Dim s_fkey As String
 
     Private Sub b_demo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_demo.Click
@@ -19,7 +29,7 @@ Public Class StartInfo
             Me.Hide()
             form_main.demo = True
             form_main.ShowDialog()
-            Me.Close()
+            beenden()
 
         End If
 
@@ -65,7 +75,7 @@ Public Class StartInfo
                     MessageBox.Show(set_string(603, "Das Programm wurde erfolgreich freigeschaltet"))
                     Me.Hide()
                     form_main.ShowDialog()
-                    Me.Close()
+                    beenden()
 
                 Catch ex As Exception
                     With Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\OBDAVIO\Konfig\PSI")
@@ -79,7 +89,7 @@ Public Class StartInfo
                     MessageBox.Show(set_string(603, "Das Programm wurde erfolgreich freigeschaltet"))
                     Me.Hide()
                     form_main.ShowDialog()
-                    Me.Close()
+                    beenden()
 
                 End Try
 
@@ -159,7 +169,7 @@ Public Class StartInfo
 
         Me.Hide()
         form_main.ShowDialog()
-        Me.Close()
+        beenden()
 
     End Sub
 

@@ -4,32 +4,40 @@ Imports CymeLin
 Public Class StartTests
 
     ''' <summary>
-    ''' Without a key StartInfo offers the demo; the demo opens the main window offline, and closing
-    ''' the main window ends the program's message loop.
+    ''' Without a key StartInfo offers the demo; the demo opens the main window offline, and
+    ''' Aktion › Beenden in the main window ends the program's message loop. The program runs in
+    ''' an application domain of its own, so it has Windows Forms to itself, as in its own process.
     ''' </summary>
     <Fact>
-    Public Sub Demo_opens_the_main_window_offline_and_closing_it_ends_the_program()
-        ' Windows Forms starts up once per process; the test thread's message loop does that first.
-        Ui.Run(Sub() Application.DoEvents())
+    Public Sub Demo_opens_the_main_window_offline_and_Beenden_ends_the_program()
+        Dim domain = AppDomain.CreateDomain("Programm", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domain.DoCallBack(AddressOf Programmlauf)
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    Private Shared Sub Programmlauf()
         Dim programm As New Thread(Sub() CymeLin.My.MyApplication.Main(New String() {}))
         programm.SetApartmentState(ApartmentState.STA)
         programm.IsBackground = True
         programm.Start()
 
-        Dim start = Fenster(Of StartInfo)(auf_thread:=programm)
+        Dim start = Fenster(Of StartInfo)()
         Assert.True(Warten(Function() start.b_demo.Visible))
         Klick(start.b_demo)
 
-        Dim info = Fenster(Of dialog_register_info)(auf_thread:=programm)
+        Dim info = Fenster(Of dialog_register_info)()
         Klick(info.b_demo)
 
-        Dim haupt = Fenster(Of form_main)(auf_thread:=programm)
+        Dim haupt = Fenster(Of form_main)()
         Assert.True(Warten(Function() haupt.Text.Contains("Demoversion")))
         Assert.True(haupt.demo)
         Assert.False(haupt.OnlineToolStripMenuItem.Enabled)
         Assert.False(start.Visible)
 
-        Auf(haupt, Sub() haupt.Close())
+        haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
         Assert.True(programm.Join(15000), "the program did not end")
     End Sub
 

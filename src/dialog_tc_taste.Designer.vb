@@ -1,0 +1,137 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dialog_tc_taste
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+    Me.OK_Button = New System.Windows.Forms.Button()
+    Me.Cancel_Button = New System.Windows.Forms.Button()
+    Me.Label1 = New System.Windows.Forms.Label()
+    Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+    Me.Label2 = New System.Windows.Forms.Label()
+    Me.Seriennummer1 = New CymeLin.seriennummer()
+    Me.TableLayoutPanel1.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'TableLayoutPanel1
+    '
+    Me.TableLayoutPanel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+    Me.TableLayoutPanel1.ColumnCount = 2
+    Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+    Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+    Me.TableLayoutPanel1.Controls.Add(Me.OK_Button, 0, 0)
+    Me.TableLayoutPanel1.Controls.Add(Me.Cancel_Button, 1, 0)
+    Me.TableLayoutPanel1.Location = New System.Drawing.Point(81, 137)
+    Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+    Me.TableLayoutPanel1.RowCount = 1
+    Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+    Me.TableLayoutPanel1.Size = New System.Drawing.Size(146, 29)
+    Me.TableLayoutPanel1.TabIndex = 0
+    '
+    'OK_Button
+    '
+    Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
+    Me.OK_Button.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.OK_Button.Location = New System.Drawing.Point(3, 3)
+    Me.OK_Button.Name = "OK_Button"
+    Me.OK_Button.Size = New System.Drawing.Size(67, 23)
+    Me.OK_Button.TabIndex = 0
+    Me.OK_Button.Text = "OK"
+    '
+    'Cancel_Button
+    '
+    Me.Cancel_Button.Anchor = System.Windows.Forms.AnchorStyles.None
+    Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
+    Me.Cancel_Button.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Cancel_Button.Location = New System.Drawing.Point(76, 3)
+    Me.Cancel_Button.Name = "Cancel_Button"
+    Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
+    Me.Cancel_Button.TabIndex = 1
+    Me.Cancel_Button.Text = "Abbrechen"
+    '
+    'Label1
+    '
+    Me.Label1.AutoSize = True
+    Me.Label1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Label1.Location = New System.Drawing.Point(23, 82)
+    Me.Label1.Name = "Label1"
+    Me.Label1.Size = New System.Drawing.Size(80, 13)
+    Me.Label1.TabIndex = 5
+    Me.Label1.Text = "Seriennummer: "
+    '
+    'ComboBox1
+    '
+    Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+    Me.ComboBox1.FormattingEnabled = True
+    Me.ComboBox1.Location = New System.Drawing.Point(29, 43)
+    Me.ComboBox1.Name = "ComboBox1"
+    Me.ComboBox1.Size = New System.Drawing.Size(184, 21)
+    Me.ComboBox1.TabIndex = 4
+    '
+    'Label2
+    '
+    Me.Label2.AutoSize = True
+    Me.Label2.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Label2.Location = New System.Drawing.Point(26, 18)
+    Me.Label2.Name = "Label2"
+    Me.Label2.Size = New System.Drawing.Size(51, 13)
+    Me.Label2.TabIndex = 7
+    Me.Label2.Text = "Funktion:"
+    '
+    'Seriennummer1
+    '
+    Me.Seriennummer1.AllowDrop = True
+    Me.Seriennummer1.Location = New System.Drawing.Point(125, 79)
+    Me.Seriennummer1.MaxLength = 7
+    Me.Seriennummer1.Name = "Seriennummer1"
+    Me.Seriennummer1.Size = New System.Drawing.Size(88, 20)
+    Me.Seriennummer1.TabIndex = 6
+    '
+    'dialog_tc_taste
+    '
+    Me.AcceptButton = Me.OK_Button
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.CancelButton = Me.Cancel_Button
+    Me.ClientSize = New System.Drawing.Size(239, 178)
+    Me.Controls.Add(Me.Label2)
+    Me.Controls.Add(Me.Seriennummer1)
+    Me.Controls.Add(Me.Label1)
+    Me.Controls.Add(Me.ComboBox1)
+    Me.Controls.Add(Me.TableLayoutPanel1)
+    Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+    Me.MaximizeBox = False
+    Me.MinimizeBox = False
+    Me.Name = "dialog_tc_taste"
+    Me.ShowInTaskbar = False
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+    Me.Text = "dialog_tc_taste"
+    Me.TableLayoutPanel1.ResumeLayout(False)
+    Me.ResumeLayout(False)
+    Me.PerformLayout()
+
+  End Sub
+  Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+  Friend WithEvents OK_Button As System.Windows.Forms.Button
+  Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+  Friend WithEvents Seriennummer1 As seriennummer
+  Friend WithEvents Label1 As System.Windows.Forms.Label
+  Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+  Friend WithEvents Label2 As System.Windows.Forms.Label
+End Class

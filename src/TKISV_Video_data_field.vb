@@ -1,13 +1,20 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' A video station of the TKISV video configuration: its name and, 33 bytes after it as in
+''' TKISV_Internruf_data_field, the AS address.
+''' </summary>
 Public Class TKISV_Video_data_field
-    Inherits System.Windows.Forms.UserControl
 
-
-    Public Sub init(ByVal speicher As eeprom, ByVal nummer As Integer)
-    End Sub
     Public Sub set_einzeilig()
+        TkisV_data_field1.set_einzeilig()
     End Sub
     Public Sub reset_einzeilig()
+        TkisV_data_field1.reset_einzeilig()
+    End Sub
+    Public Sub init(ByVal speicher As eeprom, ByVal nummer As Integer)
+        TkisV_data_field1.myeeprom = speicher
+        TkisV_data_field1.mybyte = nummer
+        TkisV_data_field1.load_text()
+        If As_combobox1.Items.Count = 0 Then As_combobox1.init(0, 63)
+        As_combobox1.load_my_address(0, nummer + 33, speicher)
     End Sub
 End Class

@@ -432,8 +432,9 @@ Public Class eeprom
 
     Function get_bits(ByVal l_i_side As Short, ByVal l_s_adresse As String, ByVal l_i_start As Short, ByVal l_i_laenge As Short) As String
         ' l_s_adresse is compared and reduced as a number here through implicit conversion. An
-        ' address past 255 is carried onto the next page.
-        If l_s_adresse > 255 Then
+        ' address past 255 is carried onto the next page, except in a virtual side, which keeps
+        ' all its pages in page 0.
+        If l_s_adresse > 255 And virtualside = 0 Then
             l_s_adresse = l_s_adresse - 255
             l_i_side += 1
         End If

@@ -13,7 +13,7 @@
         i_treenode = 2
         icon = 4
         o_stoarage.sides = 0
-        o_stoarage.lenght1 = 40
+        o_stoarage.lenght1 = 72
     End Sub
 
     Public Overrides Function show_me() As Boolean

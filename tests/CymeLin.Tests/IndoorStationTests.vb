@@ -1,0 +1,139 @@
+Imports System.Reflection
+Imports CymeLin
+
+''' <summary>
+''' Indoor-station windows: each device is added offline as dialog_add_device does, opened through
+''' its own display, changed in its window, and the change checked in the image of the project
+''' copy that saving writes.
+''' </summary>
+Public Class IndoorStationTests
+
+    Private Shared Function Hinzu(ByVal geraet As obdavio_device) As obdavio_project
+        ProjectTests.Hauptfenster()
+        Dim projekt As New obdavio_project("Innen" & Guid.NewGuid.ToString("N").Substring(0, 6), "default")
+        projekt.geraeteliste.Add(geraet, "4711")
+        geraet.standard()
+        geraet.serialnumber = "4711"
+        geraet.o_stoarage.Status = "a"
+        geraet.erkannt = True
+        Return projekt
+    End Function
+
+    Private Shared Function Oeffnen(Of T As Form)(ByVal geraet As obdavio_device, ByVal projekt As obdavio_project) As T
+        Ui.Run(Sub() geraet.display(projekt))
+        Return DirectCast(geraet.myfenster, T)
+    End Function
+
+    ''' <summary>The project as saving stores it (BinaryFormatter), read back.</summary>
+    Private Shared Function Gespeichert(ByVal projekt As obdavio_project) As obdavio_device
+        Return DirectCast(projekt.Clone(), obdavio_project).geraeteliste("4711")
+    End Function
+
+    Private Shared Sub Klicke(ByVal taste As Control)
+        Ui.Run(Sub() taste.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(taste, New Object() {EventArgs.Empty}))
+    End Sub
+
+    Private Shared Function Taste(ByVal panel As Panel, ByVal name As String) As Control
+        Return Ui.Run(Function() panel.Controls.Cast(Of Control).First(Function(c) CStr(c.GetType().GetField("myname").GetValue(c)) = name))
+    End Function
+
+    <Fact>
+    Public Sub TC20P_key_editor_writes_the_internal_call_of_the_first_left_key()
+        Dim tc As New tc20x(New obdavio_device)
+        tc.s_name = "TC20P:"
+        Dim projekt = Hinzu(tc)
+        Dim w = Oeffnen(Of dialog_tc20x)(tc, projekt)
+        Assert.Equal("TC20P", Ui.Run(Function() w.l_typ.Text))
+
+        Klicke(Taste(w.Panel1, "1. Taste links"))
+        Dim editor = Fenster(Of dialog_tc_taste)()
+        Auf(editor, Sub()
+                        editor.ComboBox1.SelectedIndex = 3
+                        editor.Seriennummer1.Text = "4711"
+                    End Sub)
+        Klick(editor.OK_Button)
+        Assert.True(Warten(Function() Not editor.Visible))
+
+        Dim kopie = Gespeichert(projekt)
+        Assert.Equal("11", kopie.o_stoarage.get_bits(0, 13, 5, 2))
+        Assert.Equal(4711, Bin2Dec(kopie.o_stoarage.get_bits(0, 3, 3, 20)))
+        Assert.False(Ui.Run(Function() ProjectTests.Hauptfenster().tastendialog))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ISW42x0_shows_no_video_tabs_and_its_key_editor_writes_the_function()
+        Dim isw As New EepromDevice(New obdavio_device)
+        Dim projekt = Hinzu(isw)
+        Dim w = Oeffnen(Of dialog_e60)(isw, projekt)
+        Assert.Equal(1, Ui.Run(Function() w.TabControl1.TabPages.Count))
+        Ui.Run(Sub() w.cbox_asruf.SelectedIndex = 5)
+
+        Klicke(Taste(w.Panel1, "1. Taste links"))
+        Dim editor = Fenster(Of dialog_e60_taste)()
+        Auf(editor, Sub()
+                        editor.ComboBox1.SelectedIndex = 4
+                        editor.Seriennummer1.Text = "815"
+                    End Sub)
+        Klick(editor.OK_Button)
+        Assert.True(Warten(Function() Not editor.Visible))
+
+        Dim kopie = Gespeichert(projekt)
+        Assert.Equal("0101", kopie.o_stoarage.get_bits(0, 3, 7, 4))
+        Assert.Equal("11", kopie.o_stoarage.get_bits(0, 13, 5, 2))
+        Assert.Equal(815, Bin2Dec(kopie.o_stoarage.get_bits(0, 3, 3, 20)))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
+    ''' <summary>
+    ''' The TKISV window is dialog_belsavex_is on the controls of dialog_e60; its video
+    ''' configuration lives in the second image; byte 17 counts its internal calls.
+    ''' </summary>
+    <Fact>
+    Public Sub TKISV_opens_through_its_base_window_and_edits_the_video_configuration()
+        Dim tkisv As New VideoConfigDevice(New obdavio_device, 2)
+        Dim projekt = Hinzu(tkisv)
+        Dim w = Oeffnen(Of dialog_belsavex_is)(tkisv, projekt)
+        Assert.Equal(6, Ui.Run(Function() w.TabControl1.TabPages.Count))
+        Assert.Equal(16, Ui.Run(Function() w.cbox_as2ruf.Items.Count))
+
+        Ui.Run(Sub()
+                   w.cbox_as2ruf.SelectedIndex = 15
+                   w.TabControl1.SelectedTab = w.Tab_Internrufe
+                   w.cbox_internruf_anzahl.SelectedIndex = 2
+               End Sub)
+        Assert.True(Ui.Run(Function() w.Tab_Internrufe.Controls("TkisV_Internruf_data_field2").Visible))
+
+        Dim kopie = Gespeichert(projekt)
+        Assert.Equal("1111", kopie.o_stoarage.get_bits(0, 12, 7, 4))
+        Assert.Equal(2, kopie.o_stoarage2.get_byte(0, 17))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
+    ''' <summary>The windows of the family that existed before: each opens and stores the AS ring tone.</summary>
+    <Theory>
+    <InlineData("TC20L")>
+    <InlineData("ISH1030")>
+    <InlineData("IVH3222")>
+    <InlineData("FIL1101")>
+    <InlineData("TKLW")>
+    <InlineData("TKIS")>
+    Public Sub Existing_window_opens_and_stores_the_ring_tone(ByVal modell As String)
+        Dim basis As New obdavio_device
+        Dim geraet As obdavio_device = Nothing
+        Select Case modell
+            Case "TC20L" : geraet = New Tc20lDevice(basis)
+            Case "ISH1030" : geraet = New IshDeviceConfig(basis, 0)
+            Case "IVH3222" : geraet = New IvhDevice(basis, 0)
+            Case "FIL1101" : geraet = New DeviceConfig(basis)
+            Case "TKLW" : geraet = New TKLW(basis)
+            Case "TKIS" : geraet = New VideoConfigDevice(basis, 1)
+        End Select
+        Dim projekt = Hinzu(geraet)
+        Dim w = Oeffnen(Of Form)(geraet, projekt)
+        Ui.Run(Sub() DirectCast(w.Controls.Find("cbox_asruf", True)(0), ComboBox).SelectedIndex = 2)
+        Assert.Equal("0010", Gespeichert(projekt).o_stoarage.get_bits(0, 3, 7, 4))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
+End Class

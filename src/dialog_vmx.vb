@@ -1,8 +1,14 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' VMH/VML/VMF module: the window of dialog_tc40 on a vmx.
+''' </summary>
 Public Class dialog_vmx
-    Inherits System.Windows.Forms.Form
+    Inherits dialog_tc40
 
-    Public myowner As vmx
+    Public Shadows myowner As vmx
 
+    Protected Overrides ReadOnly Property geraet As obdavio_device
+        Get
+            Return myowner
+        End Get
+    End Property
 End Class

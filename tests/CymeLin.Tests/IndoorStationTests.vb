@@ -110,7 +110,7 @@ Public Class IndoorStationTests
         Ui.Run(Sub() w.Close())
     End Sub
 
-    ''' <summary>The windows of the family that existed before: each opens and stores the AS ring tone.</summary>
+    ''' <summary>The other windows of the family: each opens and stores the AS ring tone.</summary>
     <Theory>
     <InlineData("TC20L")>
     <InlineData("ISH1030")>
@@ -118,7 +118,9 @@ Public Class IndoorStationTests
     <InlineData("FIL1101")>
     <InlineData("TKLW")>
     <InlineData("TKIS")>
-    Public Sub Existing_window_opens_and_stores_the_ring_tone(ByVal modell As String)
+    <InlineData("VTC40")>
+    <InlineData("VMF")>
+    Public Sub Window_opens_and_stores_the_ring_tone(ByVal modell As String)
         Dim basis As New obdavio_device
         Dim geraet As obdavio_device = Nothing
         Select Case modell
@@ -128,6 +130,8 @@ Public Class IndoorStationTests
             Case "FIL1101" : geraet = New DeviceConfig(basis)
             Case "TKLW" : geraet = New TKLW(basis)
             Case "TKIS" : geraet = New VideoConfigDevice(basis, 1)
+            Case "VTC40" : geraet = New tc40(basis, True)
+            Case "VMF" : geraet = New vmx(basis, 2)
         End Select
         Dim projekt = Hinzu(geraet)
         Dim w = Oeffnen(Of Form)(geraet, projekt)

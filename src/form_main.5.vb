@@ -8,6 +8,9 @@ Partial Public Class form_main
     Inherits System.Windows.Forms.Form
 
     Private Sub form_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono lays out the MDI area of an auto-sized form as 1 x 1 pixels, hiding every device
+        ' window; the maximised main window needs no auto-size.
+        AutoSize = False
         ' Each label gets a text number and a German text. Identical texts share a number, e.g. 52
         ' for every "Steuerfunktion".
         AktionToolStripMenuItem.Text = set_string(21, "Aktion")

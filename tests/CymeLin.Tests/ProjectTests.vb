@@ -40,6 +40,23 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Public Sub A_device_window_opens_inside_the_main_window()
+        Dim haupt = Hauptfenster()
+        Dim fenster = Ui.Run(Function()
+                                 Dim projekt As New obdavio_project("Fensterprobe", "default")
+                                 haupt.o_projektliste.Add(projekt, projekt.s_name)
+                                 Dim geraet As New dummy(New obdavio_device With {.serialnumber = "4711"}, "VME")
+                                 projekt.geraeteliste.Add(geraet, geraet.serialnumber)
+                                 geraet.display(projekt)
+                                 Return geraet.myfenster
+                             End Function)
+        Dim innen = Ui.Run(Function() haupt.Controls.OfType(Of MdiClient).Single.ClientRectangle)
+        Assert.True(innen.Width > 100 And innen.Height > 100, "MDI area " & innen.ToString)
+        Assert.True(Ui.Run(Function() fenster.Visible And fenster.MdiParent Is haupt))
+        Ui.Run(Sub() fenster.Close())
+    End Sub
+
+    <Fact>
     Public Sub Info_shows_the_program_version()
         Dim haupt = Hauptfenster()
         Ui.Post(Sub() haupt.InfoToolStripMenuItem.PerformClick())

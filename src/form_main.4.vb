@@ -185,9 +185,9 @@ Partial Public Class form_main
             End If
         End If
         For Each o_mygeraet As obdavio_device In o_myproject.geraeteliste
-            If (o_mygeraet.ToString.Contains("belsavex_as") Or o_mygeraet.GetName().StartsWith("PUK-DSP")) AndAlso (vollstaendig = True Or o_mygeraet.o_stoarage.Status = "e") Then
+            If (o_mygeraet.ToString.Contains("BelsavexAsDevice") Or o_mygeraet.GetName().StartsWith("PUK-DSP")) AndAlso (vollstaendig = True Or o_mygeraet.o_stoarage.Status = "e") Then
                 ' Now.Ticks counts 100 ns units, so dividing by 10000000 gives seconds. Before
-                ' writing to a belsavex_as or PUK-DSP device, the loop waits until 20 s have passed
+                ' writing to a BelsavexAsDevice or PUK-DSP device, the loop waits until 20 s have passed
                 ' since the last restore2bus. For example, a write 7 s ago gives pause = 7 and
                 ' thirteen 1-second steps. tkisv_start starts at 0, so the first device never
                 ' waits.

@@ -1,8 +1,9 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of an AFP10000 (afp10000): Bezeichnung, Bemerkung and version; it has no bell buttons,
+''' and its image holds only its serial number (afp10000.standard).
+''' </summary>
 Public Class dialog_afp10000
-    Inherits System.Windows.Forms.Form
+    Inherits dialog_aussenstation
 
     Public myowner As afp10000
-
 End Class

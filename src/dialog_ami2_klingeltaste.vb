@@ -23,16 +23,15 @@ Public Class dialog_ami2_klingeltaste
         InitializeComponent()
 
 
-        ' Exact type comparison, so a subclass of either type falls to the last branch. Exactly
-        ' one owner field is set and the other two stay Nothing; OK, Load and FormClosed act on
-        ' whichever is set. With late binding, an owner that is not an AmiLayoutModul.klingeltaste
-        ' fails the assignment with an InvalidCastException.
+        ' Exact type comparison, so a subclass of either type falls to the last branch. At most
+        ' one owner field is set; OK, Load and FormClosed act on whichever is set. Any other owner
+        ' (a klingeltaste of dialog_pes_klingel, which inherits this dialog) sets none of them.
         If owner.GetType Is GetType(dialog_w2.klingeltaste) Then
             myW2owner = owner
         ElseIf owner.GetType Is GetType(dialog_pet2.klingeltaste) Then
             myPET2owner = owner
         Else
-            myowner = owner
+            myowner = TryCast(owner, AmiLayoutModul.klingeltaste)
         End If
 
 

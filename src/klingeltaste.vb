@@ -1,8 +1,9 @@
 Option Compare Text
 
 ''' <summary>
-''' Bell button drawn on the panel of a dialog_pes. It accepts tree nodes dropped onto it, and its
-''' tooltip is built from the EEPROM bits that start at i_byte.
+''' Bell button drawn on the panel of an outdoor-station window (dialog_pes and the other
+''' dialog_aussenstation windows, whose myowner and Panel1 it reaches late-bound). It accepts tree
+''' nodes dropped onto it, and its tooltip is built from the EEPROM bits that start at i_byte.
 ''' </summary>
 Public Class klingeltaste
     Inherits Panel
@@ -20,7 +21,7 @@ Public Class klingeltaste
         End Get
     End Property
     Private l_myname As String = ""
-    Private mywindow As dialog_pes
+    Private mywindow As Object
     Protected myeeprom As eeprom
     Protected _graphics As System.Drawing.Graphics
     Protected toolTip1 As New ToolTip
@@ -33,7 +34,7 @@ Public Class klingeltaste
     Public Sub New()
     End Sub
 
-    Public Sub New(ByVal l_x As Int16, ByVal l_y As Int16, ByVal l_i_byte As Int16, ByVal l_mywindow As dialog_pes, Optional ByVal l_size As Int16 = 24)
+    Public Sub New(ByVal l_x As Int16, ByVal l_y As Int16, ByVal l_i_byte As Int16, ByVal l_mywindow As dialog_aussenstation, Optional ByVal l_size As Int16 = 24)
         Me.AllowDrop = True
         Me.Cursor = Cursors.Hand
         Me.BackColor = Color.Transparent

@@ -1,17 +1,8 @@
 ''' <summary>
-''' Window of a BELSAVEX floor station audio (tkasi): like dialog_belsavex_as, one bell button, two
-''' when byte 7 is 1 (tkasi.standard), their slots after that byte.
+''' Window of a BELSAVEX floor station audio (tkasi): the buttons of dialog_belsavex_as.
 ''' </summary>
 Public Class dialog_tkasi
-    Inherits dialog_aussenstation
+    Inherits dialog_belsavex_as
 
-    Public myowner As tkasi
-
-    Protected Overrides Function tastenanzahl() As Integer
-        Return If(myowner.o_stoarage.get_byte(0, 7) = 1, 2, 1)
-    End Function
-
-    Protected Overrides Function startbyte(ByVal taste As Integer) As Short
-        Return 2 + 6 * taste
-    End Function
+    Public Shadows myowner As tkasi
 End Class

@@ -136,18 +136,30 @@ Public Class AussenstationTests
         Next
     End Sub
 
+    Private Shared Function Knoten(ByVal knoten_liste As TreeNodeCollection, ByVal geraet As obdavio_device) As TreeNode
+        For Each k As TreeNode In knoten_liste
+            If k.Tag Is geraet Then Return k
+            Dim gefunden = Knoten(k.Nodes, geraet)
+            If gefunden IsNot Nothing Then Return gefunden
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
     Public Sub Extensions_of_a_station_open_after_it_and_their_buttons_open_the_editors()
         Dim pes = Neu(Function(b) New OutdoorStation(b))
-        Dim pet As PetExtension = Nothing, tcke As TckeExtension = Nothing
+        Dim haupt = ProjectTests.Hauptfenster()
+        ' As the device context menu "Erweiterung hinzufügen" does it, on the station's tree node.
         Ui.Run(Sub()
-                   pet = New PetExtension(pes)
-                   tcke = New TckeExtension(pes)
-                   pes.childs.Add(pet)
-                   pes.childs.Add(tcke)
-                   pes.childs.Add(New PdtStation(pes))
-                   pes.childs.Add(New pukerw(pes))
+                   pes.myprojekt.s_name = "Erweiterungen"
+                   haupt.o_projektliste.Add(pes.myprojekt, "Erweiterungen")
+                   haupt.UpdateTree(False)
+                   haupt.TreeView1.SelectedNode = Knoten(haupt.TreeView1.Nodes, pes)
+                   For Each eintrag In {haupt.PETToolStripMenuItem, haupt.TCKEToolStripMenuItem, haupt.PDTToolStripMenuItem, haupt.PUKToolStripMenuItem}
+                       eintrag.PerformClick()
+                   Next
                End Sub)
+        Dim pet As PetExtension = pes.childs(1), tcke As TckeExtension = pes.childs(2)
         For Each erw As obdavio_device In pes.childs
             Ui.Run(Sub() erw.display(pes.myprojekt))
         Next
@@ -171,6 +183,12 @@ Public Class AussenstationTests
         Assert.True(Warten(Function() Not ProjectTests.Hauptfenster().tastendialog))
         Assert.Equal(99, Ui.Run(Function() Bin2Dec(tcke.o_stoarage.get_bits(0, 72, 3, 20))))
         Assert.Equal(&H1F, CInt(Ui.Run(Function() tcke.o_stoarage.get_byte(0, 75))))
+        ' A PET/04 has its own serial; attached to the station it opens the same way.
+        Dim pet04 = Neu(Function(b) New Pet04Device(pes, b))
+        Ui.Run(Sub() pet04.display(pes.myprojekt))
+        Dim pet04editor = Tasteneditor(Of dialog_pes_klingel)(Tasten(Fenster(Of dialog_pet04)())(0))
+        Klick(pet04editor.Cancel_Button)
+        Assert.True(Warten(Function() Not ProjectTests.Hauptfenster().tastendialog))
         Schliessen(station)
         For Each f In Ui.Run(Function() Application.OpenForms.Cast(Of Form).Where(Function(o) o.MdiParent IsNot Nothing).ToList())
             Schliessen(f)

@@ -60,6 +60,20 @@ Public Class dialog_aussenstation
         geraet.o_stoarage.set_byte(0, 127, 85, True)
     End Sub
 
+    ''' <summary>
+    ''' The PES modes, as OutdoorStation.standard writes them: byte 124 = number of buttons,
+    ''' (tasten + 2) * 2, with the marker; for 20 buttons (8) no marker, which show_me and a PDS's
+    ''' show_me read as 8 (button 20's slot then reaches byte 125).
+    ''' </summary>
+    Protected Sub pes_modus_schreiben(ByVal tasten As Integer)
+        If tasten = 8 Then
+            geraet.o_stoarage.set_byte(0, 126, 0, True)
+            geraet.o_stoarage.set_byte(0, 127, 0, True)
+        Else
+            tastenmodus_schreiben((tasten + 2) * 2)
+        End If
+    End Sub
+
     Protected Shared Function tastentext(ByVal anzahl As Integer) As String
         Select Case anzahl
             Case 1 : Return set_string(2200, "1 Taste")

@@ -38,8 +38,7 @@ Public Class dialog_pds
             myowner.tasten = cbox_tasten.SelectedIndex
             tastenmodus_schreiben(cbox_tasten.SelectedIndex + 1)
         Else
-            ' Mode byte = number of PES buttons, 4 for the first PES entry.
-            tastenmodus_schreiben(4 + (cbox_tasten.SelectedIndex - 3) * 2)
+            pes_modus_schreiben(cbox_tasten.SelectedIndex - 3)
             BeginInvoke(New Action(AddressOf myowner.reloadme))
         End If
     End Sub

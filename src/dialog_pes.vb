@@ -21,17 +21,8 @@ Public Class dialog_pes
         Return (cbox_tasten.SelectedIndex + 2) * 2
     End Function
 
-    ''' <summary>
-    ''' As OutdoorStation.standard: byte 124 = number of buttons with the marker, except for 20
-    ''' buttons, which show_me reads from a missing marker (button 20's slot then reaches byte 125).
-    ''' </summary>
     Protected Overrides Sub tasten_gewaehlt()
         myowner.tasten = cbox_tasten.SelectedIndex
-        If myowner.tasten = 8 Then
-            myowner.o_stoarage.set_byte(0, 126, 0, True)
-            myowner.o_stoarage.set_byte(0, 127, 0, True)
-        Else
-            tastenmodus_schreiben((myowner.tasten + 2) * 2)
-        End If
+        pes_modus_schreiben(myowner.tasten)
     End Sub
 End Class

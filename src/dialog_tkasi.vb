@@ -1,8 +1,8 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of a BELSAVEX floor station audio (tkasi): the buttons of dialog_belsavex_as.
+''' </summary>
 Public Class dialog_tkasi
-    Inherits System.Windows.Forms.Form
+    Inherits dialog_belsavex_as
 
-    Public myowner As tkasi
-
+    Public Shadows myowner As tkasi
 End Class

@@ -1,10 +1,25 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of the ASI12000 (Tcu4OutdoorStation): the TCU3 window for this owner, with its TCKE3
+''' modules and the button test mode.
+''' </summary>
 Public Class dialog_tcu4
-    Inherits System.Windows.Forms.Form
+    Inherits dialog_tcu3
 
-    Public myowner As Tcu4OutdoorStation
+    Public Shadows myowner As Tcu4OutdoorStation
 
-    Public Sub testmodus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Protected Overrides ReadOnly Property station As obdavio_device
+        Get
+            Return myowner
+        End Get
+    End Property
+
+    Protected Overrides ReadOnly Property ausgelesen As Boolean
+        Get
+            Return myowner.ausgelesen
+        End Get
+    End Property
+
+    Protected Overrides Sub module_festlegen(ByVal anzahl As Short)
+        myowner.childs_anzahl_festlegen(anzahl)
     End Sub
 End Class

@@ -27,6 +27,69 @@ Public Class AussenstationTests
         Assert.False(g.is_visible)
     End Sub
 
+    ''' <summary>Starts the camera stand-in of stubs/camera on a free local port; returns the port.</summary>
+    Private Shared Function Kamera(ByRef prozess As Process) As Integer
+        Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        frei.Start()
+        Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
+        frei.Stop()
+        Dim ordner = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "camera"))
+        Process.Start(New ProcessStartInfo("dotnet", "build """ & ordner & """ -nologo -v q") With {.UseShellExecute = False}).WaitForExit()
+        prozess = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(ordner, "bin", "Debug", "net48", "camera.exe") & """ " & port & " 60") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        prozess.StandardOutput.ReadLine()
+        Return port
+    End Function
+
+    <Fact>
+    Public Sub The_decoder_raises_each_camera_frame_as_a_bitmap()
+        Dim prozess As Process = Nothing
+        Dim port = Kamera(prozess)
+        Try
+            Dim decoder As New MjpegProcessor.MjpegDecoder
+            Dim bilder As New List(Of Drawing.Bitmap)
+            AddHandler decoder.FrameReady, Sub(s, e)
+                                               SyncLock bilder
+                                                   bilder.Add(e.Bitmap)
+                                               End SyncLock
+                                           End Sub
+            decoder.ParseStream(New Uri("http://127.0.0.1:" & port & "/stream"))
+            Assert.True(Warten(Function() bilder.Count >= 2))
+            decoder.StopStream()
+            Assert.Equal(320, bilder(0).Width)
+            ' The stand-in changes the colour with every frame.
+            Assert.NotEqual(bilder(0).GetPixel(2, 2), bilder(1).GetPixel(2, 2))
+        Finally
+            prozess.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FBI4500_camera_preset_window_shows_the_camera_stream()
+        Dim prozess As Process = Nothing
+        Dim port = Kamera(prozess)
+        Try
+            Dim fbi = Geraet(Function(d) New Fbi4500Device(d))
+            ' dialog_fbi4500 opens it only online; the stream itself comes over IP.
+            Dim preset = Ui.Run(Function() New dialog_preset With {.myowner = fbi})
+            Ui.Post(Sub() preset.ShowDialog())
+            Assert.True(Warten(Function() preset.Visible))
+            Auf(preset, Sub()
+                            preset.FbiToggleButton.PerformClick()
+                            preset.IpOctet1Box.Text = "127"
+                            preset.IpOctet2Box.Text = "0"
+                            preset.IpOctet3Box.Text = "0"
+                            preset.IpOctet4Box.Text = "1"
+                            preset.tb_port.Text = port
+                            preset.b_videostreamer_laden.PerformClick()
+                        End Sub)
+            Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+            Auf(preset, Sub() preset.Close())
+            Schliessen(fbi)
+        Finally
+            prozess.Kill()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ASI11000_sets_its_module_count_and_a_module_opens_its_window()
         Dim asi = Geraet(Function(d) New TcuDevice(d, False, False))

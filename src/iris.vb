@@ -42,7 +42,9 @@ Option Compare Text
     End Function
     Public Overrides Sub standard()
 
-        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\Carus\IRIS\iris.eep", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer")
+        ' Pages 1 to 6 are the TCKE3 modules that childs_anzahl_festlegen adds, as for TcuDevice.
+        Dim tcke3 As String = Application.StartupPath & "\OBDAVIO Geraete\TCU3\TCKE3.eep"
+        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\Carus\IRIS\iris.eep", tcke3, tcke3, tcke3, tcke3, tcke3, tcke3, "leer", "leer", "leer")
 
         ' The button count is stored zero-based: one button writes 0, three write 2.
         o_stoarage.set_byte(0, 7, tasten - 1, False)

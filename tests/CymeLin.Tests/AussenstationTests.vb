@@ -91,6 +91,34 @@ Public Class AussenstationTests
     End Sub
 
     <Fact>
+    Public Sub CAE2002_opens_the_IRIS_preset_window_which_shows_the_camera_stream()
+        Dim prozess As Process = Nothing
+        Dim port = Kamera(prozess)
+        Try
+            Dim cae = Geraet(Function(d) New iris(d, "CAE2002"))
+            Assert.Equal(1, cae.o_stoarage.get_byte(0, 7))
+            Dim dialog = Fenster(Of dialog_iris)()
+            Klick(dialog.b_preset)
+            Dim preset = Fenster(Of dialog_iris_preset)()
+            ' The window waits seven seconds for the camera before it can be used.
+            Assert.True(Warten(Function() Not preset.Invoke(Function() preset.SplitContainer1.Enabled)))
+            Assert.True(Warten(Function() preset.Invoke(Function() preset.SplitContainer1.Enabled)))
+            Auf(preset, Sub()
+                            preset.B_fbi6110.PerformClick()
+                            preset.tb_ip1.Text = "127"
+                            preset.tb_ip4.Text = "1"
+                            preset.tb_port.Text = port
+                            preset.b_videostreamer_laden.PerformClick()
+                        End Sub)
+            Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+            Auf(preset, Sub() preset.Close())
+            Schliessen(cae)
+        Finally
+            prozess.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ASI11000_sets_its_module_count_and_a_module_opens_its_window()
         Dim asi = Geraet(Function(d) New TcuDevice(d, False, False))
         Dim dialog = Fenster(Of dialog_tcu3)()

@@ -4,7 +4,7 @@ Imports CymeLin
 Public Class AussenstationTests
 
     ''' <summary>A project in the main window with one device, added the way dialog_add_device does.</summary>
-    Private Shared Function Geraet(Of T As obdavio_device)(ByVal neu As Func(Of obdavio_device, T)) As T
+    Private Shared Function Geraet(Of T As obdavio_device)(ByVal neu As Func(Of obdavio_device, T), Optional ByVal vorher As Action(Of T) = Nothing) As T
         Dim haupt = ProjectTests.Hauptfenster()
         Return Ui.Run(Function()
                           Dim name = "Test" & haupt.o_projektliste.Count
@@ -16,6 +16,7 @@ Public Class AussenstationTests
                           projekt.geraeteliste.Add(g, basis.serialnumber)
                           g.standard()
                           g.erkannt = True
+                          If vorher IsNot Nothing Then vorher(g)
                           haupt.UpdateTree(False)
                           g.display(projekt)
                           Return g
@@ -116,6 +117,27 @@ Public Class AussenstationTests
         Finally
             prozess.Kill()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub TCU2_shows_its_buttons_from_the_image_and_its_TCKE_extension_opens()
+        ' Door call to serial 12345 in the slot of button <1;5>, bytes 72..74.
+        Dim tcu = Geraet(Function(d) New tcu(d), Sub(t)
+                                                      t.o_stoarage.set_byte(0, 73, &H30)
+                                                      t.o_stoarage.set_byte(0, 74, &H39)
+                                                  End Sub)
+        Dim dialog = Fenster(Of dialog_tcu)()
+        Dim tasten = Ui.Run(Function() dialog.Panel1.Controls.OfType(Of klingeltaste).ToList())
+        Assert.Equal(32, tasten.Count)
+        Dim erste = Ui.Run(Function() tasten.First(Function(t) t.myname.EndsWith("<1;5>")).printMe())
+        Assert.Contains("12345", erste)
+
+        Dim tcke As New TckeExtension(tcu)
+        tcu.childs.Add(tcke)
+        Ui.Run(Sub() tcke.display(tcu.myprojekt))
+        Fenster(Of dialog_tcke)()
+        Schliessen(tcke)
+        Schliessen(tcu)
     End Sub
 
     <Fact>

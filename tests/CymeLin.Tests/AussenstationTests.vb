@@ -141,6 +141,25 @@ Public Class AussenstationTests
     End Sub
 
     <Fact>
+    Public Sub FVU1401_camera_order_steps_list_the_cameras_by_name_and_store_the_choice()
+        Dim fvu = Geraet(Function(d) New FvuUnit(d))
+        Dim dialog = Fenster(Of dialog_fvu1401)()
+        Assert.Equal(64 + 256, dialog.stepcontrols.Count)
+        Dim schritt2 As CameraSelector = dialog.stepcontrols(2)
+        Ui.Run(Sub()
+                   fvu.kameranames(5, 1) = "Eingang Hof"
+                   schritt2.reset()
+                   schritt2.cb_kamera.SelectedIndex = 5
+               End Sub)
+        Assert.Equal("Eingang Hof", Ui.Run(Function() schritt2.cb_kamera.Text))
+        ' Step 2 of the global order is byte 81; the last entry empties the step.
+        Assert.Equal(5, fvu.o_stoarage.get_byte(0, 81))
+        Ui.Run(Sub() schritt2.cb_kamera.SelectedIndex = 64)
+        Assert.Equal(&HFF, fvu.o_stoarage.get_byte(0, 81))
+        Schliessen(fvu)
+    End Sub
+
+    <Fact>
     Public Sub ASI11000_sets_its_module_count_and_a_module_opens_its_window()
         Dim asi = Geraet(Function(d) New TcuDevice(d, False, False))
         Dim dialog = Fenster(Of dialog_tcu3)()

@@ -160,6 +160,22 @@ Public Class AussenstationTests
     End Sub
 
     <Fact>
+    Public Sub ASI12000_module_window_starts_the_button_test_through_the_station_window()
+        Dim asi = Geraet(Function(d) New Tcu4OutdoorStation(d, False))
+        Dim dialog = Fenster(Of dialog_tcu4)()
+        Ui.Run(Sub() dialog.cbox_module.SelectedIndex = 1)
+        Dim modul As tcke3 = Ui.Run(Function() asi.childs(1))
+        Ui.Run(Sub() modul.display(asi.myprojekt))
+        Dim tcke = Fenster(Of dialog_tcke3)()
+        Assert.False(tcke.b_tcu2uebernehmen.Visible)
+        ' Offline the station window refuses the test mode.
+        Klick(tcke.Testmodus)
+        Assert.Contains("Online-Modus", Antworten("OK"))
+        Schliessen(modul)
+        Schliessen(asi)
+    End Sub
+
+    <Fact>
     Public Sub ASI11000_sets_its_module_count_and_a_module_opens_its_window()
         Dim asi = Geraet(Function(d) New TcuDevice(d, False, False))
         Dim dialog = Fenster(Of dialog_tcu3)()

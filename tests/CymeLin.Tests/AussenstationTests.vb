@@ -189,6 +189,10 @@ Public Class AussenstationTests
         Dim tcke = Fenster(Of dialog_tcke3)()
         Assert.Equal(32, tcke.klingeltasten.Count)
         Assert.True(tcke.b_tcu2uebernehmen.Visible)
+        ' Taking over a TCU2's image reads it from the bus; offline nothing is written.
+        Klick(tcke.b_tcu2uebernehmen)
+        Assert.Contains("Online-Modus", Antworten("OK"))
+        Assert.Equal(0, asi.o_stoarage.get_byte(2, 3))
         Schliessen(modul)
         Schliessen(asi)
     End Sub

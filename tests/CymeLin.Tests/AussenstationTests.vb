@@ -28,95 +28,87 @@ Public Class AussenstationTests
         Assert.False(g.is_visible)
     End Sub
 
-    ''' <summary>Starts the camera stand-in of stubs/camera on a free local port; returns the port.</summary>
-    Private Shared Function Kamera(ByRef prozess As Process) As Integer
+    ''' <summary>Runs the camera stand-in of stubs/camera on a free local port while the test acts.</summary>
+    Private Shared Sub MitKamera(ByVal test As Action(Of Integer))
         Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         frei.Start()
         Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
         frei.Stop()
         Dim ordner = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "camera"))
         Process.Start(New ProcessStartInfo("dotnet", "build """ & ordner & """ -nologo -v q") With {.UseShellExecute = False}).WaitForExit()
-        prozess = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(ordner, "bin", "Debug", "net48", "camera.exe") & """ " & port & " 60") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        prozess.StandardOutput.ReadLine()
-        Return port
-    End Function
-
-    <Fact>
-    Public Sub The_decoder_raises_each_camera_frame_as_a_bitmap()
-        Dim prozess As Process = Nothing
-        Dim port = Kamera(prozess)
+        Dim prozess = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(ordner, "bin", "Debug", "net48", "camera.exe") & """ " & port & " 60") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
-            Dim decoder As New MjpegProcessor.MjpegDecoder
-            Dim bilder As New List(Of Drawing.Bitmap)
-            AddHandler decoder.FrameReady, Sub(s, e)
-                                               SyncLock bilder
-                                                   bilder.Add(e.Bitmap)
-                                               End SyncLock
-                                           End Sub
-            decoder.ParseStream(New Uri("http://127.0.0.1:" & port & "/stream"))
-            Assert.True(Warten(Function() bilder.Count >= 2))
-            decoder.StopStream()
-            Assert.Equal(320, bilder(0).Width)
-            ' The stand-in changes the colour with every frame.
-            Assert.NotEqual(bilder(0).GetPixel(2, 2), bilder(1).GetPixel(2, 2))
+            prozess.StandardOutput.ReadLine()
+            test(port)
         Finally
             prozess.Kill()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_decoder_raises_each_camera_frame_as_a_bitmap()
+        MitKamera(Sub(port)
+                    Dim decoder As New MjpegProcessor.MjpegDecoder
+                    Dim bilder As New List(Of Drawing.Bitmap)
+                    AddHandler decoder.FrameReady, Sub(s, e)
+                                                       SyncLock bilder
+                                                           bilder.Add(e.Bitmap)
+                                                       End SyncLock
+                                                   End Sub
+                    decoder.ParseStream(New Uri("http://127.0.0.1:" & port & "/stream"))
+                    Assert.True(Warten(Function() bilder.Count >= 2))
+                    decoder.StopStream()
+                    Assert.Equal(320, bilder(0).Width)
+                    ' The stand-in changes the colour with every frame.
+                    Assert.NotEqual(bilder(0).GetPixel(2, 2), bilder(1).GetPixel(2, 2))
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub FBI4500_camera_preset_window_shows_the_camera_stream()
-        Dim prozess As Process = Nothing
-        Dim port = Kamera(prozess)
-        Try
-            Dim fbi = Geraet(Function(d) New Fbi4500Device(d))
-            ' dialog_fbi4500 opens it only online; the stream itself comes over IP.
-            Dim preset = Ui.Run(Function() New dialog_preset With {.myowner = fbi})
-            Ui.Post(Sub() preset.ShowDialog())
-            Assert.True(Warten(Function() preset.Visible))
-            Auf(preset, Sub()
-                            preset.FbiToggleButton.PerformClick()
-                            preset.IpOctet1Box.Text = "127"
-                            preset.IpOctet2Box.Text = "0"
-                            preset.IpOctet3Box.Text = "0"
-                            preset.IpOctet4Box.Text = "1"
-                            preset.tb_port.Text = port
-                            preset.b_videostreamer_laden.PerformClick()
-                        End Sub)
-            Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
-            Auf(preset, Sub() preset.Close())
-            Schliessen(fbi)
-        Finally
-            prozess.Kill()
-        End Try
+        MitKamera(Sub(port)
+                    Dim fbi = Geraet(Function(d) New Fbi4500Device(d))
+                    ' dialog_fbi4500 opens it only online; the stream itself comes over IP.
+                    Dim preset = Ui.Run(Function() New dialog_preset With {.myowner = fbi})
+                    Ui.Post(Sub() preset.ShowDialog())
+                    Assert.True(Warten(Function() preset.Visible))
+                    Auf(preset, Sub()
+                                    preset.FbiToggleButton.PerformClick()
+                                    preset.IpOctet1Box.Text = "127"
+                                    preset.IpOctet2Box.Text = "0"
+                                    preset.IpOctet3Box.Text = "0"
+                                    preset.IpOctet4Box.Text = "1"
+                                    preset.tb_port.Text = port
+                                    preset.b_videostreamer_laden.PerformClick()
+                                End Sub)
+                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+                    Auf(preset, Sub() preset.Close())
+                    Schliessen(fbi)
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub CAE2002_opens_the_IRIS_preset_window_which_shows_the_camera_stream()
-        Dim prozess As Process = Nothing
-        Dim port = Kamera(prozess)
-        Try
-            Dim cae = Geraet(Function(d) New iris(d, "CAE2002"))
-            Assert.Equal(1, cae.o_stoarage.get_byte(0, 7))
-            Dim dialog = Fenster(Of dialog_iris)()
-            Klick(dialog.b_preset)
-            Dim preset = Fenster(Of dialog_iris_preset)()
-            ' The window waits seven seconds for the camera before it can be used.
-            Assert.True(Warten(Function() Not preset.Invoke(Function() preset.SplitContainer1.Enabled)))
-            Assert.True(Warten(Function() preset.Invoke(Function() preset.SplitContainer1.Enabled)))
-            Auf(preset, Sub()
-                            preset.B_fbi6110.PerformClick()
-                            preset.tb_ip1.Text = "127"
-                            preset.tb_ip4.Text = "1"
-                            preset.tb_port.Text = port
-                            preset.b_videostreamer_laden.PerformClick()
-                        End Sub)
-            Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
-            Auf(preset, Sub() preset.Close())
-            Schliessen(cae)
-        Finally
-            prozess.Kill()
-        End Try
+        MitKamera(Sub(port)
+                    Dim cae = Geraet(Function(d) New iris(d, "CAE2002"))
+                    Assert.Equal(1, cae.o_stoarage.get_byte(0, 7))
+                    Dim dialog = Fenster(Of dialog_iris)()
+                    Klick(dialog.b_preset)
+                    Dim preset = Fenster(Of dialog_iris_preset)()
+                    ' The window waits seven seconds for the camera before it can be used.
+                    Assert.True(Warten(Function() Not preset.Invoke(Function() preset.SplitContainer1.Enabled)))
+                    Assert.True(Warten(Function() preset.Invoke(Function() preset.SplitContainer1.Enabled)))
+                    Auf(preset, Sub()
+                                    preset.B_fbi6110.PerformClick()
+                                    preset.tb_ip1.Text = "127"
+                                    preset.tb_ip4.Text = "1"
+                                    preset.tb_port.Text = port
+                                    preset.b_videostreamer_laden.PerformClick()
+                                End Sub)
+                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+                    Auf(preset, Sub() preset.Close())
+                    Schliessen(cae)
+                  End Sub)
     End Sub
 
     <Fact>

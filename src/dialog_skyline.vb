@@ -219,7 +219,7 @@ Public Class dialog_skyline
         Dim start_y As Int16 = f * 30
         For i = 0 To 9
             For j = 0 To 9
-                g.FillEllipse(Brushes.Black, start_x + j * 9.0 * f, start_y + i * 9.0 * f, f * 3.0, f * 3.0)
+                g.FillEllipse(Brushes.Black, start_x + j * 9.0! * f, start_y + i * 9.0! * f, f * 3.0!, f * 3.0!)
             Next
         Next
 

@@ -1,0 +1,74 @@
+Imports CymeLin
+
+''' <summary>
+''' The indoor-station windows of the Ecoos, IMM, ISH3030 and ISW5x10 families: devices added
+''' offline through dialog_add_device open their window, a change reaches the memory image and
+''' survives saving and reopening the project (its BinaryFormatter copy).
+''' </summary>
+Public Class IndoorStationTests
+
+    ''' <summary>A new project as opening one adds it, with the given devices added offline.</summary>
+    Private Shared Function Projekt(ByVal name As String, ByVal ParamArray geraete As String()) As obdavio_project
+        Dim haupt = ProjectTests.Hauptfenster()
+        Return Ui.Run(Function()
+                          Dim p As New obdavio_project(name, "")
+                          haupt.o_projektliste.Add(p, name)
+                          haupt.UpdateTree()
+                          For i = 0 To geraete.Length - 1
+                              Dim dialog As New dialog_add_device
+                              dialog.Show()
+                              dialog.lb_projekt.SelectedItem = name
+                              dialog.ListBox2.Items.Add(geraete(i))
+                              dialog.ListBox2.SelectedItem = geraete(i)
+                              dialog.Seriennummer1.Text = CStr(1001 + i)
+                              dialog.OK_Button.PerformClick()
+                          Next
+                          Return p
+                      End Function)
+    End Function
+
+    ''' <summary>Opens the device's window and returns it.</summary>
+    Private Shared Function Oeffnen(Of T As Form)(ByVal p As obdavio_project, ByVal sn As Integer) As T
+        Return Ui.Run(Function()
+                          Dim geraet As obdavio_device = p.geraeteliste(CStr(sn))
+                          geraet.display(p)
+                          Assert.True(geraet.is_visible, geraet.s_name)
+                          Return CType(geraet.myfenster, T)
+                      End Function)
+    End Function
+
+    Private Shared Function Byte_(ByVal p As obdavio_project, ByVal sn As Integer, ByVal adresse As Integer, Optional ByVal seite As Short = 0) As Byte
+        Return Ui.Run(Function() CType(p.geraeteliste(CStr(sn)), obdavio_device).o_stoarage.get_byte(seite, adresse))
+    End Function
+
+    Private Shared Function Wieder(ByVal p As obdavio_project) As obdavio_project
+        Return Ui.Run(Function() CType(p.Clone(), obdavio_project))
+    End Function
+
+    <Fact>
+    Public Sub Sky_and_Skyline_open_load_once_and_keep_a_tone()
+        Dim p = Projekt("Sky", "IVW2220 (Sky)", "IVW2221 (Sky)", "IVW3011 (Skyline plus)", "IVW3012 (Skyline plus)")
+        For sn = 1001 To 1004
+            Dim fenster = Oeffnen(Of dialog_sky)(p, sn)
+            Ui.Run(Sub()
+                       ' A second run of the load would add a second "wie AS=0".
+                       Assert.Equal(14, fenster.cbox_as2ruf.Items.Count)
+                       Assert.Equal(If(sn < 1003, 2, 7), fenster.skytasten.Count)
+                       Assert.Equal(sn > 1002, fenster.gb_led.Visible)
+                       Assert.Equal("a"c, fenster.myowner.o_stoarage.Status)
+                       fenster.cbox_intruf.SelectedIndex = 5
+                       fenster.cbox_as2ruf.SelectedIndex = 13
+                       fenster.Close()
+                   End Sub)
+            Assert.Equal(&H50, Byte_(p, sn, 6))
+            Assert.Equal(&HF0, Byte_(p, sn, 12))
+        Next
+        Dim fenster2 = Oeffnen(Of dialog_skyline)(Wieder(p), 1003)
+        Ui.Run(Sub()
+                   Assert.Equal(5, fenster2.cbox_intruf.SelectedIndex)
+                   Assert.Equal(13, fenster2.cbox_as2ruf.SelectedIndex)
+                   fenster2.Close()
+               End Sub)
+    End Sub
+
+End Class

@@ -45,10 +45,58 @@ Public Class IndoorStationTests
         Return Ui.Run(Function() CType(p.Clone(), obdavio_project))
     End Function
 
+    ''' <summary>Clicks a drawn key as the mouse does.</summary>
+    Private Shared Sub Taste_klicken(ByVal taste As Control)
+        Ui.Post(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taste, {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>Sets the programmable key through dialog_ecoos_taste to a function with a serial number.</summary>
+    Private Shared Sub Taste_belegen(ByVal taste As Control, ByVal funktion As Integer, ByVal sn As String)
+        Taste_klicken(taste)
+        Dim editor = Fenster(Of dialog_ecoos_taste)()
+        Auf(editor, Sub()
+                        editor.ComboBox1.SelectedIndex = funktion
+                        editor.Seriennummer1.Text = sn
+                    End Sub)
+        Klick(editor.OK_Button)
+        Assert.True(Warten(Function() Not editor.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Ecoos_key_editor_writes_the_function_and_it_survives_reopening()
+        Dim p = Projekt("Ecoos", "IVW2210 (Ecoos)", "IVW2211 (Ecoos)", "IVW2212 (Ecoos)", "IVW2210-GFA (Ecoos)")
+        For sn = 1002 To 1004
+            Dim nummer = sn
+            Ui.Run(Sub() Oeffnen(Of dialog_ecoos)(p, nummer).Close())
+        Next
+        Dim fenster = Oeffnen(Of dialog_ecoos)(p, 1001)
+        Dim taste As dialog_ecoos.ecoostaste = Ui.Run(Function() fenster.skytasten(1))
+        Taste_belegen(taste, 3, "4711")
+        ' Internruf is index 3 of the 2-bit field at 13/5; the serial number fills 20 bits from 3/3.
+        Assert.Equal(&H30, Byte_(p, 1001, 13))
+        Assert.Equal("Taste 1: Internruf SN: 4711", Ui.Run(Function() taste.printMe()))
+        Ui.Run(Sub() fenster.Close())
+        Dim zweites = Oeffnen(Of dialog_ecoos)(Wieder(p), 1001)
+        Assert.Equal("Taste 1: Internruf SN: 4711", Ui.Run(Function() CType(zweites.skytasten(1), dialog_ecoos.ecoostaste).printMe()))
+        Ui.Run(Sub() zweites.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Cai2000_key_takes_an_OSD_function()
+        Dim p = Projekt("CAI2000", "CAI2000")
+        Dim fenster = Oeffnen(Of dialog_cai2000)(p, 1001)
+        Dim taste As dialog_cai2000.cai2000taste = Ui.Run(Function() fenster.skytasten(1))
+        Taste_belegen(taste, 5, "0")
+        Assert.Equal(&HF0, Byte_(p, 1001, 13))
+        Assert.Equal("Taste 1: Internruf OSD Menü", Ui.Run(Function() taste.printMe()))
+        Ui.Run(Sub() fenster.Close())
+    End Sub
+
     <Fact>
     Public Sub Sky_and_Skyline_open_load_once_and_keep_a_tone()
         Dim p = Projekt("Sky", "IVW2220 (Sky)", "IVW2221 (Sky)", "IVW3011 (Skyline plus)", "IVW3012 (Skyline plus)")
-        For sn = 1001 To 1004
+        For nummer = 1001 To 1004
+            Dim sn = nummer
             Dim fenster = Oeffnen(Of dialog_sky)(p, sn)
             Ui.Run(Sub()
                        ' A second run of the load would add a second "wie AS=0".

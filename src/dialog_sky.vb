@@ -27,23 +27,12 @@ Public Class dialog_sky
         form_main.UpdateTree(False)
     End Sub
 
-    Private Function ruftoene() As rufton_cb()
-        Return {cbox_asruf, cbox_as2ruf, cbox_intruf, cbox_ertruf}
-    End Function
-
     ''' <summary>
     ''' Leaves the memory image write-protected (resistent), so that a subclass can fill its own
     ''' controls; the caller ends the load.
     ''' </summary>
     Protected Overridable Sub dialog_ecoos_Load(ByVal sender As Object, ByVal e As EventArgs)
-        Label1.Text = set_string(111, "Bezeichnung:")
-        Label8.Text = set_string(110, "Bemerkung:")
         l_hinweis.Text = set_string(1096, "Klicken Sie auf die zu programmierende Taste!!")
-        Ruftonauswahl.Text = set_string(112, "Ruftonauswahl")
-        Label2.Text = set_string(221, "AS = 0")
-        Label3.Text = set_string(166, "AS > 0")
-        Label4.Text = set_string(56, "Internruf")
-        Label5.Text = set_string(58, "Etagenruf")
         cb_betriebsled.Text = set_string(2800, "Betriebs-LED")
         cb_LED_eSN.Text = set_string(2801, "LED mit eigener Seriennummer")
         l_LED_an.Text = set_string(2802, "Steuerfunktion LED an:")
@@ -54,20 +43,14 @@ Public Class dialog_sky
 
         Dim oldstatus As Char = myowner.o_stoarage.Status
         myowner.o_stoarage.resistent = True
-        For Each box As rufton_cb In ruftoene()
-            tonliste(box)
-        Next
-        ruftoene_laden(myowner.o_stoarage, ruftoene())
+        tonliste(cbox_asruf)
+        tonliste(cbox_as2ruf)
+        tonliste(cbox_intruf)
+        tonliste(cbox_ertruf)
+        innenstation_laden(Me, myowner)
         draw_sky()
         myowner.o_stoarage.Status = oldstatus
 
-        version_zeigen(myowner, gb_version)
-        tb_bezeichnung.Text = myowner.bezeichung
-        tb_bemerkung.Text = myowner.bemerkung
-        cbox_asruf.Tag = Label2.Text
-        cbox_as2ruf.Tag = Label3.Text
-        cbox_intruf.Tag = Label4.Text
-        cbox_ertruf.Tag = Label5.Text
         Steuerfunktion_LED_an.Tag = l_LED_an.Text
         Steuerfunktion_LED_aus.Tag = l_LED_aus.Text
         SN_LED.Tag = l_LED_SN.Text
@@ -110,24 +93,6 @@ Public Class dialog_sky
 
     Private Sub dialog_sky_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
-    End Sub
-
-    Private Sub rufton_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbox_asruf.SelectedIndexChanged, cbox_as2ruf.SelectedIndexChanged, cbox_intruf.SelectedIndexChanged, cbox_ertruf.SelectedIndexChanged
-        rufton_speichern(myowner.o_stoarage, ruftoene(), sender)
-    End Sub
-
-    Private Sub lautspr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lautspr1.Click, lautspr2.Click, lautspr3.Click, lautspr4.Click
-        ' Each speaker stands beside the box of the same position.
-        ruftoene()(Array.IndexOf({lautspr1, lautspr2, lautspr3, lautspr4}, sender)).Play()
-    End Sub
-
-    Private Sub tb_bezeichnung_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tb_bezeichnung.Leave
-        myowner.bezeichung = tb_bezeichnung.Text
-        form_main.UpdateTree(False)
-    End Sub
-
-    Private Sub tb_bemerkung_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tb_bemerkung.TextChanged
-        myowner.bemerkung = tb_bemerkung.Text
     End Sub
 
     ''' <summary>

@@ -93,6 +93,52 @@ Public Class IndoorStationTests
     End Sub
 
     <Fact>
+    Public Sub Ish3030_family_opens_keeps_a_tone_and_teaches_sensors_only_online()
+        Dim p = Projekt("ISH3030", "ISH3030", "ISW3030", "ISH3230", "ISW3230", "ISH3130", "ISW3130", "ISW3330", "ISH3022")
+        For nummer = 1002 To 1008
+            Dim sn = nummer
+            Ui.Run(Sub() Oeffnen(Of dialog_ish3030)(p, sn).Close())
+        Next
+        Dim fenster = Oeffnen(Of dialog_ish3030)(p, 1001)
+        Ui.Run(Sub() fenster.cbox_ertruf.SelectedIndex = 12)
+        Assert.Equal(&HC0, Byte_(p, 1001, 9))
+        Klick(fenster.Testmodus)
+        Assert.Contains("nur im Online-Modus", Antworten("OK"))
+        Ui.Run(Sub() fenster.Close())
+        Dim zweites = Oeffnen(Of dialog_ish3030)(Wieder(p), 1001)
+        Assert.Equal(12, Ui.Run(Function() zweites.cbox_ertruf.SelectedIndex))
+        Ui.Run(Sub() zweites.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Isw5x10_models_open_and_the_DSGVO_lock_reaches_the_image()
+        Dim modelle = {"ISW5010", "IVW511x", "IVW521x", "ISW5020", "ISW5031 (ISW5030)", "ISW5033", "ISW6031", "ISW7010",
+                       "IVW7510", "ISH7010", "IVH7510", "ISW6010", "IVW6511", "ISW7030", "ISW7020", "IVW7520"}
+        Dim p = Projekt("ISW5x10", modelle)
+        For nummer = 1001 To 1016
+            Dim sn = nummer
+            Ui.Run(Sub()
+                       Dim fenster = Oeffnen(Of dialog_isw5x10)(p, sn)
+                       Assert.Equal(sn = 1002 Or sn = 1003, fenster.cb_dsgvo.Visible)
+                       fenster.Close()
+                   End Sub)
+        Next
+        Dim ivw = Oeffnen(Of dialog_isw5x10)(p, 1002)
+        Ui.Run(Sub()
+                   ivw.cb_dsgvo.Checked = True
+                   ivw.cbox_asruf.SelectedIndex = 2
+                   ivw.Close()
+               End Sub)
+        Assert.Equal(&H80, Byte_(p, 1002, 23))
+        Dim zweites = Oeffnen(Of dialog_isw5x10)(Wieder(p), 1002)
+        Ui.Run(Sub()
+                   Assert.True(zweites.cb_dsgvo.Checked)
+                   Assert.Equal(2, zweites.cbox_asruf.SelectedIndex)
+                   zweites.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Sky_and_Skyline_open_load_once_and_keep_a_tone()
         Dim p = Projekt("Sky", "IVW2220 (Sky)", "IVW2221 (Sky)", "IVW3011 (Skyline plus)", "IVW3012 (Skyline plus)")
         For nummer = 1001 To 1004

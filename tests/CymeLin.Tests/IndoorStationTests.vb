@@ -139,6 +139,41 @@ Public Class IndoorStationTests
     End Sub
 
     <Fact>
+    Public Sub Imm_module_key_editor_writes_the_function_and_it_survives_reopening()
+        Dim typen = {"IMM1000", "IMM1100", "IMM1110", "IMM1300", "IMM1310", "IMM1500", "IMM2100", "IMM2110", "IMM2300",
+                     "IMM2310", "IMM2500", "ISW4100", "CAI1000", "CAI1100", "CAI1200", "CAI2100", "CAI2200"}
+        ' Key modules 1 to 3 in each type's module code (sides).
+        Dim modulzahl = {0, 1, 2, 0, 1, 0, 1, 2, 0, 1, 0, 0, 0, 1, 2, 0, 1}
+        Dim p = Projekt("IMM", typen)
+        For nummer = 1001 To 1017
+            Dim sn = nummer
+            Ui.Run(Sub()
+                       Dim fenster = Oeffnen(Of dialog_imm)(p, sn)
+                       Assert.Equal(modulzahl(sn - 1001), fenster.TabControl1.TabPages.Count)
+                       fenster.Close()
+                   End Sub)
+        Next
+        Dim imm = Oeffnen(Of dialog_imm)(p, 1002)
+        Dim taste As dialog_imm.immtaste = Ui.Run(Function() imm.TabControl1.TabPages(0).Controls(2))
+        Taste_klicken(taste)
+        Dim editor = Fenster(Of dialog_imm_taste)()
+        Auf(editor, Sub()
+                        editor.cbox_funktion.SelectedIndex = 1
+                        editor.sn_feld.Text = "4711"
+                    End Sub)
+        Klick(editor.OK_Button)
+        Assert.True(Warten(Function() Not editor.Visible))
+        ' Key 3 of module 1: slot at byte 16, function 0001 and serial number 4711 = 0x01267.
+        Assert.Equal(&H10, Byte_(p, 1002, 16, 1))
+        Assert.Equal(&H67, Byte_(p, 1002, 18, 1))
+        Ui.Run(Sub() imm.Close())
+        Dim zweites = Oeffnen(Of dialog_imm)(Wieder(p), 1002)
+        Assert.Equal("Taste 3: Kommunikation Innensprechstelle Seriennummer: 4711",
+                     Ui.Run(Function() CType(zweites.TabControl1.TabPages(0).Controls(2), dialog_imm.immtaste).printMe()))
+        Ui.Run(Sub() zweites.Close())
+    End Sub
+
+    <Fact>
     Public Sub Sky_and_Skyline_open_load_once_and_keep_a_tone()
         Dim p = Projekt("Sky", "IVW2220 (Sky)", "IVW2221 (Sky)", "IVW3011 (Skyline plus)", "IVW3012 (Skyline plus)")
         For nummer = 1001 To 1004

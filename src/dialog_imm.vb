@@ -19,7 +19,7 @@ Public Class dialog_imm
         cbox_as2ruf.LoadStandardTones()
         cbox_intruf.LoadStandardTones()
         cbox_ertruf.LoadStandardTones()
-        innenstation_laden(Me, myowner)
+        innenstation_laden(myowner)
         l_hinweis.Text = set_string(1096, "Klicken Sie auf die zu programmierende Taste!!")
         ' sides lists the present modules as digits, e.g. 14 for modules 1 and 4. Modules 1 to 3
         ' carry the keys (their serial number is kept at byte 1, see sn_aendern); 4 and 5 have

@@ -19,7 +19,7 @@ Public Class dialog_ish3030
         cbox_as2ruf.initish3030()
         cbox_intruf.initish3030()
         cbox_ertruf.initish3030()
-        innenstation_laden(Me, myowner)
+        innenstation_laden(myowner)
         Testmodus.Text = set_string(2804, "Funksensor anlernen")
         draw_ish3030()
         myowner.o_stoarage.Status = oldstatus

@@ -18,7 +18,7 @@ Public Class dialog_isw5x10
         cbox_as2ruf.initisw5010()
         cbox_intruf.initisw5010()
         cbox_ertruf.initisw5010()
-        innenstation_laden(Me, myowner)
+        innenstation_laden(myowner)
         cb_dsgvo.Text = set_string(2806, "Mitsehsperre (DSGVO)")
         ' Only these models have the function (IndoorStation5x10.EnterDsgvoMode).
         cb_dsgvo.Visible = myowner.modell = 1 Or myowner.modell = 2

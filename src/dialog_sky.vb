@@ -47,7 +47,7 @@ Public Class dialog_sky
         tonliste(cbox_as2ruf)
         tonliste(cbox_intruf)
         tonliste(cbox_ertruf)
-        innenstation_laden(Me, myowner)
+        innenstation_laden(myowner)
         draw_sky()
         myowner.o_stoarage.Status = oldstatus
 

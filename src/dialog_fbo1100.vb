@@ -15,10 +15,9 @@ Partial Public Class dialog_fbo1100
     Friend WithEvents l_AnzElemente As System.Windows.Forms.Label
     ''' <summary>
     ''' Collection here is the Visual Basic Collection. Its items are Object, so each read needs a
-    ''' cast, and positional indexes start at 1, not 0. It is declared without New, so it stays
-    ''' Nothing until something assigns it.
+    ''' cast, and positional indexes start at 1, not 0. Load fills it with the dial memories.
     ''' </summary>
-    Private mywahlspeicher As Collection
+    Private mywahlspeicher As New Collection
     ''' <summary>
     ''' This also starts as Nothing. Being Private, it can only be set from within this class,
     ''' including its other partial parts.

@@ -51,4 +51,33 @@ Public Class DataFilesTests
         Assert.EndsWith("--> Quittung" & Environment.NewLine, New busprotocol("%1", Now).discription)
     End Sub
 
+    ''' <summary>
+    ''' "Grundzustand laden" puts the default image back and reopens the device's window with it.
+    ''' </summary>
+    <Fact>
+    Public Sub Loading_the_factory_state_restores_the_default_image()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim geraet As New FboDevice(New obdavio_device, 1, 0)
+        Dim fenster = Ui.Run(Function()
+                                 Dim projekt As New obdavio_project("Grundzustand", "default")
+                                 haupt.o_projektliste.Add(projekt, projekt.s_name)
+                                 projekt.geraeteliste.Add(geraet, "4711")
+                                 geraet.standard()
+                                 geraet.serialnumber = "4711"
+                                 haupt.UpdateTree()
+                                 geraet.display(projekt)
+                                 geraet.o_stoarage.set_byte(0, 10, 12, True)
+                                 Return geraet.myfenster
+                             End Function)
+        Ui.Post(Sub()
+                    haupt.TreeView1.SelectedNode = haupt.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Grundzustand").Nodes(0).Nodes(2).Nodes(0)
+                    haupt.GrundzustandLadenToolStripMenuItem.PerformClick()
+                End Sub)
+        Antworten("OK")
+        Assert.True(Warten(Function() Ui.Run(Function() geraet.myfenster IsNot fenster AndAlso geraet.is_visible)))
+        Assert.Equal(10, Ui.Run(Function() CInt(geraet.o_stoarage.get_byte(0, 10))))
+        Assert.Equal("e"c, geraet.o_stoarage.Status)
+        Ui.Run(Sub() geraet.myfenster.Close())
+    End Sub
+
 End Class

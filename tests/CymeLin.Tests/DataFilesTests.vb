@@ -1,0 +1,83 @@
+Imports CymeLin
+
+''' <summary>The data files that the build puts beside the program.</summary>
+Public Class DataFilesTests
+
+    <Fact>
+    Public Sub A_default_image_is_read_with_its_size_and_bytes()
+        Dim speicher As New eeprom(New obdavio_device, 128)
+        speicher.load_standard(Application.StartupPath & "\OBDAVIO Geraete\NBV2600\nbv2600.eep")
+        Assert.Equal(96, speicher.lenght1)
+        Assert.Equal(96, speicher.c_eepromvalues(0).Count)
+        Assert.Equal(0, CInt(speicher.get_byte(0, 0)))
+        Assert.True(speicher.selected)
+    End Sub
+
+    ''' <summary>Runs in a fresh application domain, because the language table is read once per process.</summary>
+    Private Shared Sub Englisch()
+        CymeLin.My.MySettings.Default.languser = False
+        CymeLin.My.MySettings.Default.lang = "en"
+        AppDomain.CurrentDomain.SetData("texte", {
+            Module_MultiLanguage.set_string(44, "Englisch"),
+            Module_MultiLanguage.set_string(1628, "{device1} zu {device2} konfigurieren"),
+            Module_MultiLanguage.set_string(904, "OFFLINE"),
+            New busprotocol(" 5802", Now).discription})
+    End Sub
+
+    <Fact>
+    Public Sub The_English_table_and_monitor_texts_are_used_with_language_en()
+        Dim domain = AppDomain.CreateDomain("Englisch", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domain.DoCallBack(AddressOf Englisch)
+            Dim texte As String() = domain.GetData("texte")
+            Assert.Equal("English", texte(0))
+            Assert.Equal("Configure {device1} as {device2}", texte(1))
+            Assert.Equal("OFFLINE", texte(2))
+            Assert.Contains("A OUT: ", texte(3))
+            Assert.EndsWith("--> Select device class 2 " & Environment.NewLine, texte(3))
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The monitor names an outgoing telegram and the answer that follows it, in German.
+    ''' </summary>
+    <Fact>
+    Public Sub The_monitor_decodes_a_telegram_and_its_answer()
+        CymeLin.My.MySettings.Default.lang = "de"
+        Assert.EndsWith("--> Kennungsabfrage Seriennummer 50000 " & Environment.NewLine, New busprotocol(" 50C350C0", Now).discription)
+        Assert.EndsWith("--> Gerätekennung 300 Firmware 102 " & Environment.NewLine, New busprotocol("%1300D102", Now).discription)
+        Assert.EndsWith("--> Quittung" & Environment.NewLine, New busprotocol("%1", Now).discription)
+    End Sub
+
+    ''' <summary>
+    ''' "Grundzustand laden" puts the default image back and reopens the device's window with it.
+    ''' </summary>
+    <Fact>
+    Public Sub Loading_the_factory_state_restores_the_default_image()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim geraet As New FboDevice(New obdavio_device, 1, 0)
+        Dim fenster = Ui.Run(Function()
+                                 Dim projekt As New obdavio_project("Grundzustand", "default")
+                                 haupt.o_projektliste.Add(projekt, projekt.s_name)
+                                 projekt.geraeteliste.Add(geraet, "4711")
+                                 geraet.standard()
+                                 geraet.serialnumber = "4711"
+                                 haupt.UpdateTree()
+                                 geraet.display(projekt)
+                                 geraet.o_stoarage.set_byte(0, 10, 12, True)
+                                 Return geraet.myfenster
+                             End Function)
+        Ui.Post(Sub()
+                    haupt.TreeView1.SelectedNode = haupt.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Grundzustand").Nodes(0).Nodes(2).Nodes(0)
+                    haupt.GrundzustandLadenToolStripMenuItem.PerformClick()
+                End Sub)
+        Antworten("OK")
+        Assert.True(Warten(Function() Ui.Run(Function() geraet.myfenster IsNot fenster AndAlso geraet.is_visible)))
+        Assert.Equal(10, Ui.Run(Function() CInt(geraet.o_stoarage.get_byte(0, 10))))
+        Assert.Equal("e"c, geraet.o_stoarage.Status)
+        Ui.Run(Sub() geraet.myfenster.Close())
+    End Sub
+
+End Class

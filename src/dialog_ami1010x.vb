@@ -1,8 +1,14 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' AMI50/AMI1010x window: the same settings as the AMI11400 (AS address at byte 32).
+''' </summary>
 Public Class dialog_ami1010x
-    Inherits System.Windows.Forms.Form
+    Inherits dialog_ami11400
 
-    Public myowner As ami1010x
+    Public Shadows myowner As ami1010x
 
+    Protected Overrides ReadOnly Property modul As ami_modul
+        Get
+            Return myowner
+        End Get
+    End Property
 End Class

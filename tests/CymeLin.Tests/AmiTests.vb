@@ -41,12 +41,120 @@ Public Class AmiTests
     <Fact>
     Public Sub Ami11400_window_writes_the_as_address()
         Dim modul = Oeffnen(Function(d) New ami11400(d))
-        Dim fenster = CType(modul.myfenster, dialog_ami11400)
-        Ui.Run(Sub() fenster.cbox_as.SelectedIndex = 5)
+        Dim amifenster = CType(modul.myfenster, dialog_ami11400)
+        Ui.Run(Sub() amifenster.cbox_as.SelectedIndex = 5)
         Assert.Equal(5, CInt(modul.o_stoarage.get_byte(0, "32")))
         Assert.Equal("e"c, modul.o_stoarage.Status)
         Assert.Equal(5, CInt(Gespeichert(modul).o_stoarage.get_byte(0, "32")))
         Schliessen(modul)
+    End Sub
+    ''' <summary>Adds a module to the station through dialog_add_amiModul, as the button does.</summary>
+    Private Shared Sub Modul_hinzufuegen(ByVal amifenster As dialog_ami11110, ByVal typ As String, ByVal sn As String)
+        Ui.Post(Sub()
+                    amifenster.TabControl1.SelectedTab = amifenster.TabModule
+                    amifenster.b_modul_hinzufuegen.PerformClick()
+                End Sub)
+        Dim hinzu = Fenster(Of dialog_add_amiModul)()
+        Auf(hinzu, Sub()
+                       hinzu.ListBox2.SelectedItem = typ
+                       hinzu.Seriennummer1.Text = sn
+                       hinzu.Add_Button.PerformClick()
+                   End Sub)
+        Klick(hinzu.Close_Button)
+        Assert.True(Warten(Function() Not hinzu.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Ami11110_takes_a_bell_key_module_into_its_layout_and_assigns_a_key()
+        Dim station = Oeffnen(Function(d) New Ami11110Module(d))
+        Dim amifenster = CType(station.myfenster, dialog_ami11110)
+        Ui.Run(Sub()
+                   amifenster.cbox_spalten.SelectedIndex = 1
+                   amifenster.cbox_zeilen.SelectedIndex = 0
+               End Sub)
+        Assert.Equal(2, CInt(station.as_x_size))
+        Modul_hinzufuegen(amifenster, "AMI10912", "5001")
+        Assert.True(Warten(Function() Ui.Run(Function() station.mymoduls.Contains("5001"))))
+        Dim item = CType(station.mymoduls("5001"), dialog_ami11110.modulitem)
+        ' Two keys, drawn at places 2 and 3 of the cell, with their slots in the key database.
+        Assert.True(item.iSide(2) >= 16 And item.iSide(3) >= 16)
+        Assert.False(station.o_stoarage.get_bit(15, "0", 0))
+
+        Dim zelle = Ui.Run(Function() amifenster.Panel1.Controls.OfType(Of AmiLayoutModul).First(Function(z) z.indexX = 2))
+        Ui.Run(Sub() zelle.ComboBox1.SelectedItem = item)
+        Assert.Equal(2, CInt(item.indexX))
+        Dim taste = Ui.Run(Function() zelle.Panel1.Controls.OfType(Of AmiLayoutModul.klingeltaste).First())
+        Ui.Post(Sub() taste.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taste, {EventArgs.Empty}))
+        Dim editor = Fenster(Of dialog_ami2_klingeltaste)()
+        Auf(editor, Sub()
+                        editor.cbox_funktion1.SelectedIndex = 0
+                        editor.tb_seriennr1.Text = "4711"
+                        editor.OK_Button.PerformClick()
+                    End Sub)
+        Assert.Equal(4711, Bin2Dec(station.o_stoarage.get_bits(item.iSide(2), item.iByte(2) + 5, 3, 20)))
+        Assert.True(Gespeichert(station).mymoduls.Contains("5001"))
+        Schliessen(station)
+    End Sub
+    ''' <summary>An AMI11110 with an AMI11603 display module, its entry tab shown.</summary>
+    Private Shared Function Station_mit_Display() As Ami11110Module
+        Dim station = Oeffnen(Function(d) New Ami11110Module(d))
+        Dim amifenster = CType(station.myfenster, dialog_ami11110)
+        nummer += 1
+        Modul_hinzufuegen(amifenster, "AMI11603", CStr(6000 + nummer))
+        Assert.True(Warten(Function() Ui.Run(Function() station.mydisplaymodul IsNot Nothing)))
+        Ui.Run(Sub() amifenster.TabControl1.SelectedTab = amifenster.TabDisplayDB)
+        Return station
+    End Function
+
+    ''' <summary>Opens the entry dialog with the given button and fills it as a user does.</summary>
+    Private Shared Sub Eintrag(ByVal knopf As Button, ByVal name As String, ByVal sn As String)
+        Ui.Post(Sub() knopf.PerformClick())
+        Dim dialog = Fenster(Of dialog_eintrag_ami11110)()
+        Auf(dialog, Sub()
+                        dialog.tb_name.Text = name
+                        dialog.cbox_funktion1.SelectedIndex = 1
+                        dialog.SerialNumberBox1.Text = sn
+                        dialog.AppartmentNumberBox.Text = "12"
+                        dialog.OK_Button.PerformClick()
+                    End Sub)
+        Assert.True(Warten(Function() Not dialog.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Ami11110_display_entries_are_added_edited_imported_and_deleted()
+        Dim station = Station_mit_Display()
+        Dim amifenster = CType(station.myfenster, dialog_ami11110)
+        Dim speicher = station.mydisplaymodul.o_stoarage
+        Eintrag(amifenster.b_hinzufuegen, "Zeller", "4711")
+        ' Entry 0 at 512: the directory names it first, its name and door call are in the image.
+        Assert.Equal(0, CInt(speicher.get_byte(0, "128")))
+        Assert.Equal(AscW("Z"c), CInt(speicher.get_byte(2, "0")))
+        Assert.Equal(4711, Bin2Dec(speicher.get_bits(2, "23", 3, 20)))
+
+        Ui.Run(Sub() amifenster.gridview_display.Rows(0).Selected = True)
+        Eintrag(amifenster.b_bearbeiten, "Adler", "4712")
+        Assert.Equal(1, amifenster.myeintraege.Count)
+        Assert.Equal("Adler", CType(amifenster.myeintraege("0"), dialog_ami11110.displayeintrag).Name)
+
+        Ui.Run(Sub() Clipboard.SetText("Name" & vbTab & "x" & vbCrLf & "Berger" & vbTab & set_string(57, "Türruf") & vbTab & "815" & vbTab & "" & vbTab & "" & vbTab & "3"))
+        Ui.Post(Sub() amifenster.b_clipboard.PerformClick())
+        Dim import = Fenster(Of dialog_clipboard_import)()
+        Auf(import, Sub() import.b_laden.PerformClick())
+        Auf(import, Sub() import.b_all_ds_add.PerformClick())
+        Assert.True(Warten(Function() Not import.Visible))
+        ' Sorted by name: Adler (slot 0) before Berger (slot 1).
+        Assert.Equal(1, CInt(speicher.get_byte(0, "129")))
+        Assert.Equal(815, CType(amifenster.myeintraege("1"), dialog_ami11110.displayeintrag).SN1)
+
+        Ui.Run(Sub()
+                   amifenster.gridview_display.ClearSelection()
+                   amifenster.gridview_display.Rows(0).Selected = True
+                   amifenster.b_Loeschen.PerformClick()
+               End Sub)
+        Assert.Equal(1, CInt(speicher.get_byte(0, "128")))
+        Assert.Equal(255, CInt(speicher.get_byte(0, "129")))
+        Assert.Equal(AscW("B"c), CInt(Gespeichert(station).mydisplaymodul.o_stoarage.get_byte(2, "32")))
+        Schliessen(station)
     End Sub
 
 End Class

@@ -9,12 +9,14 @@ Public Class AmiTests
     ''' Adds a device to a new project the way dialog_add_device does and opens its window as a
     ''' double-click in the tree does.
     ''' </summary>
-    Private Shared Function Oeffnen(Of T As obdavio_device)(ByVal neu As Func(Of obdavio_device, T)) As T
+    Private Shared Function Oeffnen(Of T As obdavio_device)(ByVal neu As Func(Of obdavio_device, T), Optional ByVal projekt As obdavio_project = Nothing) As T
         Dim haupt = ProjectTests.Hauptfenster()
         Return Ui.Run(Function()
                           nummer += 1
-                          Dim projekt As New obdavio_project("AMI-Test " & nummer, "default")
-                          haupt.o_projektliste.Add(projekt, projekt.s_name)
+                          If projekt Is Nothing Then
+                              projekt = New obdavio_project("AMI-Test " & nummer, "default")
+                              haupt.o_projektliste.Add(projekt, projekt.s_name)
+                          End If
                           Dim geraet = neu(New obdavio_device)
                           projekt.geraeteliste.Add(geraet, CStr(4000 + nummer))
                           geraet.standard()
@@ -93,11 +95,17 @@ Public Class AmiTests
                     End Sub)
         Assert.Equal(4711, Bin2Dec(station.o_stoarage.get_bits(item.iSide(2), item.iByte(2) + 5, 3, 20)))
         Assert.True(Gespeichert(station).mymoduls.Contains("5001"))
+
+        ' An ASI31000 becomes a child whose 32 keys get slots after those of the AMI10912.
+        Modul_hinzufuegen(amifenster, "ASI31000", "5002")
+        Dim asi = CType(station.childs("5002"), asi31000)
+        Assert.True(asi.adressen(0, 0) = 16 And asi.adressen(0, 1) = 32)
+        Assert.True(asi.adressen(31, 0) > 16)
         Schliessen(station)
     End Sub
     ''' <summary>An AMI11110 with an AMI11603 display module, its entry tab shown.</summary>
-    Private Shared Function Station_mit_Display() As Ami11110Module
-        Dim station = Oeffnen(Function(d) New Ami11110Module(d))
+    Private Shared Function Station_mit_Display(Optional ByVal projekt As obdavio_project = Nothing) As Ami11110Module
+        Dim station = Oeffnen(Function(d) New Ami11110Module(d), projekt)
         Dim amifenster = CType(station.myfenster, dialog_ami11110)
         nummer += 1
         Modul_hinzufuegen(amifenster, "AMI11603", CStr(6000 + nummer))
@@ -155,6 +163,36 @@ Public Class AmiTests
         Assert.Equal(255, CInt(speicher.get_byte(0, "129")))
         Assert.Equal(AscW("B"c), CInt(Gespeichert(station).mydisplaymodul.o_stoarage.get_byte(2, "32")))
         Schliessen(station)
+    End Sub
+    <Fact>
+    Public Sub Ami11110_imports_entries_of_another_station_and_takes_a_start_screen()
+        Dim quelle = Station_mit_Display()
+        Eintrag(CType(quelle.myfenster, dialog_ami11110).b_hinzufuegen, "Quelle", "100")
+        Dim ziel = Station_mit_Display(quelle.myprojekt)
+        Dim zielfenster = CType(ziel.myfenster, dialog_ami11110)
+        Ui.Post(Sub() zielfenster.b_import.PerformClick())
+        Dim import = Fenster(Of dialog_import_ds)()
+        Auf(import, Sub()
+                        import.cbox_ami11110.SelectedItem = quelle
+                        import.b_laden.PerformClick()
+                        import.b_all_ds_add.PerformClick()
+                    End Sub)
+        Assert.True(Warten(Function() Not import.Visible))
+        Assert.Equal("Quelle", CType(zielfenster.myeintraege("0"), dialog_ami11110.displayeintrag).Name)
+        Assert.Equal(0, CInt(ziel.mydisplaymodul.o_stoarage.get_byte(0, "128")))
+
+        Ui.Run(Sub() zielfenster.TabControl1.SelectedTab = zielfenster.TabDisplayAllg)
+        Ui.Post(Sub() zielfenster.b_startbild.PerformClick())
+        Dim bild = Fenster(Of dialog_startbildschirm)()
+        Auf(bild, Sub()
+                      bild.PictureBox_alt.Image = New Drawing.Bitmap(160, 78)
+                      bild.b_transform.PerformClick()
+                      bild.OK_Button.PerformClick()
+                  End Sub)
+        ' A black picture: row 1 starts at page 70 byte 44; its first pixel stays white.
+        Assert.Equal(&H7F, CInt(ziel.mydisplaymodul.o_stoarage.get_byte(70, "44")))
+        Schliessen(ziel)
+        Schliessen(quelle)
     End Sub
 
 End Class

@@ -194,5 +194,27 @@ Public Class AmiTests
         Schliessen(ziel)
         Schliessen(quelle)
     End Sub
+    <Fact>
+    Public Sub Ami11603_window_adds_a_display_entry_and_switches_the_start_screen()
+        Dim display = Oeffnen(Function(d) New Ami11603Module(d))
+        Dim amifenster = CType(display.myfenster, dialog_ami11603)
+        Ui.Run(Sub()
+                   amifenster.cb_startbild.Checked = True
+                   amifenster.TabControl1.SelectedTab = amifenster.TabEintraege
+               End Sub)
+        Assert.True(display.o_stoarage.get_bit(0, "3", 2))
+        Ui.Post(Sub() amifenster.b_hinzufuegen.PerformClick())
+        Dim dialog = Fenster(Of dialog_eintrag)()
+        Auf(dialog, Sub()
+                        dialog.tb_name.Text = "Huber"
+                        dialog.SerialNumber1Box.Text = "815"
+                        dialog.OK_Button.PerformClick()
+                    End Sub)
+        Assert.True(Warten(Function() Not dialog.Visible))
+        Assert.Equal(0, CInt(display.o_stoarage.get_byte(0, "128")))
+        Assert.Equal(815, Bin2Dec(display.o_stoarage.get_bits(2, "23", 3, 20)))
+        Assert.Equal(AscW("H"c), CInt(Gespeichert(display).o_stoarage.get_byte(2, "0")))
+        Schliessen(display)
+    End Sub
 
 End Class

@@ -216,5 +216,25 @@ Public Class AmiTests
         Assert.Equal(AscW("H"c), CInt(Gespeichert(display).o_stoarage.get_byte(2, "0")))
         Schliessen(display)
     End Sub
+    <Fact>
+    Public Sub Ami1090x_key_gets_a_door_call_through_its_editor()
+        Dim modul = Oeffnen(Function(d) New BellKeyModule(d, 2, 0))
+        Dim amifenster = CType(modul.myfenster, dialog_ami1090x)
+        Dim tasten = Ui.Run(Function() amifenster.Panel1.Controls.OfType(Of dialog_ami1090x.klingeltaste).ToList())
+        Assert.Equal(2, tasten.Count)
+        Ui.Post(Sub() tasten(1).GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tasten(1), {EventArgs.Empty}))
+        Dim editor = Fenster(Of dialog_ami_klingeltaste)()
+        Auf(editor, Sub()
+                        editor.cbox_funktion1.SelectedIndex = 0
+                        editor.tb_seriennr1.Text = "4711"
+                        editor.OK_Button.PerformClick()
+                    End Sub)
+        ' Key 2 is the slot at byte 14.
+        Assert.Equal("0000", modul.o_stoarage.get_bits(0, "14", 7, 4))
+        Assert.Equal(4711, Bin2Dec(Gespeichert(modul).o_stoarage.get_bits(0, "14", 3, 20)))
+        Ui.Run(Sub() amifenster.cbox_as.SelectedIndex = 7)
+        Assert.Equal(7, Bin2Dec(modul.o_stoarage.get_bits(0, "0", 6, 7)))
+        Schliessen(modul)
+    End Sub
 
 End Class

@@ -236,5 +236,25 @@ Public Class AmiTests
         Assert.Equal(7, Bin2Dec(modul.o_stoarage.get_bits(0, "0", 6, 7)))
         Schliessen(modul)
     End Sub
+    <Fact>
+    Public Sub Ami11200_code_slot_is_set()
+        Dim modul = Oeffnen(Function(d) New Ami11200Module(d))
+        Dim amifenster = CType(modul.myfenster, dialog_ami11200)
+        Dim codes = Ui.Run(Function() amifenster.Panel1.Controls.OfType(Of UC_Ami11200).ToList())
+        Assert.Equal(20, codes.Count)
+        Assert.Equal(7, codes(2).cb_f.SelectedIndex)
+        Ui.Run(Sub()
+                   codes(2).code.Text = "1234"
+                   codes(2).cb_f.SelectedIndex = 1
+                   amifenster.cbox_as.SelectedIndex = 3
+               End Sub)
+        ' Code 3 is the slot at byte 48: function 1, then the code in four BCD bytes.
+        Dim bild = Gespeichert(modul).o_stoarage
+        Assert.Equal(1, CInt(bild.get_byte(0, "48")))
+        Assert.Equal(&H12, CInt(bild.get_byte(0, "51")))
+        Assert.Equal(&H34, CInt(bild.get_byte(0, "52")))
+        Assert.Equal(3, CInt(bild.get_byte(0, "192")))
+        Schliessen(modul)
+    End Sub
 
 End Class

@@ -256,5 +256,29 @@ Public Class AmiTests
         Assert.Equal(3, CInt(bild.get_byte(0, "192")))
         Schliessen(modul)
     End Sub
+    <Fact>
+    Public Sub Ami_station_shows_its_modules_at_their_places()
+        Dim modul = Oeffnen(Function(d) New BellKeyModule(d, 1, 0))
+        Dim station = Ui.Run(Function()
+                                 modul.myfenster.Close()
+                                 modul.x_position = 2
+                                 modul.y_position = 1
+                                 Dim s As New ami_station(New obdavio_device, "AMI")
+                                 s.spalten = 3
+                                 s.zeilen = 2
+                                 s.mymodule = Nothing
+                                 modul.myprojekt.geraeteliste.Add(s, "station")
+                                 s.display(modul.myprojekt)
+                                 Return s
+                             End Function)
+        Dim icon = CType(station.mymodule("2x1"), dialog_ami_station.amimodulicon)
+        Assert.Same(modul, icon.myamimodul)
+        Assert.Same(CType(station.myfenster, dialog_ami_station).Panel1, Ui.Run(Function() icon.Parent))
+        Schliessen(station)
+        ' The icons outlive the window and stand in the next one.
+        Ui.Run(Sub() station.display(station.myprojekt))
+        Assert.Same(CType(station.myfenster, dialog_ami_station).Panel1, Ui.Run(Function() icon.Parent))
+        Schliessen(station)
+    End Sub
 
 End Class

@@ -41,14 +41,17 @@ Public Class AmiTests
     End Sub
 
     <Fact>
-    Public Sub Ami11400_window_writes_the_as_address()
-        Dim modul = Oeffnen(Function(d) New ami11400(d))
-        Dim amifenster = CType(modul.myfenster, dialog_ami11400)
-        Ui.Run(Sub() amifenster.cbox_as.SelectedIndex = 5)
-        Assert.Equal(5, CInt(modul.o_stoarage.get_byte(0, "32")))
-        Assert.Equal("e"c, modul.o_stoarage.Status)
-        Assert.Equal(5, CInt(Gespeichert(modul).o_stoarage.get_byte(0, "32")))
-        Schliessen(modul)
+    Public Sub Ami11400_Ami1010x_and_Ami10410_windows_write_the_as_address()
+        Dim neue As Func(Of obdavio_device, ami_modul)() = {Function(d) New ami11400(d), Function(d) New ami1010x(d, 1), Function(d) New ami10410(d)}
+        For Each neu In neue
+            Dim modul = Oeffnen(neu)
+            Dim amifenster = CType(modul.myfenster, dialog_ami11400)
+            Ui.Run(Sub() amifenster.cbox_as.SelectedIndex = 5)
+            Assert.Equal(5, CInt(modul.o_stoarage.get_byte(0, "32")))
+            Assert.Equal("e"c, modul.o_stoarage.Status)
+            Assert.Equal(5, CInt(Gespeichert(modul).o_stoarage.get_byte(0, "32")))
+            Schliessen(modul)
+        Next
     End Sub
     ''' <summary>Adds a module to the station through dialog_add_amiModul, as the button does.</summary>
     Private Shared Sub Modul_hinzufuegen(ByVal amifenster As dialog_ami11110, ByVal typ As String, ByVal sn As String)

@@ -283,5 +283,18 @@ Public Class AmiTests
         Assert.Same(CType(station.myfenster, dialog_ami_station).Panel1, Ui.Run(Function() icon.Parent))
         Schliessen(station)
     End Sub
+    <Fact>
+    Public Sub Adx5_window_shows_the_entries_read_and_keeps_the_remark()
+        Dim adx5 = Oeffnen(Function(d) New PagedDevice(d))
+        Ui.Run(Sub()
+                   CType(adx5.myfenster, dialog_adx5).tb_bemerkung.Text = "Eingang Nord"
+                   adx5.myfenster.Close()
+                   adx5.loadSides = 10
+                   adx5.display(adx5.myprojekt)
+               End Sub)
+        Assert.EndsWith(": 10", CType(adx5.myfenster, dialog_adx5).l_eintraege.Text)
+        Assert.Equal("Eingang Nord", Gespeichert(adx5).bemerkung)
+        Schliessen(adx5)
+    End Sub
 
 End Class

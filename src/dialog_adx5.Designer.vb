@@ -1,0 +1,135 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dialog_adx5
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.tb_bezeichnung = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.tb_bemerkung = New System.Windows.Forms.TextBox()
+        Me.l_eintraege = New System.Windows.Forms.Label()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.gb_version = New System.Windows.Forms.GroupBox()
+        Me.l_software = New System.Windows.Forms.Label()
+        Me.l_hardware = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(30, 30)
+        Me.Label1.AutoSize = True
+        Me.Label1.Text = "Bezeichnung:"
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        '
+        'tb_bezeichnung
+        '
+        Me.tb_bezeichnung.Location = New System.Drawing.Point(130, 27)
+        Me.tb_bezeichnung.Size = New System.Drawing.Size(150, 20)
+        Me.tb_bezeichnung.Name = "tb_bezeichnung"
+        Me.tb_bezeichnung.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(30, 60)
+        Me.Label2.AutoSize = True
+        Me.Label2.Text = "Bemerkung:"
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        '
+        'tb_bemerkung
+        '
+        Me.tb_bemerkung.Location = New System.Drawing.Point(130, 57)
+        Me.tb_bemerkung.Size = New System.Drawing.Size(150, 70)
+        Me.tb_bemerkung.Multiline = True
+        Me.tb_bemerkung.Name = "tb_bemerkung"
+        Me.tb_bemerkung.TabIndex = 3
+        '
+        'l_eintraege
+        '
+        Me.l_eintraege.Location = New System.Drawing.Point(30, 145)
+        Me.l_eintraege.AutoSize = True
+        Me.l_eintraege.Name = "l_eintraege"
+        Me.l_eintraege.TabIndex = 4
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Location = New System.Drawing.Point(320, 27)
+        Me.PictureBox1.Size = New System.Drawing.Size(150, 150)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.TabIndex = 5
+        '
+        'gb_version
+        '
+        Me.gb_version.Controls.Add(Me.l_software)
+        Me.gb_version.Controls.Add(Me.l_hardware)
+        Me.gb_version.Location = New System.Drawing.Point(500, 27)
+        Me.gb_version.Size = New System.Drawing.Size(160, 56)
+        Me.gb_version.Text = "Version"
+        Me.gb_version.Name = "gb_version"
+        Me.gb_version.TabIndex = 6
+        '
+        'l_software
+        '
+        Me.l_software.Location = New System.Drawing.Point(6, 16)
+        Me.l_software.AutoSize = True
+        Me.l_software.Name = "l_software"
+        Me.l_software.TabIndex = 7
+        '
+        'l_hardware
+        '
+        Me.l_hardware.Location = New System.Drawing.Point(6, 34)
+        Me.l_hardware.AutoSize = True
+        Me.l_hardware.Name = "l_hardware"
+        Me.l_hardware.TabIndex = 8
+        '
+        'dialog_adx5
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Window
+        Me.ClientSize = New System.Drawing.Size(700, 220)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.tb_bezeichnung)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.tb_bemerkung)
+        Me.Controls.Add(Me.l_eintraege)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.gb_version)
+        Me.Name = "dialog_adx5"
+        Me.ShowInTaskbar = False
+        Me.Text = "dialog_adx5"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tb_bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tb_bemerkung As System.Windows.Forms.TextBox
+    Friend WithEvents l_eintraege As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents gb_version As System.Windows.Forms.GroupBox
+    Friend WithEvents l_software As System.Windows.Forms.Label
+    Friend WithEvents l_hardware As System.Windows.Forms.Label
+End Class

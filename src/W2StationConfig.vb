@@ -71,6 +71,9 @@
     ''' Builds frame 0 from W2.eep, then overwrites fixed bytes with defaults.
     ''' </summary>
     Public Overrides Sub standard()
+        ' The pages must exist before the bytes below are set: page 0 and pages 1 to &H1F from the same image.
+        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\W2\W2.eep")
+        o_stoarage.load_standard_database(Application.StartupPath & "\OBDAVIO Geraete\W2\W2.eep", 1, &H1F)
         Dim datei As IO.StreamReader
         Dim fcounter As Short = 0
         datei = New IO.StreamReader(Application.StartupPath & "\OBDAVIO Geraete\W2\W2.eep")

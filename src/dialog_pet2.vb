@@ -226,7 +226,7 @@ Public Class dialog_pet2
         Panel1.Height = Panel1.BackgroundImage.Height
 
         If myowner.buttons = 8 Then
-            For y As Integer = 0 To 8
+            For y As Integer = 0 To 7
                 Dim klingeltaste_t As Integer
                 Dim klingeltaste_b As Integer
                 ' Each address splits into a side and a byte. For example, 785 gives side 3 + 16 =

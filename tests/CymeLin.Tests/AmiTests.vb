@@ -296,5 +296,34 @@ Public Class AmiTests
         Assert.Equal("Eingang Nord", Gespeichert(adx5).bemerkung)
         Schliessen(adx5)
     End Sub
+    Private Shared Sub Klicken(ByVal taste As Control)
+        Ui.Post(Sub() taste.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taste, {EventArgs.Empty}))
+    End Sub
+
+    <Fact>
+    Public Sub W2_key_is_assigned_and_an_extension_comes_in()
+        Dim station = Oeffnen(Function(d) New W2StationConfig(d, 0))
+        Dim amifenster = CType(station.myfenster, dialog_w2)
+        Ui.Run(Sub() amifenster.cbox_tasten.SelectedItem = 6)
+        Dim tasten = Ui.Run(Function() amifenster.Panel1.Controls.OfType(Of dialog_w2.klingeltaste).ToList())
+        Assert.Equal(6, tasten.Count)
+        Klicken(tasten(2))
+        Dim editor = Fenster(Of dialog_ami2_klingeltaste)()
+        Auf(editor, Sub()
+                        editor.cbox_funktion1.SelectedIndex = 0
+                        editor.tb_seriennr1.Text = "4711"
+                        editor.OK_Button.PerformClick()
+                    End Sub)
+        ' Key 3 uses the third slot of page &H10: its function at byte 37.
+        Assert.Equal(4711, Bin2Dec(Gespeichert(station).o_stoarage.get_bits(&H10, "37", 3, 20)))
+
+        Ui.Run(Sub() amifenster.cbox_erweiterung.SelectedItem = 8)
+        Dim aea = station.childs.OfType(Of pet2).Single()
+        Assert.Equal(6 * 16, aea.ringButtonAddresses(1, 0))
+        Ui.Run(Sub() aea.display(station.myprojekt))
+        Assert.Equal(8, Ui.Run(Function() CType(aea.myfenster, dialog_pet2).Panel1.Controls.Count))
+        Schliessen(station)
+        Assert.False(aea.is_visible)
+    End Sub
 
 End Class

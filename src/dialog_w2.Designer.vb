@@ -1,0 +1,202 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dialog_w2
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.tb_bezeichnung = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.tb_bemerkung = New System.Windows.Forms.TextBox()
+        Me.l_as = New System.Windows.Forms.Label()
+        Me.cbox_as = New System.Windows.Forms.ComboBox()
+        Me.l_tasten = New System.Windows.Forms.Label()
+        Me.cbox_tasten = New System.Windows.Forms.ComboBox()
+        Me.l_erweiterung = New System.Windows.Forms.Label()
+        Me.cbox_erweiterung = New System.Windows.Forms.ComboBox()
+        Me.gb_version = New System.Windows.Forms.GroupBox()
+        Me.l_software = New System.Windows.Forms.Label()
+        Me.l_hardware = New System.Windows.Forms.Label()
+        Me.l_pes = New System.Windows.Forms.Label()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(30, 30)
+        Me.Label1.AutoSize = True
+        Me.Label1.Text = "Bezeichnung:"
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        '
+        'tb_bezeichnung
+        '
+        Me.tb_bezeichnung.Location = New System.Drawing.Point(160, 27)
+        Me.tb_bezeichnung.Size = New System.Drawing.Size(150, 20)
+        Me.tb_bezeichnung.Name = "tb_bezeichnung"
+        Me.tb_bezeichnung.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(30, 60)
+        Me.Label2.AutoSize = True
+        Me.Label2.Text = "Bemerkung:"
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        '
+        'tb_bemerkung
+        '
+        Me.tb_bemerkung.Location = New System.Drawing.Point(160, 57)
+        Me.tb_bemerkung.Size = New System.Drawing.Size(150, 70)
+        Me.tb_bemerkung.Multiline = True
+        Me.tb_bemerkung.Name = "tb_bemerkung"
+        Me.tb_bemerkung.TabIndex = 3
+        '
+        'l_as
+        '
+        Me.l_as.Location = New System.Drawing.Point(30, 145)
+        Me.l_as.AutoSize = True
+        Me.l_as.Text = "AS-Adresse"
+        Me.l_as.Name = "l_as"
+        Me.l_as.TabIndex = 4
+        '
+        'cbox_as
+        '
+        Me.cbox_as.Location = New System.Drawing.Point(160, 142)
+        Me.cbox_as.Size = New System.Drawing.Size(70, 21)
+        Me.cbox_as.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_as.Name = "cbox_as"
+        Me.cbox_as.TabIndex = 5
+        '
+        'l_tasten
+        '
+        Me.l_tasten.Location = New System.Drawing.Point(30, 175)
+        Me.l_tasten.AutoSize = True
+        Me.l_tasten.Text = "Tastenanzahl wählen"
+        Me.l_tasten.Name = "l_tasten"
+        Me.l_tasten.TabIndex = 6
+        '
+        'cbox_tasten
+        '
+        Me.cbox_tasten.Location = New System.Drawing.Point(160, 172)
+        Me.cbox_tasten.Size = New System.Drawing.Size(70, 21)
+        Me.cbox_tasten.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_tasten.Name = "cbox_tasten"
+        Me.cbox_tasten.TabIndex = 7
+        '
+        'l_erweiterung
+        '
+        Me.l_erweiterung.Location = New System.Drawing.Point(30, 205)
+        Me.l_erweiterung.AutoSize = True
+        Me.l_erweiterung.Text = "Erweiterung hinzufügen"
+        Me.l_erweiterung.Name = "l_erweiterung"
+        Me.l_erweiterung.TabIndex = 8
+        '
+        'cbox_erweiterung
+        '
+        Me.cbox_erweiterung.Location = New System.Drawing.Point(160, 202)
+        Me.cbox_erweiterung.Size = New System.Drawing.Size(120, 21)
+        Me.cbox_erweiterung.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_erweiterung.Name = "cbox_erweiterung"
+        Me.cbox_erweiterung.TabIndex = 9
+        '
+        'gb_version
+        '
+        Me.gb_version.Controls.Add(Me.l_software)
+        Me.gb_version.Controls.Add(Me.l_hardware)
+        Me.gb_version.Location = New System.Drawing.Point(360, 27)
+        Me.gb_version.Size = New System.Drawing.Size(160, 56)
+        Me.gb_version.Text = "Version"
+        Me.gb_version.Name = "gb_version"
+        Me.gb_version.TabIndex = 10
+        '
+        'l_software
+        '
+        Me.l_software.Location = New System.Drawing.Point(6, 16)
+        Me.l_software.AutoSize = True
+        Me.l_software.Name = "l_software"
+        Me.l_software.TabIndex = 11
+        '
+        'l_hardware
+        '
+        Me.l_hardware.Location = New System.Drawing.Point(6, 34)
+        Me.l_hardware.AutoSize = True
+        Me.l_hardware.Name = "l_hardware"
+        Me.l_hardware.TabIndex = 12
+        '
+        'l_pes
+        '
+        Me.l_pes.Location = New System.Drawing.Point(30, 240)
+        Me.l_pes.AutoSize = True
+        Me.l_pes.Text = "Klicken Sie auf den zu programmierenden Matrixpunkt!"
+        Me.l_pes.Name = "l_pes"
+        Me.l_pes.TabIndex = 13
+        '
+        'Panel1
+        '
+        Me.Panel1.Location = New System.Drawing.Point(30, 265)
+        Me.Panel1.Size = New System.Drawing.Size(302, 200)
+        Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.TabIndex = 14
+        '
+        'dialog_w2
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Window
+        Me.ClientSize = New System.Drawing.Size(900, 900)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.tb_bezeichnung)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.tb_bemerkung)
+        Me.Controls.Add(Me.l_as)
+        Me.Controls.Add(Me.cbox_as)
+        Me.Controls.Add(Me.l_tasten)
+        Me.Controls.Add(Me.cbox_tasten)
+        Me.Controls.Add(Me.l_erweiterung)
+        Me.Controls.Add(Me.cbox_erweiterung)
+        Me.Controls.Add(Me.gb_version)
+        Me.Controls.Add(Me.l_pes)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "dialog_w2"
+        Me.ShowInTaskbar = False
+        Me.Text = "dialog_w2"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tb_bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tb_bemerkung As System.Windows.Forms.TextBox
+    Friend WithEvents l_as As System.Windows.Forms.Label
+    Friend WithEvents cbox_as As System.Windows.Forms.ComboBox
+    Friend WithEvents l_tasten As System.Windows.Forms.Label
+    Friend WithEvents cbox_tasten As System.Windows.Forms.ComboBox
+    Friend WithEvents l_erweiterung As System.Windows.Forms.Label
+    Friend WithEvents cbox_erweiterung As System.Windows.Forms.ComboBox
+    Friend WithEvents gb_version As System.Windows.Forms.GroupBox
+    Friend WithEvents l_software As System.Windows.Forms.Label
+    Friend WithEvents l_hardware As System.Windows.Forms.Label
+    Friend WithEvents l_pes As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+End Class

@@ -325,5 +325,26 @@ Public Class AmiTests
         Schliessen(station)
         Assert.False(aea.is_visible)
     End Sub
+    <Fact>
+    Public Sub Dcs263111_module_key_is_assigned()
+        Dim dcs = Oeffnen(Function(d) New dcs263111(d))
+        Dim amifenster = CType(dcs.myfenster, dialog_dcs263111)
+        Ui.Run(Sub() amifenster.cbox_modul2.SelectedItem = "DCS263108")
+        Assert.Equal(3, CInt(dcs.mymodule(1)))
+        Dim tasten = Ui.Run(Function() amifenster.Panel1.Controls(1).Controls.OfType(Of dialog_dcs263111.klingeltaste).ToList())
+        Assert.Equal(2, tasten.Count)
+        Klicken(tasten(1))
+        Dim editor = Fenster(Of dialog_dcs_klingeltaste)()
+        Auf(editor, Sub()
+                        editor.cbox_funktion1.SelectedIndex = 0
+                        editor.tb_seriennr1.Text = "4711"
+                        editor.tb_bezeichnung.Text = "Praxis"
+                        editor.OK_Button.PerformClick()
+                    End Sub)
+        ' Place 2, key 2: the slot at byte 8 + 5 * 6 = 38.
+        Assert.Equal(4711, Bin2Dec(Gespeichert(dcs).o_stoarage.get_bits(0, "38", 3, 20)))
+        Assert.Equal("Praxis", dcs.myklingeltastenbezeichnungen("Modul 2 2"))
+        Schliessen(dcs)
+    End Sub
 
 End Class

@@ -1,0 +1,183 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dialog_dcs263111
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.tb_bezeichnung = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.tb_bemerkung = New System.Windows.Forms.TextBox()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.gb_version = New System.Windows.Forms.GroupBox()
+        Me.l_software = New System.Windows.Forms.Label()
+        Me.l_hardware = New System.Windows.Forms.Label()
+        Me.cbox_modul1 = New System.Windows.Forms.ComboBox()
+        Me.cbox_modul2 = New System.Windows.Forms.ComboBox()
+        Me.cbox_modul3 = New System.Windows.Forms.ComboBox()
+        Me.cbox_modul4 = New System.Windows.Forms.ComboBox()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(30, 30)
+        Me.Label1.AutoSize = True
+        Me.Label1.Text = "Bezeichnung:"
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        '
+        'tb_bezeichnung
+        '
+        Me.tb_bezeichnung.Location = New System.Drawing.Point(130, 27)
+        Me.tb_bezeichnung.Size = New System.Drawing.Size(150, 20)
+        Me.tb_bezeichnung.Name = "tb_bezeichnung"
+        Me.tb_bezeichnung.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(30, 60)
+        Me.Label2.AutoSize = True
+        Me.Label2.Text = "Bemerkung:"
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        '
+        'tb_bemerkung
+        '
+        Me.tb_bemerkung.Location = New System.Drawing.Point(130, 57)
+        Me.tb_bemerkung.Size = New System.Drawing.Size(150, 70)
+        Me.tb_bemerkung.Multiline = True
+        Me.tb_bemerkung.Name = "tb_bemerkung"
+        Me.tb_bemerkung.TabIndex = 3
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Location = New System.Drawing.Point(320, 27)
+        Me.PictureBox1.Size = New System.Drawing.Size(100, 100)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.TabIndex = 4
+        '
+        'gb_version
+        '
+        Me.gb_version.Controls.Add(Me.l_software)
+        Me.gb_version.Controls.Add(Me.l_hardware)
+        Me.gb_version.Location = New System.Drawing.Point(450, 27)
+        Me.gb_version.Size = New System.Drawing.Size(160, 56)
+        Me.gb_version.Text = "Version"
+        Me.gb_version.Name = "gb_version"
+        Me.gb_version.TabIndex = 5
+        '
+        'l_software
+        '
+        Me.l_software.Location = New System.Drawing.Point(6, 16)
+        Me.l_software.AutoSize = True
+        Me.l_software.Name = "l_software"
+        Me.l_software.TabIndex = 6
+        '
+        'l_hardware
+        '
+        Me.l_hardware.Location = New System.Drawing.Point(6, 34)
+        Me.l_hardware.AutoSize = True
+        Me.l_hardware.Name = "l_hardware"
+        Me.l_hardware.TabIndex = 7
+        '
+        'cbox_modul1
+        '
+        Me.cbox_modul1.Location = New System.Drawing.Point(30, 150)
+        Me.cbox_modul1.Size = New System.Drawing.Size(150, 21)
+        Me.cbox_modul1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_modul1.Tag = "0"
+        Me.cbox_modul1.Name = "cbox_modul1"
+        Me.cbox_modul1.TabIndex = 8
+        '
+        'cbox_modul2
+        '
+        Me.cbox_modul2.Location = New System.Drawing.Point(190, 150)
+        Me.cbox_modul2.Size = New System.Drawing.Size(150, 21)
+        Me.cbox_modul2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_modul2.Tag = "1"
+        Me.cbox_modul2.Name = "cbox_modul2"
+        Me.cbox_modul2.TabIndex = 9
+        '
+        'cbox_modul3
+        '
+        Me.cbox_modul3.Location = New System.Drawing.Point(350, 150)
+        Me.cbox_modul3.Size = New System.Drawing.Size(150, 21)
+        Me.cbox_modul3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_modul3.Tag = "2"
+        Me.cbox_modul3.Name = "cbox_modul3"
+        Me.cbox_modul3.TabIndex = 10
+        '
+        'cbox_modul4
+        '
+        Me.cbox_modul4.Location = New System.Drawing.Point(510, 150)
+        Me.cbox_modul4.Size = New System.Drawing.Size(150, 21)
+        Me.cbox_modul4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbox_modul4.Tag = "3"
+        Me.cbox_modul4.Name = "cbox_modul4"
+        Me.cbox_modul4.TabIndex = 11
+        '
+        'Panel1
+        '
+        Me.Panel1.Location = New System.Drawing.Point(30, 180)
+        Me.Panel1.Size = New System.Drawing.Size(640, 232)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.TabIndex = 12
+        '
+        'dialog_dcs263111
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Window
+        Me.ClientSize = New System.Drawing.Size(900, 520)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.tb_bezeichnung)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.tb_bemerkung)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.gb_version)
+        Me.Controls.Add(Me.cbox_modul1)
+        Me.Controls.Add(Me.cbox_modul2)
+        Me.Controls.Add(Me.cbox_modul3)
+        Me.Controls.Add(Me.cbox_modul4)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "dialog_dcs263111"
+        Me.ShowInTaskbar = False
+        Me.Text = "dialog_dcs263111"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tb_bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tb_bemerkung As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents gb_version As System.Windows.Forms.GroupBox
+    Friend WithEvents l_software As System.Windows.Forms.Label
+    Friend WithEvents l_hardware As System.Windows.Forms.Label
+    Friend WithEvents cbox_modul1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbox_modul2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbox_modul3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbox_modul4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+End Class

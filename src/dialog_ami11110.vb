@@ -261,6 +261,8 @@ Public Class dialog_ami11110
             mydevice = device
             ' A new module stands at x only, outside the layout, so that no cell takes it yet.
             indexX = CShort(x)
+            ' Only bell-key modules show keys in the layout.
+            If Not TypeOf device Is BellKeyModule Then Exit Sub
             With window.myowner.o_stoarage
                 window.alle_slots(Sub(seite, b, j, k)
                                       Dim i As Integer = .get_byte(seite, b + 4)

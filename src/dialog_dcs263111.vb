@@ -74,7 +74,7 @@ Public Class dialog_dcs263111
             End If
             ' DCS263107 to DCS263110 carry 1 to 4 keys.
             For k As Integer = 0 To If(typ >= 2 And typ <= 5, typ - 2, -1)
-                Dim taste As New klingeltaste(60, 50 + k * 40, CShort(8 + (4 * i + k) * 6), myowner.o_stoarage, myowner.myklingeltastenbezeichnungen, "Modul " & (i + 1), platz)
+                Dim taste As New klingeltaste(60, 50 + k * 40, CShort(8 + (4 * i + k) * 6), myowner.o_stoarage, myowner.myklingeltastenbezeichnungen, set_string(2011, "Modul") & " " & (i + 1), platz)
                 taste.myindex = k + 1
                 taste.addtooltip()
             Next

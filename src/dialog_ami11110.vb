@@ -153,7 +153,9 @@ Public Class dialog_ami11110
 
     ''' <summary>One AmiLayoutModul a grid cell; cells count from 1, as module positions do.</summary>
     Private Sub layout_zeichnen()
-        Panel1.Controls.Clear()
+        For Each zelle As AmiLayoutModul In zellen
+            zelle.Dispose()
+        Next
         zellen.Clear()
         Dim spalten As Integer = Math.Min(CInt(myowner.as_x_size), 16)
         Dim zeilen As Integer = Math.Min(CInt(myowner.as_y_size), 16)

@@ -436,15 +436,14 @@ Public Class dialog_ami11110
         eintragfenster_oeffnen(myeintraege(gridview_display.SelectedRows(0).Cells(7).Value.ToString), False)
     End Sub
 
-    Private Sub b_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_Loeschen.Click
-        For Each zeile As DataGridViewRow In gridview_display.SelectedRows
-            CType(myeintraege(zeile.Cells(7).Value.ToString), displayeintrag).Remove(zeile)
-        Next
+    Private Sub b_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_Loeschen.Click, b_AlleLoeschen.Click
+        eintraege_loeschen(If(sender Is b_AlleLoeschen, CType(gridview_display.Rows, IEnumerable), gridview_display.SelectedRows), myeintraege, 7)
     End Sub
 
-    Private Sub b_AlleLoeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_AlleLoeschen.Click
-        For Each zeile As DataGridViewRow In gridview_display.Rows.Cast(Of DataGridViewRow).ToList()
-            CType(myeintraege(zeile.Cells(7).Value.ToString), displayeintrag).Remove(zeile)
+    ''' <summary>Deletes the entries of the given grid rows; their slot numbers stand in the given column.</summary>
+    Friend Shared Sub eintraege_loeschen(ByVal zeilen As IEnumerable, ByVal eintraege As Collection, ByVal spalte As Integer)
+        For Each zeile As DataGridViewRow In zeilen.Cast(Of DataGridViewRow).ToList()
+            CType(eintraege(zeile.Cells(spalte).Value.ToString), displayeintrag).Remove(zeile)
         Next
     End Sub
 

@@ -150,16 +150,8 @@ Public Class dialog_ami11603
         eintragfenster_oeffnen(myeintraege(gridview_display.SelectedRows(0).Cells(5).Value.ToString), False)
     End Sub
 
-    Private Sub b_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_Loeschen.Click
-        For Each zeile As DataGridViewRow In gridview_display.SelectedRows
-            CType(myeintraege(zeile.Cells(5).Value.ToString), displayeintrag).Remove(zeile)
-        Next
-    End Sub
-
-    Private Sub b_AlleLoeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_AlleLoeschen.Click
-        For Each zeile As DataGridViewRow In gridview_display.Rows.Cast(Of DataGridViewRow).ToList()
-            CType(myeintraege(zeile.Cells(5).Value.ToString), displayeintrag).Remove(zeile)
-        Next
+    Private Sub b_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_Loeschen.Click, b_AlleLoeschen.Click
+        dialog_ami11110.eintraege_loeschen(If(sender Is b_AlleLoeschen, CType(gridview_display.Rows, IEnumerable), gridview_display.SelectedRows), myeintraege, 5)
     End Sub
 
     ''' <summary>An entry of the module's own directory, stored as dialog_ami11110.displayeintrag describes.</summary>

@@ -51,6 +51,10 @@ Public Class AmiTests
             Assert.Equal("e"c, modul.o_stoarage.Status)
             Assert.Equal(5, CInt(Gespeichert(modul).o_stoarage.get_byte(0, "32")))
             Schliessen(modul)
+            ' Opened again, the window shows the value of the image.
+            Ui.Run(Sub() modul.display(modul.myprojekt))
+            Assert.Equal(5, CType(modul.myfenster, dialog_ami11400).cbox_as.SelectedIndex)
+            Schliessen(modul)
         Next
     End Sub
     ''' <summary>Adds a module to the station through dialog_add_amiModul, as the button does.</summary>

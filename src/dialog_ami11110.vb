@@ -356,9 +356,10 @@ Public Class dialog_ami11110
     Private Sub zeile_schreiben(ByVal zeile As DataGridViewRow, ByVal eintrag As displayeintrag)
         zeile.Cells(0).Value = eintrag.Name
         zeile.Cells(1).Value = fkt_display_eintrag(eintrag.fkt1)
-        zeile.Cells(2).Value = If(eintrag.fkt1 = 3, eintrag.SFKT, eintrag.SN1)
+        ' As the entry dialog writes them: a number only where the function uses one.
+        zeile.Cells(2).Value = If(eintrag.fkt1 = 3, CObj(eintrag.SFKT), If(eintrag.fkt1 = 1, CObj(eintrag.SN1), ""))
         zeile.Cells(3).Value = fkt_display_eintrag(eintrag.fkt2)
-        zeile.Cells(4).Value = eintrag.SN2
+        zeile.Cells(4).Value = If(eintrag.fkt2 = 1, CObj(eintrag.SN2), "")
         zeile.Cells(5).Value = eintrag.TelNr
         zeile.Cells(6).Value = eintrag.Appartmentnr
         zeile.Cells(7).Value = eintrag.mykey

@@ -108,6 +108,14 @@ Public Class AmiTests
         Dim asi = CType(station.childs("5002"), asi31000)
         Assert.True(asi.adressen(0, 0) = 16 And asi.adressen(0, 1) = 32)
         Assert.True(asi.adressen(31, 0) > 16)
+
+        ' Removed again, the AMI10912 gives back its key slots.
+        Ui.Run(Sub()
+                   amifenster.ListBox1.SelectedItem = item
+                   amifenster.b_modul_loeschen.PerformClick()
+               End Sub)
+        Assert.False(station.mymoduls.Contains("5001"))
+        Assert.True(station.o_stoarage.get_bit(15, "0", 0))
         Schliessen(station)
     End Sub
     ''' <summary>An AMI11110 with an AMI11603 display module, its entry tab shown.</summary>

@@ -1,6 +1,8 @@
 Public Class dialog_dummy
 
-  Public myowner As dummy
+  ' Typed as the base, so the windows of devices whose memory layout is not known (dialog_vsw05,
+  ' dialog_tre2, ...) are this window and add their own controls.
+  Public myowner As obdavio_device
 
   ''' <summary>
   ''' The remark is written to the device on every keystroke. The name waits until the field is
@@ -39,13 +41,15 @@ Public Class dialog_dummy
       l_hardware.Text = "Hardware: " & myowner.hw_version
     End If
 
-    ' For any other setting value, l_text stays empty.
+    ' For any other setting value, and for the devices with an EEPROM, l_text stays empty.
+    If TypeOf myowner Is dummy Then
     Select Case My.Settings.version
       Case 1, 3, 4, 5
         l_text.Text = set_string(703, "Keine Konfiguration dieses Gerätes mit Configo möglich")
       Case 2
         l_text.Text = set_string(979, "Keine Konfiguration dieses Gerätes mit der BELSAVEX Inbetriebnahme-Software möglich")
     End Select
+    End If
 
   End Sub
 

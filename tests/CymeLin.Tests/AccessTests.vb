@@ -1,0 +1,84 @@
+Imports CymeLin
+
+''' <summary>
+''' The access-control windows (key readers, code locks), the windows of the function extensions
+''' whose memory is not known, and the type choice for a device the bus search did not recognise.
+''' </summary>
+Public Class AccessTests
+
+    ''' <summary>The test project; made on first use. Call on the UI thread.</summary>
+    Private Shared Function Projekt() As obdavio_project
+        Dim haupt = CymeLin.My.MyProject.Forms.form_main
+        If Not haupt.o_projektliste.Contains("Zutritt") Then
+            haupt.o_projektliste.Add(New obdavio_project("Zutritt", "default"), "Zutritt")
+        End If
+        Return haupt.o_projektliste("Zutritt")
+    End Function
+
+    ''' <summary>
+    ''' Adds a device through "Gerät hinzufügen" as the user does: project, the category whose list
+    ''' holds the type, the type, the serial number, OK. Returns the device the project then holds.
+    ''' </summary>
+    Private Shared Function Hinzufuegen(ByVal typ As String, ByVal sn As String) As obdavio_device
+        Dim haupt = ProjectTests.Hauptfenster()
+        Return Ui.Run(Function()
+                          Projekt()
+                          Dim dialog As New dialog_add_device
+                          dialog.Show(haupt)
+                          dialog.lb_projekt.SelectedItem = "Zutritt"
+                          For Each kategorie In {dialog.rb_Innenstation, dialog.rb_aussenstation, dialog.rb_senakt, dialog.rb_bus, dialog.rb_zutritt}
+                              kategorie.Checked = True
+                              If dialog.ListBox2.Items.Contains(typ) Then Exit For
+                          Next
+                          dialog.ListBox2.SelectedItem = typ
+                          dialog.Seriennummer1.Text = sn
+                          dialog.OK_Button.PerformClick()
+                          Return DirectCast(Projekt.geraeteliste(sn), obdavio_device)
+                      End Function)
+    End Function
+
+    ''' <summary>Opens the device's window as a double click in the tree does.</summary>
+    Private Shared Function Oeffnen(Of T As Form)(ByVal geraet As obdavio_device) As T
+        Return Ui.Run(Function()
+                          geraet.display(Projekt)
+                          Return DirectCast(geraet.myfenster, T)
+                      End Function)
+    End Function
+
+    <Theory>
+    <InlineData("TRE2", "102", GetType(dialog_tre2))>
+    <InlineData("FAA1250", "103", GetType(dialog_faa1250))>
+    <InlineData("FVU1210", "104", GetType(dialog_vsw))>
+    Public Sub A_device_without_known_memory_opens_its_window_with_name_remark_and_version(ByVal typ As String, ByVal sn As String, ByVal fenster As Type)
+        Dim geraet = Hinzufuegen(typ, sn)
+        Dim dialog = Oeffnen(Of dialog_dummy)(geraet)
+        Assert.IsType(fenster, dialog)
+        Ui.Run(Sub()
+                   Assert.True(dialog.Visible)
+                   Assert.Equal("nicht ausgelesen", dialog.l_software.Text)
+                   Assert.Equal("", dialog.l_text.Text)
+                   dialog.tb_bemerkung.Text = "Keller"
+                   dialog.Close()
+               End Sub)
+        Assert.Equal("Keller", geraet.bemerkung)
+        Assert.False(geraet.is_visible)
+    End Sub
+
+    ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
+    <Fact>
+    Public Sub A_VSW05_found_on_the_bus_opens_its_window()
+        ProjectTests.Hauptfenster()
+        Dim geraet = Ui.Run(Function()
+                                Dim gefunden As New obdavio_device("105", "0", "6")
+                                Projekt.geraeteliste.Add(gefunden, "105")
+                                Geraet_identifizieren("681", "6", gefunden, Projekt, "000")
+                                Dim vsw05 As obdavio_device = Projekt.geraeteliste("105")
+                                ' Offline, the default image stands in for the read from the device.
+                                vsw05.standard()
+                                Return vsw05
+                            End Function)
+        Dim dialog = Oeffnen(Of dialog_vsw05)(geraet)
+        Ui.Run(Sub() dialog.Close())
+    End Sub
+
+End Class

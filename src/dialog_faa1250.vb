@@ -1,8 +1,8 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of an FAA1250 (faa1250). No line of the code shows what its memory holds, so the window
+''' shows what dialog_dummy shows: Bezeichnung, Bemerkung and the version read from the bus.
+''' </summary>
 Public Class dialog_faa1250
-    Inherits System.Windows.Forms.Form
-
-    Public myowner As faa1250
+    Inherits dialog_dummy
 
 End Class

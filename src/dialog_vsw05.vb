@@ -1,8 +1,9 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of a VSW05 video switch (VswDevice). No line of the code shows what its memory holds,
+''' so the window shows what dialog_dummy shows: Bezeichnung, Bemerkung and the version read from
+''' the bus.
+''' </summary>
 Public Class dialog_vsw05
-    Inherits System.Windows.Forms.Form
-
-    Public myowner As VswDevice
+    Inherits dialog_dummy
 
 End Class

@@ -49,6 +49,7 @@ Public Class AccessTests
     <InlineData("TRE2", "102", GetType(dialog_tre2))>
     <InlineData("FAA1250", "103", GetType(dialog_faa1250))>
     <InlineData("FVU1210", "104", GetType(dialog_vsw))>
+    <InlineData("HBA30", "106", GetType(dialog_hba30))>
     Public Sub A_device_without_known_memory_opens_its_window_with_name_remark_and_version(ByVal typ As String, ByVal sn As String, ByVal fenster As Type)
         Dim geraet = Hinzufuegen(typ, sn)
         Dim dialog = Oeffnen(Of dialog_dummy)(geraet)

@@ -65,6 +65,29 @@ Public Class AccessTests
         Assert.False(geraet.is_visible)
     End Sub
 
+    ''' <summary>
+    ''' The first code slot (byte 32), deactivated, gets the door-opener function (its relay bit kept) and code 4711: a cPAKL keeps it
+    ''' as six decimal digits, an A-Codelock as eight digits in four bytes.
+    ''' </summary>
+    <Theory>
+    <InlineData("cPAKL", "201", GetType(dialog_cpak), New Byte() {0, 0, 4, 7, 1, 1})>
+    <InlineData("A-Codelock", "202", GetType(dialog_cs_pes), New Byte() {0, 0, &H47, &H11})>
+    Public Sub A_code_lock_shows_its_twelve_slots_and_writes_a_code_into_the_first(ByVal typ As String, ByVal sn As String, ByVal fenster As Type, ByVal code As Byte())
+        Dim geraet = Hinzufuegen(typ, sn)
+        Dim dialog = Oeffnen(Of dialog_cpak)(geraet)
+        Assert.IsType(fenster, dialog)
+        Ui.Run(Sub()
+                   Dim plaetze = dialog.gb_codes.Controls.OfType(Of UC_Ami11200).ToList()
+                   Assert.Equal(12, plaetze.Count)
+                   Assert.Equal(192, CInt(geraet.o_stoarage.get_byte(0, "32")))
+                   plaetze(0).code.Text = "4711"
+                   plaetze(0).cb_f.SelectedIndex = 0
+                   dialog.Close()
+               End Sub)
+        Assert.Equal(64, CInt(geraet.o_stoarage.get_byte(0, "32")))
+        Assert.Equal(code, Enumerable.Range(33, code.Length).Select(Function(i) geraet.o_stoarage.get_byte(0, CStr(i))).ToArray())
+    End Sub
+
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
     <Fact>
     Public Sub A_VSW05_found_on_the_bus_opens_its_window()

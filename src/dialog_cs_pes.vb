@@ -1,8 +1,8 @@
-' Placeholder: declares what the rest of the program uses; the window itself is still empty.
-
+''' <summary>
+''' Window of an A-Codelock (CodelockDevice): the same 128-byte image with the same code slots as
+''' a cPAKL, so it is dialog_cpak; UC_Ami11200 stores its codes as eight digits in four bytes.
+''' </summary>
 Public Class dialog_cs_pes
-    Inherits System.Windows.Forms.Form
-
-    Public myowner As CodelockDevice
+    Inherits dialog_cpak
 
 End Class

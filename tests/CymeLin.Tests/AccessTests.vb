@@ -88,6 +88,35 @@ Public Class AccessTests
         Assert.Equal(code, Enumerable.Range(33, code.Length).Select(Function(i) geraet.o_stoarage.get_byte(0, CStr(i))).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' A key typed into "Schlüssel dem Projekt hinzufügen" joins the project's list; Einlernen gives it
+    ''' the reader's first free slot (byte 32: function byte, then the key's six bytes from its end),
+    ''' and the function chosen for it is written into the slot's first byte.
+    ''' </summary>
+    <Fact>
+    Public Sub A_key_added_to_the_project_and_given_to_an_iPAKL_is_in_its_image()
+        Dim leser = Hinzufuegen("iPAKL", "301")
+        Dim dialog = Oeffnen(Of dialog_ipakl)(leser)
+        Klick(dialog.b_neu)
+        Dim eingabe = Fenster(Of dialog_key_add)()
+        Auf(eingabe, Sub()
+                         eingabe.tb_key.Text = "0123456789AB"
+                         eingabe.tb_bezeichnung.Text = "Haustür"
+                         eingabe.OK_Button.PerformClick()
+                         eingabe.Close()
+                     End Sub)
+        Ui.Run(Sub()
+                   Dim key As AccessKey = Projekt.AC_Keylist("0123456789AB")
+                   Assert.Same(key, dialog.lb_n_key.SelectedItem)
+                   dialog.b_einlernen.PerformClick()
+                   Assert.Equal({key}, dialog.lb_key.Items.Cast(Of Object).ToArray())
+                   dialog.lb_key.SelectedItem = key
+                   dialog.cb_funktion.SelectedIndex = 1
+                   dialog.Close()
+               End Sub)
+        Assert.Equal({65, &HAB, &H89, &H67, &H45, &H23, &H1}, Enumerable.Range(32, 7).Select(Function(i) CInt(leser.o_stoarage.get_byte(0, CStr(i)))).ToArray())
+    End Sub
+
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
     <Fact>
     Public Sub A_VSW05_found_on_the_bus_opens_its_window()

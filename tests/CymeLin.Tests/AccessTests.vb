@@ -117,6 +117,36 @@ Public Class AccessTests
         Assert.Equal({65, &HAB, &H89, &H67, &H45, &H23, &H1}, Enumerable.Range(32, 7).Select(Function(i) CInt(leser.o_stoarage.get_byte(0, CStr(i)))).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' While "Schlüssel einlesen" is open, the reader's frames reach form_main as on the bus: "$A1",
+    ''' its AS address and the first half of the transponder, then a 9-character frame with the
+    ''' second half. The transponder (its byte pairs reversed) is taken into the project, and
+    ''' Einlernen writes it into the reader's first slot (page 1, byte 0) with the chosen function.
+    ''' </summary>
+    <Fact>
+    Public Sub A_transponder_handed_to_ToKeylist_lands_in_a_tLeser_M_list()
+        Dim leser = Hinzufuegen("tLeser-M", "401")
+        Dim dialog = Oeffnen(Of dialog_tLeser_M)(leser)
+        Klick(dialog.b_neu)
+        Dim einlesen = Fenster(Of dialog_read_keym)()
+        Ui.Run(Sub()
+                   Dim haupt = CymeLin.My.MyProject.Forms.form_main
+                   Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   GetType(form_main).GetMethod("auswerten", flags).Invoke(haupt, {"$A1051234"})
+                   GetType(form_main).GetMethod("ToKeylist", flags).Invoke(haupt, {"%5678ABCD"})
+                   Assert.Equal({"78563412: default"}, einlesen.lb_keys.Items.Cast(Of Object).Select(Function(k) k.ToString).ToArray())
+                   einlesen.OK_Button.PerformClick()
+                   Dim key As tkey_m = Projekt.AC_M_Keylist("78563412")
+                   Assert.Equal({key}, dialog.lb_n_key.Items.Cast(Of Object).ToArray())
+                   dialog.lb_n_key.SelectedItem = key
+                   dialog.b_einlernen.PerformClick()
+                   dialog.lb_key.SelectedItem = key
+                   dialog.cb_funktion.SelectedIndex = 6
+                   dialog.Close()
+               End Sub)
+        Assert.Equal({70, &HFF, &H78, &H56, &H34, &H12}, Enumerable.Range(0, 6).Select(Function(i) CInt(leser.o_stoarage.get_byte(1, CStr(i)))).ToArray())
+    End Sub
+
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
     <Fact>
     Public Sub A_VSW05_found_on_the_bus_opens_its_window()

@@ -235,6 +235,7 @@ Option Compare Text
 
     Public Overridable Function show_me() As Boolean 'Greift auf dialog_device_selection zu
         Dim dia_wahl As New dialog_device_selection
+        dia_wahl.geraet = Me
         dia_wahl.ShowDialog()
 
         show_me = False

@@ -147,6 +147,35 @@ Public Class AccessTests
         Assert.Equal({70, &HFF, &H78, &H56, &H34, &H12}, Enumerable.Range(0, 6).Select(Function(i) CInt(leser.o_stoarage.get_byte(1, CStr(i)))).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' A device the search found but did not recognise (class "6", so among the function
+    ''' extensions) opens the type choice instead of a window; the type chosen there takes its place
+    ''' under the same serial number and keeps the version the bus told.
+    ''' </summary>
+    <Fact>
+    Public Sub An_unrecognised_device_gets_a_type_through_dialog_device_selection()
+        ProjectTests.Hauptfenster()
+        Dim unbekannt = Ui.Run(Function()
+                                   Dim gefunden As New obdavio_device("501", "0", "6")
+                                   gefunden.sw_version = "1.2.3"
+                                   Projekt.geraeteliste.Add(gefunden, "501")
+                                   Return gefunden
+                               End Function)
+        Ui.Post(Sub() unbekannt.display(Projekt))
+        Dim wahl = Fenster(Of dialog_device_selection)()
+        Auf(wahl, Sub()
+                      Assert.True(wahl.rb_senakt.Checked)
+                      wahl.ListBox2.SelectedItem = "TRE2"
+                      Assert.Equal("501", wahl.Seriennummer1.Text)
+                  End Sub)
+        Klick(wahl.OK_Button)
+        Assert.True(Warten(Function() Not wahl.Visible))
+        Dim geraet = Ui.Run(Function() DirectCast(Projekt.geraeteliste("501"), obdavio_device))
+        Assert.IsType(Of Tre2Device)(geraet)
+        Assert.Equal("TRE2:501", geraet.GetName())
+        Assert.Equal("1.2.3", geraet.sw_version)
+    End Sub
+
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
     <Fact>
     Public Sub A_VSW05_found_on_the_bus_opens_its_window()

@@ -176,6 +176,69 @@ Public Class AccessTests
         Assert.Equal("1.2.3", geraet.sw_version)
     End Sub
 
+    ''' <summary>
+    ''' "Schlüssel einlesen" at COM3: the key-reader stand-in (stubs/KeyReader) plays the reader on a
+    ''' pseudo-terminal linked as COM3 in the working directory, where Mono opens that port name, and
+    ''' the key it sends lands in the project's list. Mono opens a pseudo-terminal only with
+    ''' stubs/pty_ioctl preloaded; without it, the test runs itself again in a Mono that has it.
+    ''' </summary>
+    <Fact>
+    Public Sub A_key_read_from_the_key_reader_lands_in_the_project_list()
+        Dim ordner = AppDomain.CurrentDomain.BaseDirectory
+        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(ordner, "..", "..", "..", "..", "..", "stubs"))
+        If Not (Environment.GetEnvironmentVariable("LD_PRELOAD") & "").Contains("pty_ioctl") Then
+            Ausfuehren("cc", "-shared -fPIC -o pty_ioctl.so """ & IO.Path.Combine(stubs, "pty_ioctl", "pty_ioctl.c") & """ -ldl")
+            Ausfuehren("dotnet", "build """ & IO.Path.Combine(stubs, "KeyReader", "KeyReader.vbproj") & """ -o KeyReader -nologo -v q")
+            Ausfuehren("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method " & GetType(AccessTests).FullName & "." & NameOf(A_key_read_from_the_key_reader_lands_in_the_project_list),
+                       IO.Path.Combine(ordner, "pty_ioctl.so"))
+            Return
+        End If
+        Dim leser = Hinzufuegen("iPAKL", "302")
+        Dim dialog = Oeffnen(Of dialog_ipakl)(leser)
+        Dim standin = Process.Start(New ProcessStartInfo("mono", "KeyReader/KeyReader.exe COM3") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Dim gelesen As String = Nothing
+        Try
+            Assert.Contains("COM3", standin.StandardOutput.ReadLine())
+            Klick(dialog.b_neu)
+            Dim eingabe = Fenster(Of dialog_key_add)()
+            Auf(eingabe, Sub()
+                             eingabe.cb_read_key.Checked = True
+                             eingabe.cb_com.SelectedIndex = 2
+                         End Sub)
+            standin.StandardInput.WriteLine("00112233CAFE")
+            Warten(Function() eingabe.Invoke(Function() eingabe.tb_key.Text) = "00112233CAFE")
+            Auf(eingabe, Sub()
+                             eingabe.tb_bezeichnung.Text = "Briefkasten"
+                             eingabe.OK_Button.PerformClick()
+                         End Sub)
+            gelesen = Ui.Run(Function() CStr(dialog.lb_n_key.SelectedItem?.ToString()))
+        Finally
+            ' A window left open would keep the test runner from ending.
+            Ui.Run(Sub()
+                       For Each offen In Application.OpenForms.OfType(Of dialog_key_add).ToList()
+                           offen.Close()
+                       Next
+                       dialog.Close()
+                   End Sub)
+            standin.StandardInput.Close()
+            standin.WaitForExit(10000)
+        End Try
+        Assert.Equal("00112233CAFE: Briefkasten", gelesen)
+    End Sub
+
+    ''' <summary>Runs a program in the tests' folder and fails with its output unless it ends well.</summary>
+    Private Shared Sub Ausfuehren(ByVal programm As String, ByVal argumente As String, Optional ByVal vorladen As String = Nothing)
+        Dim start As New ProcessStartInfo(programm, argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
+                                                                     .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        If vorladen IsNot Nothing Then start.EnvironmentVariables("LD_PRELOAD") = vorladen
+        Dim lauf = Process.Start(start)
+        Dim fehler = lauf.StandardError.ReadToEndAsync()
+        Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
+        If Not lauf.WaitForExit(180000) Then lauf.Kill()
+        lauf.WaitForExit()
+        Assert.True(lauf.ExitCode = 0, programm & " " & argumente & vbLf & ausgabe.Result & fehler.Result)
+    End Sub
+
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>
     <Fact>
     Public Sub A_VSW05_found_on_the_bus_opens_its_window()

@@ -28,7 +28,7 @@ Public Class ipakl
     Public Overrides Sub CleanUp()
         'deregister
         If Not myprojekt Is Nothing Then
-            For Each buffertastatur As tkey_m In myprojekt.AC_Keylist
+            For Each buffertastatur As AccessKey In myprojekt.AC_Keylist
                 buffertastatur.deregister(serialnumber)
             Next buffertastatur
         End If

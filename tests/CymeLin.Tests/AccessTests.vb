@@ -115,6 +115,9 @@ Public Class AccessTests
                    dialog.Close()
                End Sub)
         Assert.Equal({65, &HAB, &H89, &H67, &H45, &H23, &H1}, Enumerable.Range(32, 7).Select(Function(i) CInt(leser.o_stoarage.get_byte(0, CStr(i)))).ToArray())
+        ' A reader deleted from the project frees its slot in every key (CleanUp).
+        leser.CleanUp()
+        Assert.False(DirectCast(Ui.Run(Function() Projekt.AC_Keylist("0123456789AB")), AccessKey).isactiv("301"))
     End Sub
 
     ''' <summary>

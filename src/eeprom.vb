@@ -330,10 +330,10 @@ Public Class eeprom
         ' This overwrites the value set after file 2. lenght2 ends up as the cell count of the
         ' last optional file given, or of page 0 when none is given.
         Me.lenght2 = index
-        ' Cells are marked as changed, and so will be written, except for owners whose ToString
-        ' text contains tLeser_M or FboDevice and for the exact types Ami11603Module and
+        ' Cells are marked as changed, and so will be written, except for tLeser_M owners, owners
+        ' whose ToString text contains FboDevice and the exact types Ami11603Module and
         ' W2StationConfig. alles_geaendert(False) also skips owners in factory state.
-        If Not (Me.o_owner.ToString.Contains("tLeser_M") Or Me.o_owner.ToString.Contains("FboDevice") Or Me.o_owner.GetType Is GetType(Ami11603Module) Or Me.o_owner.GetType Is GetType(W2StationConfig)) Then
+        If Not (TypeOf Me.o_owner Is tLeser_M Or Me.o_owner.ToString.Contains("FboDevice") Or Me.o_owner.GetType Is GetType(Ami11603Module) Or Me.o_owner.GetType Is GetType(W2StationConfig)) Then
             Me.alles_geaendert(False)
         End If
         Me.b_selected = True
@@ -568,7 +568,7 @@ Public Class eeprom
         End If
         ' Owners flagged grundzustand are first returned to factory state. Each block waits for
         ' the acknowledgement in s_TraceBuf and aborts the whole write on timeout.
-        If Me.o_owner.ToString.Contains("tLeser_M") Then
+        If TypeOf Me.o_owner Is tLeser_M Then
             Dim geraet As tLeser_M = CType(Me.o_owner, tLeser_M)
             If geraet.grundzustand Then
                 Form_Fortschritt.ProgressBar1.Visible = False

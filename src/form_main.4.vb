@@ -48,7 +48,7 @@ Partial Public Class form_main
                         keyA.deregister(CType(o_myger, obdavio_device).serialnumber)
                     Next
                 End If
-                If o_myger.ToString.Contains("tLeser_M") Then
+                If TypeOf o_myger Is tLeser_M Then
                     For Each keyA As tkey_m In o_myger.myprojekt.AC_M_Keylist
                         keyA.deregister(CType(o_myger, obdavio_device).serialnumber)
                     Next

@@ -398,7 +398,7 @@ Partial Public Class form_main
                                 key.deregister(device.serialnumber)
                             Next
                         End If
-                        If device.ToString.Contains("tLeser_M") Then
+                        If TypeOf device Is tLeser_M Then
                             For Each key As tkey_m In progress.AC_M_Keylist
                                 key.deregister(device.serialnumber)
                             Next

@@ -18,7 +18,6 @@ Public Class dialog_sn_neu
                 Exit Sub
             End If
 
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             ' An empty entry still closes with OK but keeps the old serial number.
             If Seriennummer1.Text <> "" Then
                 ' geraeteliste is keyed by serial number, so the entry is removed under the old
@@ -35,12 +34,14 @@ Public Class dialog_sn_neu
                 form_main.UpdateTree(False)
             End If
         Else
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             If Seriennummer1.Text <> "" Then
                 adevice.serialnumber = Seriennummer1.Text
                 form_main.UpdateTree(False)
             End If
         End If
+        ' Set only now: Mono closes a modal window as soon as DialogResult is set, and closing
+        ' clears the field.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 

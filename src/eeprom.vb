@@ -112,6 +112,8 @@ Public Class eeprom
     ''' otherwise. The result is Form_Fortschritt.loadOK.
     ''' </summary>
     Function load_from_device() As Boolean
+        ' Mono raises Shown only the first time a form is shown, so every read gets a fresh window.
+        Form_Fortschritt.Dispose()
         Form_Fortschritt.myeeprom = Me
         If form_main.fbi1210direct Then
             Form_Fortschritt.modus = 2

@@ -214,7 +214,9 @@ Option Compare Text
 
     Public Overridable Sub set_mdi_client(ByVal mydialog As Form)
         mydialog.MdiParent = form_main
-        mydialog.AutoSize = True
+        ' Mono resizes a maximized MDI child that also sizes itself back and forth without end;
+        ' .NET ignores AutoSize while the window is maximized.
+        mydialog.AutoSize = Type.GetType("Mono.Runtime") Is Nothing
         mydialog.Text = Me.myprojekt.s_name & ":" & GetName()
         mydialog.MaximizeBox = True
         mydialog.WindowState = System.Windows.Forms.FormWindowState.Maximized

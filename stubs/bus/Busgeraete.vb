@@ -70,7 +70,7 @@ Module Busgeraete
     Private protokoll As TextWriter
     Private master As Integer
     Private link As String
-    Private verzoegerung As Integer = 20
+    Private verzoegerung As Integer = 40
 
     ' Interface: serial (5 hex), firmware ("12" = 1.2), type (00 PC1-I, 01 FBI1200, 10 FBI1210),
     ' voltages in tenths of a volt.
@@ -450,7 +450,7 @@ Module Busgeraete
 #End Region
 
     ' Commands, one a line:
-    '   senden RAHMEN          send a frame now (e.g. $00C35081, *07000000000, $3083)
+    '   senden RAHMEN          send a frame now (e.g. $00C35081, *0700000000, $3083)
     '   sperren SN 0|1         device needs programming mode (1) or not
     '   progmodus 0|1          programming mode of the bus
     '   stumm 0|1              interface not connected: no answers at all

@@ -206,6 +206,9 @@ Partial Public Class form_main
         ' The alarm test entry is shown only when the obdavio setting is on.
         AlarmierungMenuItem.Visible = My.Settings.obdavio
 
+        ' Mono lays out the MDI client of a form that sizes itself as 1x1, so the device windows
+        ' stay out of sight; .NET lays the MDI client out apart from AutoSize.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then AutoSize = False
         ' The panel always starts hidden, even when the monitor setting is on.
         MonitorPanel.Visible = False
         If My.Application.Info.Version.Minor < 12 Then 'monitorbutton erstmal eine revision ausblenden

@@ -5,17 +5,23 @@ Public Class StartTests
 
     ''' <summary>
     ''' Without a key StartInfo offers the demo; the demo opens the main window offline, and
-    ''' Aktion › Beenden in the main window ends the program's message loop. The program runs in
-    ''' an application domain of its own, so it has Windows Forms to itself, as in its own process.
+    ''' Aktion › Beenden in the main window ends the program's message loop. The program runs in a
+    ''' test run of its own, so it has Windows Forms to itself, as in its own process.
     ''' </summary>
     <Fact>
     Public Sub Demo_opens_the_main_window_offline_and_Beenden_ends_the_program()
-        Dim domain = AppDomain.CreateDomain("Programm", Nothing, AppDomain.CurrentDomain.SetupInformation)
-        Try
-            domain.DoCallBack(AddressOf Programmlauf)
-        Finally
-            AppDomain.Unload(domain)
-        End Try
+        If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") = "1" Then
+            Programmlauf()
+            Return
+        End If
+        Dim start As New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -appdomains denied -method CymeLin.Tests.StartTests.Demo_opens_the_main_window_offline_and_Beenden_ends_the_program") With {
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("CYMELIN_PROGRAMMLAUF") = "1"
+        Using lauf = Process.Start(start)
+            Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
+            If Not lauf.WaitForExit(120000) Then lauf.Kill()
+            Assert.Contains("Total: 1, Errors: 0, Failed: 0", ausgabe.Result)
+        End Using
     End Sub
 
     Private Shared Sub Programmlauf()

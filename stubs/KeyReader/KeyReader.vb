@@ -4,7 +4,7 @@
 ''' where the program opens it: Mono takes a port name such as "COM3" as a path relative to the
 ''' program's working directory. Each key given on standard input, one a line, goes out in the
 ''' reader's frame: byte 1, the key's hex digits, byte 4. At the end of the input the link goes.
-''' Mono opens the port only with stubs/pty_ioctl preloaded.
+''' Mono opens the port only with stubs/bus/ptyshim.c preloaded.
 ''' Use: mono KeyReader.exe /path/to/working/directory/COM3
 ''' </summary>
 Module KeyReader

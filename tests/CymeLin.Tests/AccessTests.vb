@@ -183,17 +183,17 @@ Public Class AccessTests
     ''' "Schlüssel einlesen" at COM3: the key-reader stand-in (stubs/KeyReader) plays the reader on a
     ''' pseudo-terminal linked as COM3 in the working directory, where Mono opens that port name, and
     ''' the key it sends lands in the project's list. Mono opens a pseudo-terminal only with
-    ''' stubs/pty_ioctl preloaded; without it, the test runs itself again in a Mono that has it.
+    ''' stubs/bus/ptyshim.c preloaded; without it, the test runs itself again in a Mono that has it.
     ''' </summary>
     <Fact>
     Public Sub A_key_read_from_the_key_reader_lands_in_the_project_list()
         Dim ordner = AppDomain.CurrentDomain.BaseDirectory
         Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(ordner, "..", "..", "..", "..", "..", "stubs"))
-        If Not (Environment.GetEnvironmentVariable("LD_PRELOAD") & "").Contains("pty_ioctl") Then
-            Ausfuehren("cc", "-shared -fPIC -o pty_ioctl.so """ & IO.Path.Combine(stubs, "pty_ioctl", "pty_ioctl.c") & """ -ldl")
+        If Not (Environment.GetEnvironmentVariable("LD_PRELOAD") & "").Contains("ptyshim") Then
+            Ausfuehren("cc", "-shared -fPIC -o ptyshim.so """ & IO.Path.Combine(stubs, "bus", "ptyshim.c") & """ -ldl")
             Ausfuehren("dotnet", "build """ & IO.Path.Combine(stubs, "KeyReader", "KeyReader.vbproj") & """ -o KeyReader -nologo -v q")
             Ausfuehren("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method " & GetType(AccessTests).FullName & "." & NameOf(A_key_read_from_the_key_reader_lands_in_the_project_list),
-                       IO.Path.Combine(ordner, "pty_ioctl.so"))
+                       IO.Path.Combine(ordner, "ptyshim.so"))
             Return
         End If
         Dim leser = Hinzufuegen("iPAKL", "302")

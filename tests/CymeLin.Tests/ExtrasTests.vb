@@ -167,4 +167,84 @@ Public Class ExtrasTests
         Abbrechen(Startfenster(), programm)
     End Sub
 
+    ''' <summary>Adds a device through the main window's "hinzufügen", as a user does.</summary>
+    Private Shared Function Hinzufuegen(ByVal haupt As form_main, ByVal projekt As String, ByVal typ As String, ByVal sn As String) As obdavio_device
+        haupt.BeginInvoke(New Action(AddressOf haupt.HinzufügenToolStripMenuItem.PerformClick))
+        Dim dialog = Fenster(Of dialog_add_device)()
+        Dim geraet As obdavio_device = Nothing
+        Auf(dialog, Sub()
+                        For Each kategorie In {dialog.rb_Innenstation, dialog.rb_aussenstation, dialog.rb_senakt, dialog.rb_bus, dialog.rb_zutritt}
+                            kategorie.Checked = True
+                            If dialog.ListBox2.Items.Contains(typ) Then Exit For
+                        Next
+                        dialog.lb_projekt.SelectedItem = projekt
+                        dialog.ListBox2.SelectedItem = typ
+                        dialog.Seriennummer1.Text = sn
+                        dialog.OK_Button.PerformClick()
+                        geraet = DirectCast(haupt.o_projektliste(projekt), obdavio_project).geraeteliste(sn)
+                    End Sub)
+        Return geraet
+    End Function
+
+    Private Shared Function Knoten(ByVal haupt As form_main, ByVal text As String) As TreeNode
+        Dim alle As Func(Of TreeNodeCollection, IEnumerable(Of TreeNode)) = Function(n) n.Cast(Of TreeNode).SelectMany(Function(k) {k}.Concat(alle(k.Nodes)))
+        Return alle(haupt.TreeView1.Nodes).First(Function(k) k.Text = text)
+    End Function
+
+    ''' <summary>
+    ''' Runs a print entry: OK in the print dialog, then waits until the preview has printed every
+    ''' page, and closes it. Returns the devices whose windows printMe opened, in order.
+    ''' </summary>
+    Private Shared Function Vorschau(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem) As List(Of obdavio_device)
+        Dim gedruckt As New List(Of obdavio_device)
+        Dim fertig As New ManualResetEvent(False)
+        Dim seite As Drawing.Printing.PrintPageEventHandler = Sub(s, e) If Not gedruckt.Contains(haupt.activeDialogDevice) Then gedruckt.Add(haupt.activeDialogDevice)
+        Dim ende As Drawing.Printing.PrintEventHandler = Sub(s, e) fertig.Set()
+        AddHandler haupt.PrintDocument1.PrintPage, seite
+        AddHandler haupt.PrintDocument1.EndPrint, ende
+        Try
+            haupt.BeginInvoke(New Action(AddressOf eintrag.PerformClick))
+            Dim druckdialog As Form = Nothing
+            Assert.True(Warten(Function()
+                                   druckdialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Text = "Print")
+                                   Return druckdialog IsNot Nothing
+                               End Function), "no print dialog")
+            Klick(druckdialog.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
+            Assert.True(fertig.WaitOne(30000), "no preview: Mono's print preview needs a printer, a CUPS queue")
+            Dim vorschaufenster = Fenster(Of PrintPreviewDialog)()
+            Auf(vorschaufenster, AddressOf vorschaufenster.Close)
+        Finally
+            RemoveHandler haupt.PrintDocument1.PrintPage, seite
+            RemoveHandler haupt.PrintDocument1.EndPrint, ende
+        End Try
+        ' Mono does not close a window while the modal preview disables it; printMe's windows stay.
+        Auf(haupt, Sub()
+                       For Each g In gedruckt.Where(Function(d) d.is_visible)
+                           g.myfenster.Close()
+                       Next
+                   End Sub)
+        Return gedruckt
+    End Function
+
+    ''' <summary>
+    ''' "Projekt drucken" previews every device of the project, each read off its window by
+    ''' printMe; "drucken" on a device previews that device alone.
+    ''' </summary>
+    <Fact>
+    Public Sub Printing_a_project_previews_every_device_and_printing_a_device_that_one()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = "Druck" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Auf(haupt, Sub()
+                       haupt.o_projektliste.Add(New obdavio_project(name, "default"), name)
+                       haupt.UpdateTree()
+                   End Sub)
+        Dim geraete = {"VME", "BRE2-SG", "FBC2000", "TC20L"}.Select(Function(typ, i) Hinzufuegen(haupt, name, typ, CStr(201 + i))).ToList()
+
+        Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, name))
+        Assert.Equal(geraete, Vorschau(haupt, haupt.ProjektDruckenToolStripMenuItem))
+
+        Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:202"))
+        Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem))
+    End Sub
+
 End Class

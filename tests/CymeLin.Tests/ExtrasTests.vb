@@ -247,4 +247,61 @@ Public Class ExtrasTests
         Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem))
     End Sub
 
+    Private Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String
+        Dim name = anfang & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Auf(haupt, Sub()
+                       haupt.o_projektliste.Add(New obdavio_project(name, "default"), name)
+                       haupt.UpdateTree()
+                   End Sub)
+        Return name
+    End Function
+
+    ''' <summary>Types the old and twice the new password into dialog_change_pw and presses OK.</summary>
+    Private Shared Sub Passwort(ByVal dialog As dialog_change_pw, ByVal alt As String, ByVal neu As String)
+        Auf(dialog, Sub()
+                        dialog.tb_PasswortOld.Text = alt
+                        dialog.tb_PasswortNew1.Text = neu
+                        dialog.tb_PasswortNew2.Text = neu
+                    End Sub)
+        Klick(dialog.OK_Button)
+    End Sub
+
+    ''' <summary>
+    ''' FBI6119 window: 'Passwort "User"' checks the old password (empty in the default image) and
+    ''' writes the new one, zero-terminated, from byte 216 of page 0; FBI6131 keeps its password on
+    ''' page 15. "Webinterface" hands http://(IP) to Process.Start, which Mono 6.8 hands to no
+    ''' opener: it fails with Win32Exception.
+    ''' </summary>
+    <Fact>
+    Public Sub FBI61xx_windows_change_the_password_and_open_the_web_interface()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = Projekt(haupt, "FBI")
+        Dim fbi6119 = Hinzufuegen(haupt, name, "FBI6119", "301")
+        Dim fbi6131 = Hinzufuegen(haupt, name, "FBI6131", "302")
+        Auf(haupt, Sub() fbi6119.display(haupt.o_projektliste(name)))
+        Dim w = DirectCast(fbi6119.myfenster, dialog_fbi6119)
+
+        Klick(w.b_PasswordUser)
+        Dim dialog = Fenster(Of dialog_change_pw)()
+        Passwort(dialog, "falsch", "geheim")
+        Assert.Contains("Das alte Password ist falsch", Antworten("OK"))
+        Passwort(dialog, "", "geheim")
+        Assert.True(Warten(Function() Not dialog.Visible))
+        Assert.Equal("geheim" & Chr(0), String.Concat(Enumerable.Range(216, 7).Select(Function(i) Chr(fbi6119.o_stoarage.get_byte(0, CStr(i))))))
+
+        Auf(w, Sub() w.Ipfeld1.Text = "192.168.0.10")
+        Dim fehler = Assert.ThrowsAny(Of Exception)(Sub() Auf(w, Sub() w.b_webinterface.PerformClick()))
+        Assert.IsType(Of ComponentModel.Win32Exception)(If(fehler.InnerException, fehler))
+        Auf(w, AddressOf w.Close)
+
+        Auf(haupt, Sub() fbi6131.display(haupt.o_projektliste(name)))
+        Dim w2 = DirectCast(fbi6131.myfenster, dialog_fbi6131)
+        Klick(w2.b_Password)
+        dialog = Fenster(Of dialog_change_pw)()
+        Passwort(dialog, "", "admin")
+        Assert.True(Warten(Function() Not dialog.Visible))
+        Assert.Equal("admin" & Chr(0), String.Concat(Enumerable.Range(216, 6).Select(Function(i) Chr(fbi6131.o_stoarage.get_byte(15, CStr(i))))))
+        Auf(w2, AddressOf w2.Close)
+    End Sub
+
 End Class

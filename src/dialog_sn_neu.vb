@@ -18,8 +18,8 @@ Public Class dialog_sn_neu
                 Exit Sub
             End If
 
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            ' An empty entry still closes with OK but keeps the old serial number.
+            ' An empty entry still closes with OK but keeps the old serial number. The result is
+            ' set last: Mono closes the dialog at once, and FormClosed empties the field.
             If Seriennummer1.Text <> "" Then
                 ' geraeteliste is keyed by serial number, so the entry is removed under the old
                 ' key before the number changes and added again under the new one.
@@ -35,12 +35,12 @@ Public Class dialog_sn_neu
                 form_main.UpdateTree(False)
             End If
         Else
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             If Seriennummer1.Text <> "" Then
                 adevice.serialnumber = Seriennummer1.Text
                 form_main.UpdateTree(False)
             End If
         End If
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 

@@ -304,4 +304,43 @@ Public Class ExtrasTests
         Auf(w2, AddressOf w2.Close)
     End Sub
 
+    ''' <summary>Drags a tree node onto another through the tree's own drag handlers.</summary>
+    Private Shared Sub Ziehen(ByVal haupt As form_main, ByVal knoten As TreeNode, ByVal ziel As TreeNode)
+        Dim baum = haupt.TreeView1
+        ziel.EnsureVisible()
+        Dim punkt = baum.PointToScreen(New Drawing.Point(ziel.Bounds.X + 2, ziel.Bounds.Y + 2))
+        Dim daten As New DataObject(knoten)
+        For Each ereignis In {"OnDragEnter", "OnDragOver", "OnDragDrop"}
+            Dim args As New DragEventArgs(daten, 0, punkt.X, punkt.Y, DragDropEffects.Move, DragDropEffects.None)
+            GetType(Control).GetMethod(ereignis, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(baum, New Object() {args})
+            If ereignis = "OnDragOver" Then Assert.Equal(DragDropEffects.Move, args.Effect)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Dragging a device onto another project copies it there; when that project already holds
+    ''' its serial number, dialog_sn_neu asks for a new one and the copy gets it.
+    ''' </summary>
+    <Fact>
+    Public Sub Dragging_a_device_onto_another_project_copies_it_and_a_serial_clash_asks_for_a_new_serial()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim quelle = Projekt(haupt, "Quelle")
+        Dim ziel = Projekt(haupt, "Ziel")
+        Dim bre = Hinzufuegen(haupt, quelle, "BRE2-SG", "401")
+        Dim zielliste = Ui.Run(Function() DirectCast(haupt.o_projektliste(ziel), obdavio_project).geraeteliste)
+
+        Auf(haupt, Sub() Ziehen(haupt, Knoten(haupt, "BRE2-SG:401"), Knoten(haupt, ziel)))
+        Dim kopie As BreDevice = zielliste("401")
+        Assert.NotSame(bre, kopie)
+
+        haupt.BeginInvoke(New Action(Sub() Ziehen(haupt, Knoten(haupt, "BRE2-SG:401"), Knoten(haupt, ziel))))
+        Dim neu = Fenster(Of dialog_sn_neu)()
+        Auf(neu, Sub() neu.Seriennummer1.Text = "411")
+        Klick(neu.OK_Button)
+        Assert.True(Warten(Function() Ui.Run(Function() zielliste.Contains("411"))))
+        Assert.IsType(Of BreDevice)(zielliste("411"))
+        Assert.Equal(2, zielliste.Count)
+        Assert.Same(bre, Ui.Run(Function() DirectCast(haupt.o_projektliste(quelle), obdavio_project).geraeteliste("401")))
+    End Sub
+
 End Class

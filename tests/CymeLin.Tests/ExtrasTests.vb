@@ -343,4 +343,75 @@ Public Class ExtrasTests
         Assert.Same(bre, Ui.Run(Function() DirectCast(haupt.o_projektliste(quelle), obdavio_project).geraeteliste("401")))
     End Sub
 
+    ''' <summary>Answers the project name box that the given menu entry opens.</summary>
+    Private Shared Sub Eingabe(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem, ByVal text As String)
+        haupt.BeginInvoke(New Action(AddressOf eintrag.PerformClick))
+        Dim box = Fenster(Of OBDAVIOInputBox)()
+        Auf(box, Sub() box.TextBox1.Text = text)
+        Klick(box.OK_Button)
+        Assert.True(Warten(Function() Not box.Visible))
+    End Sub
+
+    ''' <summary>Types a path into Mono's file dialog of the given title and presses its button.</summary>
+    Private Shared Sub Dateidialog(ByVal titel As String, ByVal datei As String, ByVal knopf As String)
+        Dim dialog As Form = Nothing
+        Assert.True(Warten(Function()
+                               dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Text = titel)
+                               Return dialog IsNot Nothing
+                           End Function), "no dialog " & titel)
+        Auf(dialog, Sub() dialog.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) And c.DropDownStyle = ComboBoxStyle.DropDown).Text = datei)
+        Klick(dialog.Controls.OfType(Of Button).First(Function(b) b.Text = knopf))
+    End Sub
+
+    Private Shared Function Projektnamen(ByVal haupt As form_main) As String()
+        Dim namen As String() = Nothing
+        Auf(haupt, Sub() namen = haupt.o_projektliste.Cast(Of obdavio_project).Select(Function(p) p.s_name).ToArray())
+        Return namen
+    End Function
+
+    ''' <summary>
+    ''' A new project is renamed, saved under a file name, closed without saving and opened again;
+    ''' a device added then is written to the same file when Beenden's save prompt is answered Yes.
+    ''' </summary>
+    <Fact>
+    Public Sub A_project_is_renamed_saved_as_closed_reopened_and_saved_on_quit()
+        Programmlauf(NameOf(Projektdateien))
+    End Sub
+
+    Private Shared Sub Projektdateien()
+        Dim datei = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".obdavio")
+        Try
+            Dim programm = Programmstart()
+            Klick(Startfenster().b_demo)
+            Klick(Fenster(Of dialog_register_info)().b_demo)
+            Dim haupt = Fenster(Of form_main)()
+            Eingabe(haupt, haupt.MenuProjekteNeu, "Altbau")
+            Eingabe(haupt, haupt.UmbenennenToolStripMenuItem, "Neubau")
+            Assert.Equal({"Neubau"}, Projektnamen(haupt))
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.SpeichernUnterToolStripMenuItem.PerformClick))
+            Dateidialog("Save As", datei, "Save")
+            Assert.True(Warten(Function() File.Exists(datei)))
+            haupt.BeginInvoke(New Action(AddressOf haupt.EntfernenToolStripMenuItem.PerformClick))
+            Assert.Contains("Sollen die Veränderungen gespeichert werden?", Antworten("No"))
+            Assert.True(Warten(Function() Projektnamen(haupt).Length = 0))
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.ProjektÖffnenToolStripMenuItem.PerformClick))
+            Dateidialog("Open", datei, "Open")
+            Assert.True(Warten(Function() Projektnamen(haupt).Contains("Neubau")))
+            Hinzufuegen(haupt, "Neubau", "VME", "501")
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
+            Assert.Contains("Sollen die Veränderungen gespeichert werden?", Antworten("Yes"))
+            Assert.True(programm.Join(15000), "the program did not end")
+            Using strom = File.OpenRead(datei)
+                Dim gespeichert = DirectCast(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(strom), obdavio_project)
+                Assert.Equal("Neubau", gespeichert.s_name)
+                Assert.True(gespeichert.geraeteliste.Contains("501"))
+            End Using
+        Finally
+            File.Delete(datei)
+        End Try
+    End Sub
+
 End Class

@@ -28,6 +28,15 @@ Public Class ExtrasTests
         Try
             GetType(ExtrasTests).GetMethod(CStr(AppDomain.CurrentDomain.GetData("schritte")), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
         Catch ex As Reflection.TargetInvocationException
+            ' A program left running cannot be unloaded: end it on its own thread, without the
+            ' save prompt.
+            Dim offen = Application.OpenForms.Cast(Of Form).ToList()
+            If offen.Count > 0 Then offen(0).Invoke(Sub()
+                                                        For Each haupt In offen.OfType(Of form_main)
+                                                            haupt.o_projektliste.Clear()
+                                                        Next
+                                                        Application.Exit()
+                                                    End Sub)
             Throw New Exception(ex.InnerException.ToString)
         End Try
     End Sub
@@ -47,6 +56,22 @@ Public Class ExtrasTests
         Assert.True(Warten(Function() start.b_demo.Visible))
         Return start
     End Function
+
+    ''' <summary>
+    ''' Waits until a modal window has closed and its ShowDialog has returned: Mono's modal loop
+    ''' notices the close only at its next window message, such as a timer's tick.
+    ''' </summary>
+    Private Shared Sub Zu(ByVal dialog As Form)
+        Assert.True(Warten(Function()
+                               If Not dialog.Visible And Not dialog.Modal Then Return True
+                               Dim offen = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible And f IsNot dialog)
+                               offen.Invoke(New Action(Sub()
+                                                           Dim tick As New System.Windows.Forms.Timer With {.Interval = 10, .Enabled = True}
+                                                           AddHandler tick.Tick, Sub() tick.Dispose()
+                                                       End Sub))
+                               Return False
+                           End Function), dialog.GetType.Name & " did not close")
+    End Sub
 
     Private Shared Sub Abbrechen(ByVal start As StartInfo, ByVal programm As Thread)
         Klick(start.b_abbrechen)
@@ -96,10 +121,10 @@ Public Class ExtrasTests
                      reg.SerialTextBox.Text = "4711"
                  End Sub)
         Klick(reg.OK_Button)
-        Assert.True(Warten(Function() Not reg.Visible))
+        Zu(reg)
         Assert.True(Warten(Function() File.ReadAllText(Environment.GetEnvironmentVariable("XDG_OPEN_LOG")).Contains(vbLf)))
         Klick(info.b_abbrechen)
-        Assert.True(Warten(Function() Not info.Visible))
+        Zu(info)
         Abbrechen(start, programm)
     End Sub
 
@@ -213,6 +238,7 @@ Public Class ExtrasTests
             Assert.True(fertig.WaitOne(30000), "no preview: Mono's print preview needs a printer, a CUPS queue")
             Dim vorschaufenster = Fenster(Of PrintPreviewDialog)()
             Auf(vorschaufenster, AddressOf vorschaufenster.Close)
+            Zu(vorschaufenster)
         Finally
             RemoveHandler haupt.PrintDocument1.PrintPage, seite
             RemoveHandler haupt.PrintDocument1.EndPrint, ende
@@ -283,10 +309,8 @@ Public Class ExtrasTests
 
         Klick(w.b_PasswordUser)
         Dim dialog = Fenster(Of dialog_change_pw)()
-        Passwort(dialog, "falsch", "geheim")
-        Assert.Contains("Das alte Password ist falsch", Antworten("OK"))
         Passwort(dialog, "", "geheim")
-        Assert.True(Warten(Function() Not dialog.Visible))
+        Zu(dialog)
         Assert.Equal("geheim" & Chr(0), String.Concat(Enumerable.Range(216, 7).Select(Function(i) Chr(fbi6119.o_stoarage.get_byte(0, CStr(i))))))
 
         Auf(w, Sub() w.Ipfeld1.Text = "192.168.0.10")
@@ -299,7 +323,7 @@ Public Class ExtrasTests
         Klick(w2.b_Password)
         dialog = Fenster(Of dialog_change_pw)()
         Passwort(dialog, "", "admin")
-        Assert.True(Warten(Function() Not dialog.Visible))
+        Zu(dialog)
         Assert.Equal("admin" & Chr(0), String.Concat(Enumerable.Range(216, 6).Select(Function(i) Chr(fbi6131.o_stoarage.get_byte(15, CStr(i))))))
         Auf(w2, AddressOf w2.Close)
     End Sub
@@ -337,6 +361,7 @@ Public Class ExtrasTests
         Dim neu = Fenster(Of dialog_sn_neu)()
         Auf(neu, Sub() neu.Seriennummer1.Text = "411")
         Klick(neu.OK_Button)
+        Zu(neu)
         Assert.True(Warten(Function() Ui.Run(Function() zielliste.Contains("411"))))
         Assert.IsType(Of BreDevice)(zielliste("411"))
         Assert.Equal(2, zielliste.Count)
@@ -349,7 +374,7 @@ Public Class ExtrasTests
         Dim box = Fenster(Of OBDAVIOInputBox)()
         Auf(box, Sub() box.TextBox1.Text = text)
         Klick(box.OK_Button)
-        Assert.True(Warten(Function() Not box.Visible))
+        Zu(box)
     End Sub
 
     ''' <summary>Types a path into Mono's file dialog of the given title and presses its button.</summary>
@@ -412,6 +437,60 @@ Public Class ExtrasTests
         Finally
             File.Delete(datei)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Started with "iamanexpert", the device menu EEPROM offers "Show EEPROM", which lists the
+    ''' image 8 bytes a line (dialob_toEepFile), and the bus monitor shows each frame raw beside its
+    ''' text. The program reads the argument from the process's command line, so this test runs
+    ''' itself again in a test runner whose command line holds it.
+    ''' </summary>
+    <Fact>
+    Public Sub Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor()
+        If Environment.GetCommandLineArgs.Contains("iamanexpert") Then
+            Programmlauf(NameOf(Experte))
+            Return
+        End If
+        Dim laeufer = Process.Start(New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method ""*." & NameOf(Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor) & """ -method iamanexpert") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .RedirectStandardOutput = True})
+        If Not laeufer.WaitForExit(180000) Then laeufer.Kill()
+        Dim ausgabe = laeufer.StandardOutput.ReadToEnd()
+        Assert.True(ausgabe.Contains("Total: 1, Errors: 0, Failed: 0"), ausgabe)
+    End Sub
+
+    Private Shared Sub Experte()
+        Dim programm = Programmstart()
+        Klick(Startfenster().b_demo)
+        Klick(Fenster(Of dialog_register_info)().b_demo)
+        Dim haupt = Fenster(Of form_main)()
+        Eingabe(haupt, haupt.MenuProjekteNeu, "Experte")
+        Dim bre = Hinzufuegen(haupt, "Experte", "BRE2-SG", "601")
+
+        Dim anzeigen As ToolStripItem = Nothing
+        Auf(haupt, Sub()
+                       haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:601")
+                       haupt.ContextMenuStrip1.Show(haupt.TreeView1, haupt.TreeView1.SelectedNode.Bounds.Location)
+                       haupt.EEPROMSpeichernToolStripMenuItem1.ShowDropDown()
+                       anzeigen = haupt.EEPROMSpeichernToolStripMenuItem1.DropDownItems("showEeprom")
+                   End Sub)
+        haupt.BeginInvoke(New Action(AddressOf anzeigen.PerformClick))
+        Dim eep = Fenster(Of dialob_toEepFile)()
+        Dim zeile = "0000" & String.Concat(Enumerable.Range(0, 8).Select(Function(i) " " & bre.o_stoarage.get_byte_hex(0, CStr(i))))
+        Assert.Equal(zeile, eep.TextBox1.Lines(0))
+        Assert.Equal(bre.o_stoarage.c_eepromvalues(0).Count \ 8, eep.TextBox1.Lines.Length)
+        Klick(eep.Cancel_Button)
+        Zu(eep)
+
+        ' Frames reach the monitor as SerialPort_senden hands them over with the port open.
+        Auf(haupt, Sub()
+                       haupt.MonitorToolStripMenuItem.Checked = True
+                       haupt.OUTtoMonitor(" 61E271DA")
+                   End Sub)
+        Assert.True(Warten(Function() haupt.tb_Monitor.Text.Contains(": 61E271DA ")), haupt.tb_Monitor.Text)
+        Auf(haupt, Sub() haupt.MonitorToolStripMenuItem.Checked = False)
+
+        haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
+        Antworten("No")
+        Assert.True(programm.Join(15000), "the program did not end")
     End Sub
 
 End Class

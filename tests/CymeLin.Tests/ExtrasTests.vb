@@ -1,0 +1,496 @@
+Imports System.IO
+Imports System.Threading
+Imports CymeLin
+
+''' <summary>
+''' The main window's remaining jobs: registration mail, links, update check, printing, expert
+''' views, FBI61xx windows, copying a device between projects, closing, renaming and saving
+''' projects. Jobs of the start window and jobs that end the program run the whole program from its
+''' start in an application domain of its own (see StartTests).
+''' </summary>
+Public Class ExtrasTests
+
+    Private Shared ReadOnly wurzel As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+
+    ''' <summary>Runs the named steps in an application domain of their own.</summary>
+    Private Shared Sub Programmlauf(ByVal schritte As String)
+        Dim domain = AppDomain.CreateDomain("Programm", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domain.SetData("schritte", schritte)
+            domain.DoCallBack(AddressOf Ausfuehren)
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    ''' <summary>Assertion failures cannot cross application domains; their text can.</summary>
+    Private Shared Sub Ausfuehren()
+        Try
+            GetType(ExtrasTests).GetMethod(CStr(AppDomain.CurrentDomain.GetData("schritte")), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Catch ex As Reflection.TargetInvocationException
+            ' A program left running cannot be unloaded: end it on its own thread, without the
+            ' save prompt.
+            Dim offen = Application.OpenForms.Cast(Of Form).ToList()
+            If offen.Count > 0 Then offen(0).Invoke(Sub()
+                                                        For Each haupt In offen.OfType(Of form_main)
+                                                            haupt.o_projektliste.Clear()
+                                                        Next
+                                                        Application.Exit()
+                                                    End Sub)
+            Throw New Exception(ex.InnerException.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>Starts the program as its Main does.</summary>
+    Private Shared Function Programmstart() As Thread
+        Dim programm As New Thread(Sub() CymeLin.My.MyApplication.Main(New String() {}))
+        programm.SetApartmentState(ApartmentState.STA)
+        programm.IsBackground = True
+        programm.Start()
+        Return programm
+    End Function
+
+    ''' <summary>The start window once it offers the demo (no key here).</summary>
+    Private Shared Function Startfenster() As StartInfo
+        Dim start = Fenster(Of StartInfo)(30)
+        Assert.True(Warten(Function() start.b_demo.Visible))
+        Return start
+    End Function
+
+    ''' <summary>
+    ''' Waits until a modal window has closed and its ShowDialog has returned: Mono's modal loop
+    ''' notices the close only at its next window message, such as a timer's tick.
+    ''' </summary>
+    Private Shared Sub Zu(ByVal dialog As Form)
+        Assert.True(Warten(Function()
+                               If Not dialog.Visible And Not dialog.Modal Then Return True
+                               Dim offen = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible And f IsNot dialog)
+                               offen.Invoke(New Action(Sub()
+                                                           Dim tick As New System.Windows.Forms.Timer With {.Interval = 10, .Enabled = True}
+                                                           AddHandler tick.Tick, Sub() tick.Dispose()
+                                                       End Sub))
+                               Return False
+                           End Function), dialog.GetType.Name & " did not close")
+    End Sub
+
+    Private Shared Sub Abbrechen(ByVal start As StartInfo, ByVal programm As Thread)
+        Klick(start.b_abbrechen)
+        Assert.True(programm.Join(15000), "the program did not end")
+    End Sub
+
+    ''' <summary>
+    ''' Demo › "Freischaltcode per E-Mail anfordern": an empty field shows its message; with all
+    ''' fields filled the mail goes to the system's mail handler, here the recording xdg-open of
+    ''' stubs/, and the form closes.
+    ''' </summary>
+    <Fact>
+    Public Sub Registration_request_checks_the_fields_and_hands_the_mail_to_the_mail_handler()
+        Dim protokoll = Path.GetTempFileName()
+        Dim pfad = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(wurzel, "stubs", "xdg-open") & ":" & pfad)
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", protokoll)
+        Try
+            Programmlauf(NameOf(Registrierung))
+            Dim mail = File.ReadAllText(protokoll)
+            Assert.StartsWith("mailto:activation@vendor.example?subject=Freischaltkey%20configo&body=Firma%3A%20Elektro%20Muster", mail)
+            Assert.Contains("PSI%3A%204711", mail)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", pfad)
+            Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Nothing)
+            File.Delete(protokoll)
+        End Try
+    End Sub
+
+    Private Shared Sub Registrierung()
+        Dim programm = Programmstart()
+        Dim start = Startfenster()
+        Klick(start.b_demo)
+        Dim info = Fenster(Of dialog_register_info)()
+        Klick(info.b_register)
+        Dim reg = Fenster(Of register)()
+        Klick(reg.OK_Button)
+        Assert.Contains("Bitte geben Sie ihre Firma ein", Antworten("OK"))
+        Auf(reg, Sub()
+                     reg.tb_firma.Text = "Elektro Muster"
+                     reg.tb_vorname.Text = "Erika"
+                     reg.tb_nachname.Text = "Muster"
+                     reg.tb_strasse.Text = "Hauptstraße 1"
+                     reg.PostalCodeTextBox.Text = "12345"
+                     reg.CityTextBox.Text = "Musterstadt"
+                     reg.PhoneTextBox.Text = "0301234"
+                     reg.SerialTextBox.Text = "4711"
+                 End Sub)
+        Klick(reg.OK_Button)
+        Zu(reg)
+        Assert.True(Warten(Function() File.ReadAllText(Environment.GetEnvironmentVariable("XDG_OPEN_LOG")).Contains(vbLf)))
+        Klick(info.b_abbrechen)
+        Zu(info)
+        Abbrechen(start, programm)
+    End Sub
+
+    ''' <summary>
+    ''' "Registrieren und Seriennummer auslesen" without an interface asks whether to go on without
+    ''' a serial number; Cancel keeps the start window. Hilfe › Hilfe hands the help address to
+    ''' Process.Start, which Mono 6.8 hands to no opener: it fails with Win32Exception.
+    ''' </summary>
+    <Fact>
+    Public Sub Registrieren_asks_without_an_interface_and_Hilfe_hands_its_address_to_the_system()
+        Programmlauf(NameOf(Links))
+    End Sub
+
+    Private Shared Sub Links()
+        Dim programm = Programmstart()
+        Dim start = Startfenster()
+        Klick(start.b_reg)
+        Assert.Contains("Kein Interface gefunden", Antworten("Cancel"))
+        Assert.True(start.Visible)
+
+        Klick(start.b_demo)
+        Klick(Fenster(Of dialog_register_info)().b_demo)
+        Dim haupt = Fenster(Of form_main)()
+        Dim fehler = Assert.ThrowsAny(Of Exception)(Sub() Auf(haupt, Sub() haupt.HilfelinkToolStripMenuItem.PerformClick()))
+        Assert.IsType(Of ComponentModel.Win32Exception)(If(fehler.InnerException, fehler))
+        haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
+        Assert.True(programm.Join(15000), "the program did not end")
+    End Sub
+
+    ''' <summary>
+    ''' The update check at start reads the download page (the stand-in of stubs/UpdateServer,
+    ''' reached through http_proxy), finds a newer setup file and shows dialog_updateinfo; "später"
+    ''' goes on to the start window.
+    ''' </summary>
+    <Fact>
+    Public Sub Update_check_offers_the_newer_setup_file_and_spaeter_goes_on()
+        Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(ordner)
+        File.WriteAllText(Path.Combine(ordner, "configo_setup1_13_0_0.exe"), "setup")
+        Dim bau = Process.Start(New ProcessStartInfo("dotnet", "build -nologo -v q """ & Path.Combine(wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """") With {.UseShellExecute = False})
+        bau.WaitForExit()
+        Assert.Equal(0, bau.ExitCode)
+        Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        frei.Start()
+        Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
+        frei.Stop()
+        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(wurzel, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe") & """ " & port & " """ & ordner & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Assert.StartsWith("Download-Seite", server.StandardOutput.ReadLine())
+            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
+            Programmlauf(NameOf(Aktualisierung))
+        Finally
+            Environment.SetEnvironmentVariable("http_proxy", Nothing)
+            server.Kill()
+            Directory.Delete(ordner, True)
+        End Try
+    End Sub
+
+    Private Shared Sub Aktualisierung()
+        Dim programm = Programmstart()
+        Dim info = Fenster(Of dialog_updateinfo)(30)
+        Assert.Equal("1.13.0.0", info.l_aktVersion.Text)
+        Assert.Equal("1.12.0.0", info.l_instVersion.Text)
+        Klick(info.b_spaeter)
+        Abbrechen(Startfenster(), programm)
+    End Sub
+
+    ''' <summary>Adds a device through the main window's "hinzufügen", as a user does.</summary>
+    Private Shared Function Hinzufuegen(ByVal haupt As form_main, ByVal projekt As String, ByVal typ As String, ByVal sn As String) As obdavio_device
+        haupt.BeginInvoke(New Action(AddressOf haupt.HinzufügenToolStripMenuItem.PerformClick))
+        Dim dialog = Fenster(Of dialog_add_device)()
+        Dim geraet As obdavio_device = Nothing
+        Auf(dialog, Sub()
+                        For Each kategorie In {dialog.rb_Innenstation, dialog.rb_aussenstation, dialog.rb_senakt, dialog.rb_bus, dialog.rb_zutritt}
+                            kategorie.Checked = True
+                            If dialog.ListBox2.Items.Contains(typ) Then Exit For
+                        Next
+                        dialog.lb_projekt.SelectedItem = projekt
+                        dialog.ListBox2.SelectedItem = typ
+                        dialog.Seriennummer1.Text = sn
+                        dialog.OK_Button.PerformClick()
+                        geraet = DirectCast(haupt.o_projektliste(projekt), obdavio_project).geraeteliste(sn)
+                    End Sub)
+        Return geraet
+    End Function
+
+    Private Shared Function Knoten(ByVal haupt As form_main, ByVal text As String) As TreeNode
+        Dim alle As Func(Of TreeNodeCollection, IEnumerable(Of TreeNode)) = Function(n) n.Cast(Of TreeNode).SelectMany(Function(k) {k}.Concat(alle(k.Nodes)))
+        Return alle(haupt.TreeView1.Nodes).First(Function(k) k.Text = text)
+    End Function
+
+    ''' <summary>
+    ''' Runs a print entry: OK in the print dialog, then waits until the preview has printed every
+    ''' page, and closes it. Returns the devices whose windows printMe opened, in order.
+    ''' </summary>
+    Private Shared Function Vorschau(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem) As List(Of obdavio_device)
+        Dim gedruckt As New List(Of obdavio_device)
+        Dim fertig As New ManualResetEvent(False)
+        Dim seite As Drawing.Printing.PrintPageEventHandler = Sub(s, e) If Not gedruckt.Contains(haupt.activeDialogDevice) Then gedruckt.Add(haupt.activeDialogDevice)
+        Dim ende As Drawing.Printing.PrintEventHandler = Sub(s, e) fertig.Set()
+        AddHandler haupt.PrintDocument1.PrintPage, seite
+        AddHandler haupt.PrintDocument1.EndPrint, ende
+        Try
+            haupt.BeginInvoke(New Action(AddressOf eintrag.PerformClick))
+            Dim druckdialog As Form = Nothing
+            Assert.True(Warten(Function()
+                                   druckdialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Text = "Print")
+                                   Return druckdialog IsNot Nothing
+                               End Function), "no print dialog")
+            Klick(druckdialog.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
+            Assert.True(fertig.WaitOne(30000), "no preview: Mono's print preview needs a printer, a CUPS queue")
+            Dim vorschaufenster = Fenster(Of PrintPreviewDialog)()
+            Auf(vorschaufenster, AddressOf vorschaufenster.Close)
+            Zu(vorschaufenster)
+        Finally
+            RemoveHandler haupt.PrintDocument1.PrintPage, seite
+            RemoveHandler haupt.PrintDocument1.EndPrint, ende
+        End Try
+        ' Mono does not close a window while the modal preview disables it; printMe's windows stay.
+        Auf(haupt, Sub()
+                       For Each g In gedruckt.Where(Function(d) d.is_visible)
+                           g.myfenster.Close()
+                       Next
+                   End Sub)
+        Return gedruckt
+    End Function
+
+    ''' <summary>
+    ''' "Projekt drucken" previews every device of the project, each read off its window by
+    ''' printMe; "drucken" on a device previews that device alone.
+    ''' </summary>
+    <Fact>
+    Public Sub Printing_a_project_previews_every_device_and_printing_a_device_that_one()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = "Druck" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Auf(haupt, Sub()
+                       haupt.o_projektliste.Add(New obdavio_project(name, "default"), name)
+                       haupt.UpdateTree()
+                   End Sub)
+        Dim geraete = {"VME", "BRE2-SG", "FBC2000", "TC20L"}.Select(Function(typ, i) Hinzufuegen(haupt, name, typ, CStr(201 + i))).ToList()
+
+        Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, name))
+        Assert.Equal(geraete, Vorschau(haupt, haupt.ProjektDruckenToolStripMenuItem))
+
+        Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:202"))
+        Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem))
+    End Sub
+
+    Private Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String
+        Dim name = anfang & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Auf(haupt, Sub()
+                       haupt.o_projektliste.Add(New obdavio_project(name, "default"), name)
+                       haupt.UpdateTree()
+                   End Sub)
+        Return name
+    End Function
+
+    ''' <summary>Types the old and twice the new password into dialog_change_pw and presses OK.</summary>
+    Private Shared Sub Passwort(ByVal dialog As dialog_change_pw, ByVal alt As String, ByVal neu As String)
+        Auf(dialog, Sub()
+                        dialog.tb_PasswortOld.Text = alt
+                        dialog.tb_PasswortNew1.Text = neu
+                        dialog.tb_PasswortNew2.Text = neu
+                    End Sub)
+        Klick(dialog.OK_Button)
+    End Sub
+
+    ''' <summary>
+    ''' FBI6119 window: 'Passwort "User"' checks the old password (empty in the default image) and
+    ''' writes the new one, zero-terminated, from byte 216 of page 0; FBI6131 keeps its password on
+    ''' page 15. "Webinterface" hands http://(IP) to Process.Start, which Mono 6.8 hands to no
+    ''' opener: it fails with Win32Exception.
+    ''' </summary>
+    <Fact>
+    Public Sub FBI61xx_windows_change_the_password_and_open_the_web_interface()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = Projekt(haupt, "FBI")
+        Dim fbi6119 = Hinzufuegen(haupt, name, "FBI6119", "301")
+        Dim fbi6131 = Hinzufuegen(haupt, name, "FBI6131", "302")
+        Auf(haupt, Sub() fbi6119.display(haupt.o_projektliste(name)))
+        Dim w = DirectCast(fbi6119.myfenster, dialog_fbi6119)
+
+        Klick(w.b_PasswordUser)
+        Dim dialog = Fenster(Of dialog_change_pw)()
+        Passwort(dialog, "", "geheim")
+        Zu(dialog)
+        Assert.Equal("geheim" & Chr(0), String.Concat(Enumerable.Range(216, 7).Select(Function(i) Chr(fbi6119.o_stoarage.get_byte(0, CStr(i))))))
+
+        Auf(w, Sub() w.Ipfeld1.Text = "192.168.0.10")
+        Dim fehler = Assert.ThrowsAny(Of Exception)(Sub() Auf(w, Sub() w.b_webinterface.PerformClick()))
+        Assert.IsType(Of ComponentModel.Win32Exception)(If(fehler.InnerException, fehler))
+        Auf(w, AddressOf w.Close)
+
+        Auf(haupt, Sub() fbi6131.display(haupt.o_projektliste(name)))
+        Dim w2 = DirectCast(fbi6131.myfenster, dialog_fbi6131)
+        Klick(w2.b_Password)
+        dialog = Fenster(Of dialog_change_pw)()
+        Passwort(dialog, "", "admin")
+        Zu(dialog)
+        Assert.Equal("admin" & Chr(0), String.Concat(Enumerable.Range(216, 6).Select(Function(i) Chr(fbi6131.o_stoarage.get_byte(15, CStr(i))))))
+        Auf(w2, AddressOf w2.Close)
+    End Sub
+
+    ''' <summary>Drags a tree node onto another through the tree's own drag handlers.</summary>
+    Private Shared Sub Ziehen(ByVal haupt As form_main, ByVal knoten As TreeNode, ByVal ziel As TreeNode)
+        Dim baum = haupt.TreeView1
+        ziel.EnsureVisible()
+        Dim punkt = baum.PointToScreen(New Drawing.Point(ziel.Bounds.X + 2, ziel.Bounds.Y + 2))
+        Dim daten As New DataObject(knoten)
+        For Each ereignis In {"OnDragEnter", "OnDragOver", "OnDragDrop"}
+            Dim args As New DragEventArgs(daten, 0, punkt.X, punkt.Y, DragDropEffects.Move, DragDropEffects.None)
+            GetType(Control).GetMethod(ereignis, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(baum, New Object() {args})
+            If ereignis = "OnDragOver" Then Assert.Equal(DragDropEffects.Move, args.Effect)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Dragging a device onto another project copies it there; when that project already holds
+    ''' its serial number, dialog_sn_neu asks for a new one and the copy gets it.
+    ''' </summary>
+    <Fact>
+    Public Sub Dragging_a_device_onto_another_project_copies_it_and_a_serial_clash_asks_for_a_new_serial()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim quelle = Projekt(haupt, "Quelle")
+        Dim ziel = Projekt(haupt, "Ziel")
+        Dim bre = Hinzufuegen(haupt, quelle, "BRE2-SG", "401")
+        Dim zielliste = Ui.Run(Function() DirectCast(haupt.o_projektliste(ziel), obdavio_project).geraeteliste)
+
+        Auf(haupt, Sub() Ziehen(haupt, Knoten(haupt, "BRE2-SG:401"), Knoten(haupt, ziel)))
+        Dim kopie As BreDevice = zielliste("401")
+        Assert.NotSame(bre, kopie)
+
+        haupt.BeginInvoke(New Action(Sub() Ziehen(haupt, Knoten(haupt, "BRE2-SG:401"), Knoten(haupt, ziel))))
+        Dim neu = Fenster(Of dialog_sn_neu)()
+        Auf(neu, Sub() neu.Seriennummer1.Text = "411")
+        Klick(neu.OK_Button)
+        Zu(neu)
+        Assert.True(Warten(Function() Ui.Run(Function() zielliste.Contains("411"))))
+        Assert.IsType(Of BreDevice)(zielliste("411"))
+        Assert.Equal(2, zielliste.Count)
+        Assert.Same(bre, Ui.Run(Function() DirectCast(haupt.o_projektliste(quelle), obdavio_project).geraeteliste("401")))
+    End Sub
+
+    ''' <summary>Answers the project name box that the given menu entry opens.</summary>
+    Private Shared Sub Eingabe(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem, ByVal text As String)
+        haupt.BeginInvoke(New Action(AddressOf eintrag.PerformClick))
+        Dim box = Fenster(Of OBDAVIOInputBox)()
+        Auf(box, Sub() box.TextBox1.Text = text)
+        Klick(box.OK_Button)
+        Zu(box)
+    End Sub
+
+    ''' <summary>Types a path into Mono's file dialog of the given title and presses its button.</summary>
+    Private Shared Sub Dateidialog(ByVal titel As String, ByVal datei As String, ByVal knopf As String)
+        Dim dialog As Form = Nothing
+        Assert.True(Warten(Function()
+                               dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Text = titel)
+                               Return dialog IsNot Nothing
+                           End Function), "no dialog " & titel)
+        Auf(dialog, Sub() dialog.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) And c.DropDownStyle = ComboBoxStyle.DropDown).Text = datei)
+        Klick(dialog.Controls.OfType(Of Button).First(Function(b) b.Text = knopf))
+    End Sub
+
+    Private Shared Function Projektnamen(ByVal haupt As form_main) As String()
+        Dim namen As String() = Nothing
+        Auf(haupt, Sub() namen = haupt.o_projektliste.Cast(Of obdavio_project).Select(Function(p) p.s_name).ToArray())
+        Return namen
+    End Function
+
+    ''' <summary>
+    ''' A new project is renamed, saved under a file name, closed without saving and opened again;
+    ''' a device added then is written to the same file when Beenden's save prompt is answered Yes.
+    ''' </summary>
+    <Fact>
+    Public Sub A_project_is_renamed_saved_as_closed_reopened_and_saved_on_quit()
+        Programmlauf(NameOf(Projektdateien))
+    End Sub
+
+    Private Shared Sub Projektdateien()
+        Dim datei = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".obdavio")
+        Try
+            Dim programm = Programmstart()
+            Klick(Startfenster().b_demo)
+            Klick(Fenster(Of dialog_register_info)().b_demo)
+            Dim haupt = Fenster(Of form_main)()
+            Eingabe(haupt, haupt.MenuProjekteNeu, "Altbau")
+            Eingabe(haupt, haupt.UmbenennenToolStripMenuItem, "Neubau")
+            Assert.Equal({"Neubau"}, Projektnamen(haupt))
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.SpeichernUnterToolStripMenuItem.PerformClick))
+            Dateidialog("Save As", datei, "Save")
+            Assert.True(Warten(Function() File.Exists(datei)))
+            haupt.BeginInvoke(New Action(AddressOf haupt.EntfernenToolStripMenuItem.PerformClick))
+            Assert.Contains("Sollen die Veränderungen gespeichert werden?", Antworten("No"))
+            Assert.True(Warten(Function() Projektnamen(haupt).Length = 0))
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.ProjektÖffnenToolStripMenuItem.PerformClick))
+            Dateidialog("Open", datei, "Open")
+            Assert.True(Warten(Function() Projektnamen(haupt).Contains("Neubau")))
+            Hinzufuegen(haupt, "Neubau", "VME", "501")
+
+            haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
+            Assert.Contains("Sollen die Veränderungen gespeichert werden?", Antworten("Yes"))
+            Assert.True(programm.Join(15000), "the program did not end")
+            Using strom = File.OpenRead(datei)
+                Dim gespeichert = DirectCast(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(strom), obdavio_project)
+                Assert.Equal("Neubau", gespeichert.s_name)
+                Assert.True(gespeichert.geraeteliste.Contains("501"))
+            End Using
+        Finally
+            File.Delete(datei)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Started with "iamanexpert", the device menu EEPROM offers "Show EEPROM", which lists the
+    ''' image 8 bytes a line (dialob_toEepFile), and the bus monitor shows each frame raw beside its
+    ''' text. The program reads the argument from the process's command line, so this test runs
+    ''' itself again in a test runner whose command line holds it.
+    ''' </summary>
+    <Fact>
+    Public Sub Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor()
+        If Environment.GetCommandLineArgs.Contains("iamanexpert") Then
+            Programmlauf(NameOf(Experte))
+            Return
+        End If
+        Dim laeufer = Process.Start(New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method ""*." & NameOf(Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor) & """ -method iamanexpert") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .RedirectStandardOutput = True})
+        If Not laeufer.WaitForExit(180000) Then laeufer.Kill()
+        Dim ausgabe = laeufer.StandardOutput.ReadToEnd()
+        Assert.True(ausgabe.Contains("Total: 1, Errors: 0, Failed: 0"), ausgabe)
+    End Sub
+
+    Private Shared Sub Experte()
+        Dim programm = Programmstart()
+        Klick(Startfenster().b_demo)
+        Klick(Fenster(Of dialog_register_info)().b_demo)
+        Dim haupt = Fenster(Of form_main)()
+        Eingabe(haupt, haupt.MenuProjekteNeu, "Experte")
+        Dim bre = Hinzufuegen(haupt, "Experte", "BRE2-SG", "601")
+
+        Dim anzeigen As ToolStripItem = Nothing
+        Auf(haupt, Sub()
+                       haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:601")
+                       haupt.ContextMenuStrip1.Show(haupt.TreeView1, haupt.TreeView1.SelectedNode.Bounds.Location)
+                       haupt.EEPROMSpeichernToolStripMenuItem1.ShowDropDown()
+                       anzeigen = haupt.EEPROMSpeichernToolStripMenuItem1.DropDownItems("showEeprom")
+                   End Sub)
+        haupt.BeginInvoke(New Action(AddressOf anzeigen.PerformClick))
+        Dim eep = Fenster(Of dialob_toEepFile)()
+        Dim zeile = "0000" & String.Concat(Enumerable.Range(0, 8).Select(Function(i) " " & bre.o_stoarage.get_byte_hex(0, CStr(i))))
+        Assert.Equal(zeile, eep.TextBox1.Lines(0))
+        Assert.Equal(bre.o_stoarage.c_eepromvalues(0).Count \ 8, eep.TextBox1.Lines.Length)
+        Klick(eep.Cancel_Button)
+        Zu(eep)
+
+        ' Frames reach the monitor as SerialPort_senden hands them over with the port open.
+        Auf(haupt, Sub()
+                       haupt.MonitorToolStripMenuItem.Checked = True
+                       haupt.OUTtoMonitor(" 61E271DA")
+                   End Sub)
+        Assert.True(Warten(Function() haupt.tb_Monitor.Text.Contains(": 61E271DA ")), haupt.tb_Monitor.Text)
+        Auf(haupt, Sub() haupt.MonitorToolStripMenuItem.Checked = False)
+
+        haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
+        Antworten("No")
+        Assert.True(programm.Join(15000), "the program did not end")
+    End Sub
+
+End Class

@@ -6,49 +6,11 @@ Imports CymeLin
 ''' The main window's remaining jobs: registration mail, links, update check, printing, expert
 ''' views, FBI61xx windows, copying a device between projects, closing, renaming and saving
 ''' projects. Jobs of the start window and jobs that end the program run the whole program from its
-''' start in an application domain of its own (see StartTests).
+''' start in a test run of their own (Eigener_Lauf).
 ''' </summary>
 Public Class ExtrasTests
 
     Private Shared ReadOnly wurzel As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-
-    ''' <summary>Runs the named steps in an application domain of their own.</summary>
-    Private Shared Sub Programmlauf(ByVal schritte As String)
-        Dim domain = AppDomain.CreateDomain("Programm", Nothing, AppDomain.CurrentDomain.SetupInformation)
-        Try
-            domain.SetData("schritte", schritte)
-            domain.DoCallBack(AddressOf Ausfuehren)
-        Finally
-            AppDomain.Unload(domain)
-        End Try
-    End Sub
-
-    ''' <summary>Assertion failures cannot cross application domains; their text can.</summary>
-    Private Shared Sub Ausfuehren()
-        Try
-            GetType(ExtrasTests).GetMethod(CStr(AppDomain.CurrentDomain.GetData("schritte")), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
-        Catch ex As Reflection.TargetInvocationException
-            ' A program left running cannot be unloaded: end it on its own thread, without the
-            ' save prompt.
-            Dim offen = Application.OpenForms.Cast(Of Form).ToList()
-            If offen.Count > 0 Then offen(0).Invoke(Sub()
-                                                        For Each haupt In offen.OfType(Of form_main)
-                                                            haupt.o_projektliste.Clear()
-                                                        Next
-                                                        Application.Exit()
-                                                    End Sub)
-            Throw New Exception(ex.InnerException.ToString)
-        End Try
-    End Sub
-
-    ''' <summary>Starts the program as its Main does.</summary>
-    Private Shared Function Programmstart() As Thread
-        Dim programm As New Thread(Sub() CymeLin.My.MyApplication.Main(New String() {}))
-        programm.SetApartmentState(ApartmentState.STA)
-        programm.IsBackground = True
-        programm.Start()
-        Return programm
-    End Function
 
     ''' <summary>The start window once it offers the demo (no key here).</summary>
     Private Shared Function Startfenster() As StartInfo
@@ -85,12 +47,13 @@ Public Class ExtrasTests
     ''' </summary>
     <Fact>
     Public Sub Registration_request_checks_the_fields_and_hands_the_mail_to_the_mail_handler()
+        If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
         Dim protokoll = Path.GetTempFileName()
         Dim pfad = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Path.Combine(wurzel, "stubs", "xdg-open") & ":" & pfad)
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", protokoll)
         Try
-            Programmlauf(NameOf(Registrierung))
+            Registrierung()
             Dim mail = File.ReadAllText(protokoll)
             Assert.StartsWith("mailto:activation@vendor.example?subject=Freischaltkey%20configo&body=Firma%3A%20Elektro%20Muster", mail)
             Assert.Contains("PSI%3A%204711", mail)
@@ -135,7 +98,8 @@ Public Class ExtrasTests
     ''' </summary>
     <Fact>
     Public Sub Registrieren_asks_without_an_interface_and_Hilfe_hands_its_address_to_the_system()
-        Programmlauf(NameOf(Links))
+        If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
+        Links()
     End Sub
 
     Private Shared Sub Links()
@@ -161,6 +125,7 @@ Public Class ExtrasTests
     ''' </summary>
     <Fact>
     Public Sub Update_check_offers_the_newer_setup_file_and_spaeter_goes_on()
+        If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
         Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(ordner)
         File.WriteAllText(Path.Combine(ordner, "configo_setup1_13_0_0.exe"), "setup")
@@ -175,7 +140,7 @@ Public Class ExtrasTests
         Try
             Assert.StartsWith("Download-Seite", server.StandardOutput.ReadLine())
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
-            Programmlauf(NameOf(Aktualisierung))
+            Aktualisierung()
         Finally
             Environment.SetEnvironmentVariable("http_proxy", Nothing)
             server.Kill()
@@ -184,6 +149,8 @@ Public Class ExtrasTests
     End Sub
 
     Private Shared Sub Aktualisierung()
+        ' The check runs while the option is on; Mono saves settings never read as empty, which reads as off.
+        CymeLin.My.MySettings.Default.update = True
         Dim programm = Programmstart()
         Dim info = Fenster(Of dialog_updateinfo)(30)
         Assert.Equal("1.13.0.0", info.l_aktVersion.Text)
@@ -309,6 +276,8 @@ Public Class ExtrasTests
 
         Klick(w.b_PasswordUser)
         Dim dialog = Fenster(Of dialog_change_pw)()
+        Passwort(dialog, "falsch", "geheim")
+        Assert.Contains("Das alte Password ist falsch", Antworten("OK"))
         Passwort(dialog, "", "geheim")
         Zu(dialog)
         Assert.Equal("geheim" & Chr(0), String.Concat(Enumerable.Range(216, 7).Select(Function(i) Chr(fbi6119.o_stoarage.get_byte(0, CStr(i))))))
@@ -400,7 +369,8 @@ Public Class ExtrasTests
     ''' </summary>
     <Fact>
     Public Sub A_project_is_renamed_saved_as_closed_reopened_and_saved_on_quit()
-        Programmlauf(NameOf(Projektdateien))
+        If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
+        Projektdateien()
     End Sub
 
     Private Shared Sub Projektdateien()
@@ -447,14 +417,8 @@ Public Class ExtrasTests
     ''' </summary>
     <Fact>
     Public Sub Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor()
-        If Environment.GetCommandLineArgs.Contains("iamanexpert") Then
-            Programmlauf(NameOf(Experte))
-            Return
-        End If
-        Dim laeufer = Process.Start(New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method ""*." & NameOf(Started_as_expert_it_shows_the_EEPROM_and_raw_frames_in_the_monitor) & """ -method iamanexpert") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .RedirectStandardOutput = True})
-        If Not laeufer.WaitForExit(180000) Then laeufer.Kill()
-        Dim ausgabe = laeufer.StandardOutput.ReadToEnd()
-        Assert.True(ausgabe.Contains("Total: 1, Errors: 0, Failed: 0"), ausgabe)
+        If Not Eigener_Lauf(GetType(ExtrasTests), "-method iamanexpert") Then Return
+        Experte()
     End Sub
 
     Private Shared Sub Experte()

@@ -131,4 +131,31 @@ Public Module Ui
         Next
     End Function
 
+    ''' <summary>
+    ''' True in a test run of its own. Otherwise runs the calling test there, with the argument on
+    ''' its command line, and asserts that it passed: a test that runs the whole program from its
+    ''' start has Windows Forms to itself, as in the program's own process.
+    ''' </summary>
+    Public Function Eigener_Lauf(ByVal klasse As Type, Optional ByVal argument As String = "", <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = "") As Boolean
+        If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") = "1" Then Return True
+        Dim start As New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method " & klasse.FullName & "." & name & " " & argument) With {
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("CYMELIN_PROGRAMMLAUF") = "1"
+        Using lauf = Process.Start(start)
+            Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
+            If Not lauf.WaitForExit(180000) Then lauf.Kill()
+            Assert.True(ausgabe.Result.Contains("Total: 1, Errors: 0, Failed: 0"), ausgabe.Result)
+        End Using
+        Return False
+    End Function
+
+    ''' <summary>Starts the program as its Main does.</summary>
+    Public Function Programmstart() As Thread
+        Dim programm As New Thread(Sub() CymeLin.My.MyApplication.Main(New String() {}))
+        programm.SetApartmentState(ApartmentState.STA)
+        programm.IsBackground = True
+        programm.Start()
+        Return programm
+    End Function
+
 End Module

@@ -149,8 +149,7 @@ Public Class ExtrasTests
     End Sub
 
     Private Shared Sub Aktualisierung()
-        ' The check runs while the option is on; Mono saves settings never read as empty, which reads as off.
-        CymeLin.My.MySettings.Default.update = True
+
         Dim programm = Programmstart()
         Dim info = Fenster(Of dialog_updateinfo)(30)
         Assert.Equal("1.13.0.0", info.l_aktVersion.Text)

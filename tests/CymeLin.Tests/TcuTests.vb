@@ -38,7 +38,7 @@ Public Class TcuTests
         Process.Start(New ProcessStartInfo("dotnet", "build """ & ordner & """ -nologo -v q") With {.UseShellExecute = False}).WaitForExit()
         Dim prozess = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(ordner, "bin", "Debug", "net48", "camera.exe") & """ " & port & " 60") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
-            prozess.StandardOutput.ReadLine()
+            Assert.NotNull(prozess.StandardOutput.ReadLine())
             test(port)
         Finally
             prozess.Kill()
@@ -56,7 +56,7 @@ Public Class TcuTests
                                                        End SyncLock
                                                    End Sub
                     decoder.ParseStream(New Uri("http://127.0.0.1:" & port & "/stream"))
-                    Assert.True(Warten(Function() bilder.Count >= 2))
+                    Assert.True(Warten(Function() bilder.Count >= 2, 60))
                     decoder.StopStream()
                     Assert.Equal(320, bilder(0).Width)
                     ' The stand-in changes the colour with every frame.
@@ -81,7 +81,7 @@ Public Class TcuTests
                                     preset.tb_port.Text = port
                                     preset.b_videostreamer_laden.PerformClick()
                                 End Sub)
-                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing), 60))
                     Auf(preset, Sub() preset.Close())
                     Schliessen(fbi)
                   End Sub)
@@ -105,7 +105,7 @@ Public Class TcuTests
                                     preset.tb_port.Text = port
                                     preset.b_videostreamer_laden.PerformClick()
                                 End Sub)
-                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing)))
+                    Assert.True(Warten(Function() preset.Invoke(Function() preset.PictureBox1.BackgroundImage IsNot Nothing), 60))
                     Auf(preset, Sub() preset.Close())
                     Schliessen(cae)
                   End Sub)

@@ -41,7 +41,7 @@ Public Class TcuTests
             Assert.NotNull(prozess.StandardOutput.ReadLine())
             test(port)
         Finally
-            prozess.Kill()
+            If Not prozess.HasExited Then prozess.Kill()
         End Try
     End Sub
 

@@ -17,19 +17,11 @@ Namespace Global.MjpegProcessor
         Public Event FrameReady As EventHandler(Of FrameReadyEventArgs)
 
         Private ReadOnly kontext As SynchronizationContext
-        Private ReadOnly fensterfaden As System.Windows.Forms.Control
         Private antwort As WebResponse
         Private laeuft As Boolean
 
         Public Sub New()
-            ' Mono posts through WindowsFormsSynchronizationContext to the thread that made the
-            ' process's first control; a control of its own reaches the thread that creates the decoder.
-            If TypeOf SynchronizationContext.Current Is System.Windows.Forms.WindowsFormsSynchronizationContext Then
-                fensterfaden = New System.Windows.Forms.Control
-                fensterfaden.CreateControl()
-            Else
-                kontext = If(SynchronizationContext.Current, New SynchronizationContext())
-            End If
+            kontext = If(SynchronizationContext.Current, New SynchronizationContext())
         End Sub
 
         Public Sub ParseStream(ByVal uri As Uri)
@@ -89,8 +81,7 @@ Namespace Global.MjpegProcessor
             Catch ex As ArgumentException
                 Return ' a damaged frame is skipped
             End Try
-            Dim melden As Action = Sub() If laeuft Then RaiseEvent FrameReady(Me, New FrameReadyEventArgs With {.Bitmap = bild})
-            If fensterfaden IsNot Nothing Then fensterfaden.BeginInvoke(melden) Else kontext.Post(Sub(s) melden(), Nothing)
+            kontext.Post(Sub(s) If laeuft Then RaiseEvent FrameReady(Me, New FrameReadyEventArgs With {.Bitmap = bild}), Nothing)
         End Sub
     End Class
 

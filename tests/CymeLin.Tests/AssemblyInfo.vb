@@ -2,7 +2,8 @@
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 ' The test thread with a message loop (Ui) makes the first control of the run, before any test:
 ' Mono hands every WindowsFormsSynchronizationContext post (the camera frames of the MJPEG decoder)
-' to the thread of the process's first control.
+' to the thread of the process's first control. A run of its own (Eigener_Lauf) leaves that to
+' the program it starts.
 <Assembly: Xunit.TestFramework("CymeLin.Tests.Testrahmen", "CymeLin.Tests")>
 
 Public Class Testrahmen
@@ -10,7 +11,7 @@ Public Class Testrahmen
 
     Public Sub New(ByVal sink As Xunit.Abstractions.IMessageSink)
         MyBase.New(sink)
-        Ui.Run(Sub() Application.DoEvents())
+        If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") <> "1" Then Ui.Run(Sub() Application.DoEvents())
     End Sub
 
 End Class

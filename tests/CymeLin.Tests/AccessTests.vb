@@ -187,13 +187,10 @@ Public Class AccessTests
     ''' </summary>
     <Fact>
     Public Sub A_key_read_from_the_key_reader_lands_in_the_project_list()
-        Dim ordner = AppDomain.CurrentDomain.BaseDirectory
-        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(ordner, "..", "..", "..", "..", "..", "stubs"))
-        If Not (Environment.GetEnvironmentVariable("LD_PRELOAD") & "").Contains("ptyshim") Then
-            Ausfuehren("cc", "-shared -fPIC -o ptyshim.so """ & IO.Path.Combine(stubs, "bus", "ptyshim.c") & """ -ldl")
+        If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") <> "1" Then
+            Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs"))
             Ausfuehren("dotnet", "build """ & IO.Path.Combine(stubs, "KeyReader", "KeyReader.vbproj") & """ -o KeyReader -nologo -v q")
-            Ausfuehren("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method " & GetType(AccessTests).FullName & "." & NameOf(A_key_read_from_the_key_reader_lands_in_the_project_list),
-                       IO.Path.Combine(ordner, "ptyshim.so"))
+            Eigener_Lauf(GetType(AccessTests), vorladen:=BusTests.Shim_gebaut())
             Return
         End If
         Dim leser = Hinzufuegen("iPAKL", "302")
@@ -227,19 +224,6 @@ Public Class AccessTests
             standin.WaitForExit(10000)
         End Try
         Assert.Equal("00112233CAFE: Briefkasten", gelesen)
-    End Sub
-
-    ''' <summary>Runs a program in the tests' folder and fails with its output unless it ends well.</summary>
-    Private Shared Sub Ausfuehren(ByVal programm As String, ByVal argumente As String, Optional ByVal vorladen As String = Nothing)
-        Dim start As New ProcessStartInfo(programm, argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
-                                                                     .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
-        If vorladen IsNot Nothing Then start.EnvironmentVariables("LD_PRELOAD") = vorladen
-        Dim lauf = Process.Start(start)
-        Dim fehler = lauf.StandardError.ReadToEndAsync()
-        Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
-        If Not lauf.WaitForExit(180000) Then lauf.Kill()
-        lauf.WaitForExit()
-        Assert.True(lauf.ExitCode = 0, programm & " " & argumente & vbLf & ausgabe.Result & fehler.Result)
     End Sub
 
     ''' <summary>No list of "Gerät hinzufügen" offers the VSW05; the bus search finds it (code 681).</summary>

@@ -133,21 +133,55 @@ Public Module Ui
 
     ''' <summary>
     ''' True in a test run of its own. Otherwise runs the calling test there, with the argument on
-    ''' its command line, and asserts that it passed: a test that runs the whole program from its
-    ''' start has Windows Forms to itself, as in the program's own process.
+    ''' its command line and the library to preload, if any, and asserts that it passed: a test that
+    ''' runs the whole program from its start has Windows Forms to itself, as in the program's own
+    ''' process.
     ''' </summary>
-    Public Function Eigener_Lauf(ByVal klasse As Type, Optional ByVal argument As String = "", <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = "") As Boolean
+    Public Function Eigener_Lauf(ByVal klasse As Type, Optional ByVal argument As String = "", Optional ByVal vorladen As String = Nothing, <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = "") As Boolean
         If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") = "1" Then Return True
         Dim start As New ProcessStartInfo("mono", "xunit.console.exe CymeLin.Tests.dll -noshadow -method " & klasse.FullName & "." & name & " " & argument) With {
-            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False, .RedirectStandardOutput = True}
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False,
+            .RedirectStandardOutput = True, .RedirectStandardError = True}
         start.EnvironmentVariables("CYMELIN_PROGRAMMLAUF") = "1"
+        If vorladen IsNot Nothing Then start.EnvironmentVariables("LD_PRELOAD") = vorladen
+        Dim ausgabe As New Text.StringBuilder
         Using lauf = Process.Start(start)
-            Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
-            If Not lauf.WaitForExit(180000) Then lauf.Kill()
-            Assert.True(ausgabe.Result.Contains("Total: 1, Errors: 0, Failed: 0"), ausgabe.Result)
+            AddHandler lauf.OutputDataReceived, Sub(s, e) Anhaengen(ausgabe, e.Data)
+            AddHandler lauf.ErrorDataReceived, Sub(s, e) Anhaengen(ausgabe, e.Data)
+            lauf.BeginOutputReadLine()
+            lauf.BeginErrorReadLine()
+            ' After its summary a run may still wait in the program's closing question; it is ended.
+            Warten(Function() lauf.HasExited OrElse Text_von(ausgabe).Contains("Total: "), 300)
+            If Not lauf.WaitForExit(5000) Then lauf.Kill()
         End Using
+        Assert.True(Text_von(ausgabe).Contains("Total: 1, Errors: 0, Failed: 0"), Text_von(ausgabe))
         Return False
     End Function
+
+    Private Function Text_von(ByVal puffer As Text.StringBuilder) As String
+        SyncLock puffer
+            Return puffer.ToString()
+        End SyncLock
+    End Function
+
+    Private Sub Anhaengen(ByVal puffer As Text.StringBuilder, ByVal zeile As String)
+        SyncLock puffer
+            puffer.AppendLine(zeile)
+        End SyncLock
+    End Sub
+
+    ''' <summary>Runs a program in the tests' folder and fails with its output unless it ends well.</summary>
+    Public Sub Ausfuehren(ByVal programm As String, ByVal argumente As String)
+        Dim start As New ProcessStartInfo(programm, argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
+                                                                     .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        Using lauf = Process.Start(start)
+            Dim fehler = lauf.StandardError.ReadToEndAsync()
+            Dim ausgabe = lauf.StandardOutput.ReadToEndAsync()
+            If Not lauf.WaitForExit(180000) Then lauf.Kill()
+            lauf.WaitForExit()
+            Assert.True(lauf.ExitCode = 0, programm & " " & argumente & vbLf & ausgabe.Result & fehler.Result)
+        End Using
+    End Sub
 
     ''' <summary>Starts the program as its Main does.</summary>
     Public Function Programmstart() As Thread

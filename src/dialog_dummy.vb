@@ -43,12 +43,12 @@ Public Class dialog_dummy
 
     ' For any other setting value, and for the devices with an EEPROM, l_text stays empty.
     If TypeOf myowner Is dummy Then
-    Select Case My.Settings.version
-      Case 1, 3, 4, 5
-        l_text.Text = set_string(703, "Keine Konfiguration dieses Gerätes mit Configo möglich")
-      Case 2
-        l_text.Text = set_string(979, "Keine Konfiguration dieses Gerätes mit der BELSAVEX Inbetriebnahme-Software möglich")
-    End Select
+      Select Case My.Settings.version
+        Case 1, 3, 4, 5
+          l_text.Text = set_string(703, "Keine Konfiguration dieses Gerätes mit Configo möglich")
+        Case 2
+          l_text.Text = set_string(979, "Keine Konfiguration dieses Gerätes mit der BELSAVEX Inbetriebnahme-Software möglich")
+      End Select
     End If
 
   End Sub

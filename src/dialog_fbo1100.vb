@@ -19,7 +19,7 @@ Partial Public Class dialog_fbo1100
     ''' </summary>
     Private mywahlspeicher As New Collection
     ''' <summary>
-    ''' This also starts as Nothing. Being Private, it can only be set from within this class,
+    ''' This starts as Nothing. Being Private, it can only be set from within this class,
     ''' including its other partial parts.
     ''' </summary>
     Private myasi As TcuDevice

@@ -35,8 +35,7 @@ Public Class dialog_pds
 
     Protected Overrides Sub tasten_gewaehlt()
         If cbox_tasten.SelectedIndex < 3 Then
-            myowner.tasten = cbox_tasten.SelectedIndex
-            tastenmodus_schreiben(cbox_tasten.SelectedIndex + 1)
+            MyBase.tasten_gewaehlt()
         Else
             pes_modus_schreiben(cbox_tasten.SelectedIndex - 3)
             BeginInvoke(New Action(AddressOf myowner.reloadme))

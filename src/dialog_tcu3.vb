@@ -137,20 +137,8 @@ Public Class dialog_tcu3
             MyBase.New()
         End Sub
 
-        ''' <summary>Opens the bell-button editor for this button's slot, one editor at a time.</summary>
+        ''' <summary>Each kind of button (TCKE3, ASI31000) opens its own editor.</summary>
         Public Overridable Sub opendialog()
-            If Not form_main.tastendialog Then
-                form_main.tastendialog = True
-                isclicked = True
-                Me.Refresh()
-                Dim peskl As New dialog_pes_klingel(Me)
-                peskl.dooropen = True
-                peskl.myside = theside
-                peskl.Text = myname
-                peskl.speicher = myeeprom
-                peskl.startbyte = i_byte
-                peskl.Show(Me.FindForm())
-            End If
         End Sub
 
         Protected Sub myClick(ByVal sender As Object, ByVal e As System.EventArgs)

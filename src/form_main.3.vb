@@ -506,9 +506,7 @@ Partial Public Class form_main
 
     Private Sub KomplettSpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AusgewähltesGerätToolStripMenuItem.Click, KomplettSpeichernToolStripMenuItem.Click
         Dim adevice As obdavio_device = TreeView1.SelectedNode.Tag
-        If adevice.ToString.Contains("VideoConfigDevice") And My.Settings.erwtkisv Then
-            ' CType throws if a device whose ToString contains "VideoConfigDevice" is not a
-            ' VideoConfigDevice.
+        If TypeOf adevice Is VideoConfigDevice And My.Settings.erwtkisv Then
             If CType(adevice, VideoConfigDevice).videokonfiguration Then
                 If MessageBox.Show(set_string(1190, "Dieser Vorgang dauert pro TKISV > 10 min. Normalerweise reicht eine Aktualisierung der Geräte-EEPROMs. Möchten Sie den Vorgang trotzdem fortsetzen?"), "", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
             End If

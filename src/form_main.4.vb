@@ -22,9 +22,7 @@ Partial Public Class form_main
             End If
             If My.Settings.erwtkisv Then
                 Dim b_vconf As Boolean = False
-                ' The cast is only done for belsavex_is devices, which are the ones expected to be
-                ' VideoConfigDevice.
-                If o_myger.ToString.Contains("VideoConfigDevice") Then b_vconf = CType(o_myger, VideoConfigDevice).videokonfiguration
+                If TypeOf o_myger Is VideoConfigDevice Then b_vconf = CType(o_myger, VideoConfigDevice).videokonfiguration
                 If b_vconf = True Then
                     If dialog_werkszustand.ShowDialog() = DialogResult.Cancel Then Exit Sub
                     werkszustand_laden = dialog_werkszustand.rb_werkszustand.Checked
@@ -53,7 +51,7 @@ Partial Public Class form_main
                         keyA.deregister(CType(o_myger, obdavio_device).serialnumber)
                     Next
                 End If
-                If o_myger.ToString.Contains("VideoConfigDevice") And werkszustand_laden = True Then
+                If TypeOf o_myger Is VideoConfigDevice And werkszustand_laden = True Then
                     ' The upper bound is inclusive: sides = 3 clears indices 0 to 3, and no more
                     ' than indices 0 to 8 are ever cleared.
                     For side As Integer = 0 To Math.Min(o_myger.o_stoarage.sides, 8)
@@ -104,7 +102,7 @@ Partial Public Class form_main
                 Dim o_myger As obdavio_device = Me.TreeView1.SelectedNode.Tag
                 If My.Settings.erwtkisv Then
                     Dim b_vconf As Boolean = False
-                    If o_myger.ToString.Contains("VideoConfigDevice") Then
+                    If TypeOf o_myger Is VideoConfigDevice Then
                         ' Unlike the readout, the dialog here only appears while the second
                         ' storage is not yet selected.
                         If CType(o_myger, VideoConfigDevice).videokonfiguration = True Then If o_myger.o_stoarage2.b_selected = False Then b_vconf = True
@@ -178,18 +176,18 @@ Partial Public Class form_main
         If My.Settings.erwtkisv Then
             Dim b_vconf As Boolean = False
             For Each o_mygeraet As obdavio_device In o_myproject.geraeteliste
-                If o_mygeraet.ToString.Contains("VideoConfigDevice") Then b_vconf = CType(o_mygeraet, VideoConfigDevice).videokonfiguration
+                If TypeOf o_mygeraet Is VideoConfigDevice Then b_vconf = CType(o_mygeraet, VideoConfigDevice).videokonfiguration
             Next
             If b_vconf = True Then
                 If MessageBox.Show(set_string(1190, "Dieser Vorgang dauert pro TKISV > 10 min. Normalerweise reicht eine Aktualisierung der Geräte-EEPROMs. Möchten Sie den Vorgang trotzdem fortsetzen?"), "", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
             End If
         End If
         For Each o_mygeraet As obdavio_device In o_myproject.geraeteliste
-            If (o_mygeraet.ToString.Contains("BelsavexAsDevice") Or o_mygeraet.GetName().StartsWith("PUK-DSP")) AndAlso (vollstaendig = True Or o_mygeraet.o_stoarage.Status = "e") Then
+            If (TypeOf o_mygeraet Is BelsavexAsDevice Or o_mygeraet.GetName().StartsWith("PUK-DSP")) AndAlso (vollstaendig = True Or o_mygeraet.o_stoarage.Status = "e") Then
                 ' Now.Ticks counts 100 ns units, so dividing by 10000000 gives seconds. Before
-                ' writing to a BelsavexAsDevice or PUK-DSP device, the loop waits until 20 s have passed
-                ' since the last restore2bus. For example, a write 7 s ago gives pause = 7 and
-                ' thirteen 1-second steps. tkisv_start starts at 0, so the first device never
+                ' writing to a BelsavexAsDevice or PUK-DSP device, the loop waits until 20 s have
+                ' passed since the last restore2bus. For example, a write 7 s ago gives pause = 7
+                ' and thirteen 1-second steps. tkisv_start starts at 0, so the first device never
                 ' waits.
                 Dim pause As Long = Now.Ticks / 10000000 - tkisv_start
                 If pause < 20 Then

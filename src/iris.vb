@@ -43,8 +43,8 @@ Option Compare Text
     Public Overrides Sub standard()
 
         ' Pages 1 to 6 are the TCKE3 modules that childs_anzahl_festlegen adds, as for TcuDevice.
-        Dim tcke3 As String = Application.StartupPath & "\OBDAVIO Geraete\TCU3\TCKE3.eep"
-        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\Carus\IRIS\iris.eep", tcke3, tcke3, tcke3, tcke3, tcke3, tcke3, "leer", "leer", "leer")
+        Dim tcke3_eep As String = Application.StartupPath & "\OBDAVIO Geraete\TCU3\TCKE3.eep"
+        o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\Carus\IRIS\iris.eep", tcke3_eep, tcke3_eep, tcke3_eep, tcke3_eep, tcke3_eep, tcke3_eep, "leer", "leer", "leer")
 
         ' The button count is stored zero-based: one button writes 0, three write 2.
         o_stoarage.set_byte(0, 7, tasten - 1, False)

@@ -1427,4 +1427,16 @@ Module Modul_OBDAVIO
                 bin2hex = "F"
         End Select
     End Function
+
+    ''' <summary>
+    ''' Opens a web or mail address with the system's opener. Mono's Process.Start hands an address
+    ''' to no opener, so under Mono it goes to xdg-open.
+    ''' </summary>
+    Public Sub Adresse_oeffnen(ByVal adresse As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            System.Diagnostics.Process.Start(adresse)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", """" & adresse & """")
+        End If
+    End Sub
 End Module

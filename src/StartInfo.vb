@@ -47,12 +47,12 @@ Public Class StartInfo
 
         If form_main.s_psisn = 0 Then
             If MessageBox.Show(set_string(592, "Kein Interface gefunden. Vergewisser Sie sich bitte, dass ein Interface am PC angeschlossen und mit dem Bus verbunden ist."), "", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
-                System.Diagnostics.Process.Start("https://www.hersteller.example/service/freischaltcode-fuer-software-configo-fbi1210/?no_cache=1")
+                Adresse_oeffnen("https://www.hersteller.example/service/freischaltcode-fuer-software-configo-fbi1210/?no_cache=1")
 
             End If
 
         Else
-            System.Diagnostics.Process.Start("https://www.hersteller.example/service/freischaltcode-fuer-software-configo-fbi1210/?no_cache=1&tx_powermail_pi1[field][seriennummer_configo]=" & form_main.s_psisn)
+            Adresse_oeffnen("https://www.hersteller.example/service/freischaltcode-fuer-software-configo-fbi1210/?no_cache=1&tx_powermail_pi1[field][seriennummer_configo]=" & form_main.s_psisn)
 
         End If
 

@@ -126,7 +126,7 @@ Public Class dialog_fbi6119
 
     Private Sub b_webinterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_webinterface.Click
         ' Uses whatever text Ipfeld1 shows, with no check on it.
-        Process.Start("http://" & Ipfeld1.Text)
+        Adresse_oeffnen("http://" & Ipfeld1.Text)
     End Sub
 
 End Class

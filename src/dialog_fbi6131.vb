@@ -135,6 +135,6 @@ Public Class dialog_fbi6131
 
 
     Private Sub b_webinterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_webinterface.Click
-        System.Diagnostics.Process.Start("http://" & Ipfeld1.Text)
+        Adresse_oeffnen("http://" & Ipfeld1.Text)
     End Sub
 End Class

@@ -171,7 +171,7 @@ Partial Public Class form_main
     End Sub
 
     Private Sub HilfeLink_Click(sender As Object, e As EventArgs) Handles HilfelinkToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("http://support-forum.example/download/online-help/")
+        Adresse_oeffnen("http://support-forum.example/download/online-help/")
 
     End Sub
     Private Sub ItalienischToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ItalienischToolStripMenuItem.Click

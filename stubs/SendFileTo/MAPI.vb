@@ -1,6 +1,6 @@
 ' Stand-in for the Windows MAPI mail wrapper (SendFileTo.MAPI): there is no MAPI mail client here.
-' It hands the composed message to the system's mail handler as a mailto: URI: through the shell
-' (Windows), else through xdg-open, since Mono's Process.Start hands no address to an opener.
+' It hands the composed message to the system's mail handler as a mailto: URI, through the
+' program's opener for addresses (Adresse_oeffnen).
 Namespace SendFileTo
 
     Public Class MAPI
@@ -21,12 +21,7 @@ Namespace SendFileTo
                 "?subject=" & System.Uri.EscapeDataString(strSubject) &
                 "&body=" & System.Uri.EscapeDataString(strBody.Replace(ControlChars.Cr, vbCrLf))
             Try
-                Process.Start(uri)
-                Return 0
-            Catch ex As Exception
-            End Try
-            Try
-                Process.Start("xdg-open", """" & uri & """")
+                Adresse_oeffnen(uri)
                 Return 0
             Catch ex As Exception
                 Return 1

@@ -48,20 +48,9 @@ Public Class ExtrasTests
     <Fact>
     Public Sub Registration_request_checks_the_fields_and_hands_the_mail_to_the_mail_handler()
         If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
-        Dim protokoll = Path.GetTempFileName()
-        Dim pfad = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", Path.Combine(wurzel, "stubs", "xdg-open") & ":" & pfad)
-        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", protokoll)
-        Try
-            Registrierung()
-            Dim mail = File.ReadAllText(protokoll)
-            Assert.StartsWith("mailto:activation@vendor.example?subject=Freischaltkey%20configo&body=Firma%3A%20Elektro%20Muster", mail)
-            Assert.Contains("PSI%3A%204711", mail)
-        Finally
-            Environment.SetEnvironmentVariable("PATH", pfad)
-            Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Nothing)
-            File.Delete(protokoll)
-        End Try
+        Dim mail = Geoeffnet(AddressOf Registrierung)
+        Assert.StartsWith("mailto:activation@vendor.example?subject=Freischaltkey%20configo&body=Firma%3A%20Elektro%20Muster", mail)
+        Assert.Contains("PSI%3A%204711", mail)
     End Sub
 
     Private Shared Sub Registrierung()
@@ -85,7 +74,6 @@ Public Class ExtrasTests
                  End Sub)
         Klick(reg.OK_Button)
         Zu(reg)
-        Assert.True(Warten(Function() File.ReadAllText(Environment.GetEnvironmentVariable("XDG_OPEN_LOG")).Contains(vbLf)))
         Klick(info.b_abbrechen)
         Zu(info)
         Abbrechen(start, programm)
@@ -93,27 +81,27 @@ Public Class ExtrasTests
 
     ''' <summary>
     ''' "Registrieren und Seriennummer auslesen" without an interface asks whether to go on without
-    ''' a serial number; Cancel keeps the start window. Hilfe › Hilfe hands the help address to
-    ''' Process.Start, which Mono 6.8 hands to no opener: it fails with Win32Exception.
+    ''' a serial number; OK hands the request page to the system's opener (here the recording
+    ''' xdg-open of stubs/) and keeps the start window. Hilfe › Hilfe hands over the help page.
     ''' </summary>
     <Fact>
     Public Sub Registrieren_asks_without_an_interface_and_Hilfe_hands_its_address_to_the_system()
         If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
-        Links()
+        Assert.Equal("https://www.hersteller.example/service/freischaltcode-fuer-software-configo-fbi1210/?no_cache=1" & vbLf &
+                     "http://support-forum.example/download/online-help/" & vbLf, Geoeffnet(AddressOf Links, 2))
     End Sub
 
     Private Shared Sub Links()
         Dim programm = Programmstart()
         Dim start = Startfenster()
         Klick(start.b_reg)
-        Assert.Contains("Kein Interface gefunden", Antworten("Cancel"))
+        Assert.Contains("Kein Interface gefunden", Antworten("OK"))
         Assert.True(start.Visible)
 
         Klick(start.b_demo)
         Klick(Fenster(Of dialog_register_info)().b_demo)
         Dim haupt = Fenster(Of form_main)()
-        Dim fehler = Assert.ThrowsAny(Of Exception)(Sub() Auf(haupt, Sub() haupt.HilfelinkToolStripMenuItem.PerformClick()))
-        Assert.IsType(Of ComponentModel.Win32Exception)(If(fehler.InnerException, fehler))
+        Auf(haupt, Sub() haupt.HilfelinkToolStripMenuItem.PerformClick())
         haupt.BeginInvoke(New Action(AddressOf haupt.BeendenToolStripMenuItem.PerformClick))
         Assert.True(programm.Join(15000), "the program did not end")
     End Sub
@@ -261,8 +249,7 @@ Public Class ExtrasTests
     ''' <summary>
     ''' FBI6119 window: 'Passwort "User"' checks the old password (empty in the default image) and
     ''' writes the new one, zero-terminated, from byte 216 of page 0; FBI6131 keeps its password on
-    ''' page 15. "Webinterface" hands http://(IP) to Process.Start, which Mono 6.8 hands to no
-    ''' opener: it fails with Win32Exception.
+    ''' page 15. "Webinterface" hands http://(IP) to the system's opener.
     ''' </summary>
     <Fact>
     Public Sub FBI61xx_windows_change_the_password_and_open_the_web_interface()
@@ -282,8 +269,7 @@ Public Class ExtrasTests
         Assert.Equal("geheim" & Chr(0), String.Concat(Enumerable.Range(216, 7).Select(Function(i) Chr(fbi6119.o_stoarage.get_byte(0, CStr(i))))))
 
         Auf(w, Sub() w.Ipfeld1.Text = "192.168.0.10")
-        Dim fehler = Assert.ThrowsAny(Of Exception)(Sub() Auf(w, Sub() w.b_webinterface.PerformClick()))
-        Assert.IsType(Of ComponentModel.Win32Exception)(If(fehler.InnerException, fehler))
+        Assert.Equal("http://192.168.0.10" & vbLf, Geoeffnet(Sub() Auf(w, Sub() w.b_webinterface.PerformClick())))
         Auf(w, AddressOf w.Close)
 
         Auf(haupt, Sub() fbi6131.display(haupt.o_projektliste(name)))

@@ -183,6 +183,26 @@ Public Module Ui
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs an action with the recording opener of stubs/xdg-open first on PATH and returns the
+    ''' addresses it was handed, once there are as many as asked for.
+    ''' </summary>
+    Public Function Geoeffnet(ByVal aktion As Action, Optional ByVal anzahl As Integer = 1) As String
+        Dim protokoll = IO.Path.GetTempFileName()
+        Dim pfad = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "xdg-open")) & ":" & pfad)
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", protokoll)
+        Try
+            aktion()
+            Warten(Function() IO.File.ReadAllText(protokoll).Split(ControlChars.Lf).Length > anzahl)
+            Return IO.File.ReadAllText(protokoll)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", pfad)
+            Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Nothing)
+            IO.File.Delete(protokoll)
+        End Try
+    End Function
+
     ''' <summary>Starts the program as its Main does.</summary>
     Public Function Programmstart() As Thread
         Dim programm As New Thread(Sub() CymeLin.My.MyApplication.Main(New String() {}))

@@ -41,6 +41,10 @@ Partial Public Class form_main
 
     End Sub
     Private Function GetUSBPortName() As String
+        ' Mono has no WMI: there the USB serial devices among the port names stand for them.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Return String.Concat(SerialPort.GetPortNames().Where(Function(p) p.Contains("ttyUSB") Or p.Contains("ttyACM")).Select(Function(p) p & ", "))
+        End If
         Try
 
             Dim usbPort As Object = ""
@@ -54,9 +58,6 @@ Partial Public Class form_main
             Return usbPort
         Catch e As ManagementException
             MsgBox(e.Message)
-        Catch e As Exception
-            ' Mono has no WMI; the port is then chosen under Extras › Optionen.
-            Return ""
         End Try
 
     End Function

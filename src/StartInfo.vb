@@ -243,7 +243,8 @@ Public Class StartInfo
                                 dialog_updateinfo.l_aktVersion.Text = version
 
                                 If dialog_updateinfo.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                    My.Computer.Network.DownloadFile("http://forum.hersteller.example/download/configo/" & download_file, System.IO.Path.GetTempPath & download_file, "", "", True, 5000, True)
+                                    ' Mono's progress dialog for the download fails; there it downloads without one.
+                                    My.Computer.Network.DownloadFile("http://forum.hersteller.example/download/configo/" & download_file, System.IO.Path.GetTempPath & download_file, "", "", Type.GetType("Mono.Runtime") Is Nothing, 5000, True)
                                     Shell(System.IO.Path.GetTempPath & download_file)
                                     Application.Exit()
 

@@ -114,9 +114,61 @@ Public Class ExtrasTests
     <Fact>
     Public Sub Update_check_offers_the_newer_setup_file_and_spaeter_goes_on()
         If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
+        Mit_Downloadseite(Sub(ordner) File.WriteAllText(Path.Combine(ordner, "configo_setup1_13_0_0.exe"), "setup"), AddressOf Aktualisierung)
+    End Sub
+
+    ''' <summary>
+    ''' "aktualisieren" downloads the setup file into the temp folder, runs it and ends the
+    ''' program. The setup file here is a small program that leaves a mark when it runs.
+    ''' </summary>
+    <Fact>
+    Public Sub Update_aktualisieren_downloads_the_setup_file_and_runs_it()
+        If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
+        Dim marke = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
+        Dim geladen = Path.Combine(Path.GetTempPath, "configo_setup1_13_0_0.exe")
+        File.Delete(geladen)
+        Dim angeboten As Byte() = Nothing
+        Try
+            Mit_Downloadseite(Sub(ordner)
+                                  Setup_schreiben(ordner, "configo_setup1_13_0_0.exe", marke)
+                                  angeboten = File.ReadAllBytes(Path.Combine(ordner, "configo_setup1_13_0_0.exe"))
+                              End Sub,
+                              Sub()
+                                  Dim programm = Programmstart()
+                                  Klick(Fenster(Of dialog_updateinfo)(30).b_update)
+                                  Assert.True(Warten(Function() File.Exists(marke), 60), "the setup file did not run")
+                                  Assert.True(programm.Join(15000), "the program did not end")
+                              End Sub)
+            Assert.Equal(angeboten, File.ReadAllBytes(geladen))
+        Finally
+            File.Delete(geladen)
+            File.Delete(marke)
+        End Try
+    End Sub
+
+    ''' <summary>A setup program that writes the word "setup" to marke when it runs.</summary>
+    Private Shared Sub Setup_schreiben(ByVal ordner As String, ByVal datei As String, ByVal marke As String)
+        Dim bau = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("setup"), Reflection.Emit.AssemblyBuilderAccess.Save, ordner)
+        Dim typ = bau.DefineDynamicModule("setup", datei).DefineType("Setup")
+        Dim main = typ.DefineMethod("Main", Reflection.MethodAttributes.Public Or Reflection.MethodAttributes.Static)
+        Dim il = main.GetILGenerator()
+        il.Emit(Reflection.Emit.OpCodes.Ldstr, marke)
+        il.Emit(Reflection.Emit.OpCodes.Ldstr, "setup")
+        il.Emit(Reflection.Emit.OpCodes.Call, GetType(File).GetMethod("WriteAllText", {GetType(String), GetType(String)}))
+        il.Emit(Reflection.Emit.OpCodes.Ret)
+        typ.CreateType()
+        bau.SetEntryPoint(main)
+        bau.Save(datei)
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action against the download page of stubs/UpdateServer (reached through
+    ''' http_proxy), serving a folder that fuellen fills.
+    ''' </summary>
+    Private Shared Sub Mit_Downloadseite(ByVal fuellen As Action(Of String), ByVal aktion As Action)
         Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(ordner)
-        File.WriteAllText(Path.Combine(ordner, "configo_setup1_13_0_0.exe"), "setup")
+        fuellen(ordner)
         Dim bau = Process.Start(New ProcessStartInfo("dotnet", "build -nologo -v q """ & Path.Combine(wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """") With {.UseShellExecute = False})
         bau.WaitForExit()
         Assert.Equal(0, bau.ExitCode)
@@ -128,7 +180,7 @@ Public Class ExtrasTests
         Try
             Assert.StartsWith("Download-Seite", server.StandardOutput.ReadLine())
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
-            Aktualisierung()
+            aktion()
         Finally
             Environment.SetEnvironmentVariable("http_proxy", Nothing)
             server.Kill()

@@ -13,10 +13,13 @@ Public Class DataFilesTests
         Assert.True(speicher.selected)
     End Sub
 
-    ''' <summary>Runs in a fresh application domain, because the language table is read once per process.</summary>
-    Private Shared Sub Englisch()
+    ''' <summary>
+    ''' Some texts in the language that the domain's data "lang" names, English without it. Runs in
+    ''' a fresh application domain, because the language table is read once per process.
+    ''' </summary>
+    Private Shared Sub Texte_in_Sprache()
         CymeLin.My.MySettings.Default.languser = False
-        CymeLin.My.MySettings.Default.lang = "en"
+        CymeLin.My.MySettings.Default.lang = If(AppDomain.CurrentDomain.GetData("lang"), "en")
         AppDomain.CurrentDomain.SetData("texte", {
             Module_MultiLanguage.set_string(44, "Englisch"),
             Module_MultiLanguage.set_string(1628, "{device1} zu {device2} konfigurieren"),
@@ -28,7 +31,7 @@ Public Class DataFilesTests
     Public Sub The_English_table_and_monitor_texts_are_used_with_language_en()
         Dim domain = AppDomain.CreateDomain("Englisch", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Try
-            domain.DoCallBack(AddressOf Englisch)
+            domain.DoCallBack(AddressOf Texte_in_Sprache)
             Dim texte As String() = domain.GetData("texte")
             Assert.Equal("English", texte(0))
             Assert.Equal("Configure {device1} as {device2}", texte(1))
@@ -38,6 +41,42 @@ Public Class DataFilesTests
         Finally
             AppDomain.Unload(domain)
         End Try
+    End Sub
+
+    ''' <summary>Sprache › Italienisch: the Italian table gives the texts.</summary>
+    <Fact>
+    Public Sub The_Italian_table_is_used_with_language_it()
+        Dim domain = AppDomain.CreateDomain("Italienisch", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domain.SetData("lang", "it")
+            domain.DoCallBack(AddressOf Texte_in_Sprache)
+            Dim texte As String() = domain.GetData("texte")
+            Assert.Equal("Inglese", texte(0))
+            Assert.Equal("Configura {device1} come {device2}", texte(1))
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Devices added by hand open as the type that was added, as their default images say: an
+    ''' FBO1100 Typ 16, 32 or 64 shows its type, a BVS30 stays a BVS30.
+    ''' </summary>
+    <Fact>
+    Public Sub Devices_added_by_hand_open_as_the_type_that_was_added()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = ExtrasTests.Projekt(haupt, "Vorlagen")
+        For Each typ In {"16", "32", "64"}
+            Dim fbo = ExtrasTests.Hinzufuegen(haupt, name, "FBO1100 Typ " & typ, "5" & typ)
+            Auf(haupt, Sub() fbo.display(haupt.o_projektliste(name)))
+            Dim fenster = DirectCast(fbo.myfenster, dialog_fbo1100)
+            Assert.Equal(typ, Ui.Run(Function() fenster.cbox_typ.Text))
+            Auf(fenster, AddressOf fenster.Close)
+        Next
+        Dim bvs = ExtrasTests.Hinzufuegen(haupt, name, "BVS30", "600")
+        Auf(haupt, Sub() bvs.display(haupt.o_projektliste(name)))
+        Assert.Equal("BVS30:", Ui.Run(Function() bvs.s_name))
+        Auf(bvs.myfenster, AddressOf bvs.myfenster.Close)
     End Sub
 
     ''' <summary>

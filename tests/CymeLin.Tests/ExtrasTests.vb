@@ -199,7 +199,7 @@ Public Class ExtrasTests
     End Sub
 
     ''' <summary>Adds a device through the main window's "hinzufügen", as a user does.</summary>
-    Private Shared Function Hinzufuegen(ByVal haupt As form_main, ByVal projekt As String, ByVal typ As String, ByVal sn As String) As obdavio_device
+    Friend Shared Function Hinzufuegen(ByVal haupt As form_main, ByVal projekt As String, ByVal typ As String, ByVal sn As String) As obdavio_device
         haupt.BeginInvoke(New Action(AddressOf haupt.HinzufügenToolStripMenuItem.PerformClick))
         Dim dialog = Fenster(Of dialog_add_device)()
         Dim geraet As obdavio_device = Nothing
@@ -279,7 +279,7 @@ Public Class ExtrasTests
         Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem))
     End Sub
 
-    Private Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String
+    Friend Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String
         Dim name = anfang & Guid.NewGuid.ToString("N").Substring(0, 6)
         Auf(haupt, Sub()
                        haupt.o_projektliste.Add(New obdavio_project(name, "default"), name)

@@ -325,6 +325,14 @@ Option Compare Text
         End If
 
 
+        ' Mono shows the print preview modal by disabling every other form, and with them all
+        ' their controls; while the window is read, it and the main window are enabled, as on .NET.
+        Dim gesperrt As Boolean = controlcontainer Is Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not form_main.Enabled
+        If gesperrt Then
+            form_main.Enabled = True
+            Me.myfenster.Enabled = True
+        End If
+
         ' The header is written only on the top-level call. Recursive calls for tab pages, group
         ' boxes and panels always pass their container.
         If controlcontainer Is Nothing Then
@@ -639,6 +647,7 @@ Option Compare Text
             Me.myfenster.Close()
 
         End If
+        If gesperrt Then form_main.Enabled = False
         Return r
     End Function
 End Class

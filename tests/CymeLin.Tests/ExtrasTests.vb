@@ -224,12 +224,18 @@ Public Class ExtrasTests
 
     ''' <summary>
     ''' Runs a print entry: OK in the print dialog, then waits until the preview has printed every
-    ''' page, and closes it. Returns the devices whose windows printMe opened, in order.
+    ''' page, and closes it. Returns the devices whose windows printMe opened, in order, and adds
+    ''' the printed text of each to texte.
     ''' </summary>
-    Private Shared Function Vorschau(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem) As List(Of obdavio_device)
+    Private Shared Function Vorschau(ByVal haupt As form_main, ByVal eintrag As ToolStripMenuItem, Optional ByVal texte As List(Of String) = Nothing) As List(Of obdavio_device)
         Dim gedruckt As New List(Of obdavio_device)
         Dim fertig As New ManualResetEvent(False)
-        Dim seite As Drawing.Printing.PrintPageEventHandler = Sub(s, e) If Not gedruckt.Contains(haupt.activeDialogDevice) Then gedruckt.Add(haupt.activeDialogDevice)
+        Dim zeilen = GetType(form_main).GetField("printArray", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim seite As Drawing.Printing.PrintPageEventHandler = Sub(s, e)
+                                                                  If gedruckt.Contains(haupt.activeDialogDevice) Then Return
+                                                                  gedruckt.Add(haupt.activeDialogDevice)
+                                                                  If texte IsNot Nothing Then texte.Add(String.Join(vbLf, CType(zeilen.GetValue(haupt), String())))
+                                                              End Sub
         Dim ende As Drawing.Printing.PrintEventHandler = Sub(s, e) fertig.Set()
         AddHandler haupt.PrintDocument1.PrintPage, seite
         AddHandler haupt.PrintDocument1.EndPrint, ende
@@ -260,7 +266,7 @@ Public Class ExtrasTests
 
     ''' <summary>
     ''' "Projekt drucken" previews every device of the project, each read off its window by
-    ''' printMe; "drucken" on a device previews that device alone.
+    ''' printMe; "drucken" on a device previews that device alone, with its settings.
     ''' </summary>
     <Fact>
     Public Sub Printing_a_project_previews_every_device_and_printing_a_device_that_one()
@@ -276,7 +282,12 @@ Public Class ExtrasTests
         Assert.Equal(geraete, Vorschau(haupt, haupt.ProjektDruckenToolStripMenuItem))
 
         Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:202"))
-        Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem))
+        Dim texte As New List(Of String)
+        Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem, texte))
+        Assert.Contains("Programmiersperre: nicht aktiviert", texte(0))
+        Assert.Contains("Ein-/ Ausschalter: aktiviert", texte(0))
+        Assert.Contains("Anzugsverzögerung: deaktiviert", texte(0))
+        Assert.Contains(vbCrLf & "Version" & vbCrLf & "nicht ausgelesen" & vbCrLf, texte(0))
     End Sub
 
     Friend Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String

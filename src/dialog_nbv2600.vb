@@ -245,8 +245,12 @@ Public Class dialog_nbv2600
 
     Private Sub b_protokoll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_protokoll.Click
         dialog_light_protocol.tb_melderprotokoll = tb_lichtschaltprotokoll
+        Dim vorher As String = tb_lichtschaltprotokoll.Text
         If dialog_light_protocol.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Runs the same padding and storage write as leaving the box.
+            ' Runs the same padding and storage write as leaving the box, compared with the text
+            ' from before the dialog: Mono gives the focus back to the box, whose Enter handler
+            ' has already taken the new text.
+            oldprotokoll = vorher
             tb_direktprotokoll1_Leave(tb_lichtschaltprotokoll, e)
         End If
     End Sub

@@ -345,6 +345,30 @@ Public Class ExtrasTests
         Auf(w2, AddressOf w2.Close)
     End Sub
 
+    ''' <summary>
+    ''' NBV2600 "Protokoll eingeben": the light function for address 5 goes into the telegram box
+    ''' (1285) and into the image, value in bytes 3-4 and mask in bytes 7-8.
+    ''' </summary>
+    <Fact>
+    Public Sub NBV2600_protocol_dialog_stores_the_telegram()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = Projekt(haupt, "NBV")
+        Dim nbv = Hinzufuegen(haupt, name, "NBV2600", "303")
+        Auf(haupt, Sub() nbv.display(haupt.o_projektliste(name)))
+        Dim w = DirectCast(nbv.myfenster, dialog_nbv2600)
+        Auf(w, Sub() w.cb_LightRelais.Checked = True)
+        Klick(w.b_protokoll)
+        Dim dialog = Fenster(Of dialog_light_protocol)()
+        Auf(dialog, Sub()
+                        dialog.r_licht.Checked = True
+                        dialog.AddressSelector.SelectedIndex = 5
+                    End Sub)
+        Klick(dialog.OK_Button)
+        Zu(dialog)
+        Assert.Equal({"1285", "12 85 00 00 FF FF 00 00"}, Ui.Run(Function() {w.tb_lichtschaltprotokoll.Text, String.Join(" ", Enumerable.Range(3, 8).Select(Function(i) CInt(nbv.o_stoarage.get_byte(0, CStr(i))).ToString("X2")))}))
+        Auf(w, AddressOf w.Close)
+    End Sub
+
     ''' <summary>Drags a tree node onto another through the tree's own drag handlers.</summary>
     Private Shared Sub Ziehen(ByVal haupt As form_main, ByVal knoten As TreeNode, ByVal ziel As TreeNode)
         Dim baum = haupt.TreeView1

@@ -10,6 +10,11 @@ Public Class dialog_voltmeter
         Me.Close()
     End Sub
 
+    Private Sub dialog_voltmeter_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        ' The closed dialog stays alive; it polls only while it is shown.
+        Timer1.Enabled = Me.Visible
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Runs every 1000 ms. The 500 ms sleep blocks the UI thread while the reply arrives in
         ' s_TraceBuf.

@@ -255,12 +255,8 @@ Public Class ExtrasTests
             RemoveHandler haupt.PrintDocument1.PrintPage, seite
             RemoveHandler haupt.PrintDocument1.EndPrint, ende
         End Try
-        ' Mono does not close a window while the modal preview disables it; printMe's windows stay.
-        Auf(haupt, Sub()
-                       For Each g In gedruckt.Where(Function(d) d.is_visible)
-                           g.myfenster.Close()
-                       Next
-                   End Sub)
+        ' printMe closes the windows it opened.
+        Assert.False(gedruckt.Any(Function(d) d.is_visible))
         Return gedruckt
     End Function
 

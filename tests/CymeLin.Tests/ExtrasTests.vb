@@ -11,6 +11,8 @@ Imports CymeLin
 Public Class ExtrasTests
 
     Private Shared ReadOnly wurzel As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+    ''' <summary>The setup file that the download-page stand-in offers, newer than the program.</summary>
+    Private Const Setup_datei As String = "configo_setup1_13_0_0.exe"
 
     ''' <summary>The start window once it offers the demo (no key here).</summary>
     Private Shared Function Startfenster() As StartInfo
@@ -114,7 +116,7 @@ Public Class ExtrasTests
     <Fact>
     Public Sub Update_check_offers_the_newer_setup_file_and_spaeter_goes_on()
         If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
-        Mit_Downloadseite(Sub(ordner) File.WriteAllText(Path.Combine(ordner, "configo_setup1_13_0_0.exe"), "setup"), AddressOf Aktualisierung)
+        Mit_Downloadseite(Sub(ordner) File.WriteAllText(Path.Combine(ordner, Setup_datei), "setup"), AddressOf Aktualisierung)
     End Sub
 
     ''' <summary>
@@ -125,13 +127,13 @@ Public Class ExtrasTests
     Public Sub Update_aktualisieren_downloads_the_setup_file_and_runs_it()
         If Not Eigener_Lauf(GetType(ExtrasTests)) Then Return
         Dim marke = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
-        Dim geladen = Path.Combine(Path.GetTempPath, "configo_setup1_13_0_0.exe")
+        Dim geladen = Path.Combine(Path.GetTempPath, Setup_datei)
         File.Delete(geladen)
         Dim angeboten As Byte() = Nothing
         Try
             Mit_Downloadseite(Sub(ordner)
-                                  Setup_schreiben(ordner, "configo_setup1_13_0_0.exe", marke)
-                                  angeboten = File.ReadAllBytes(Path.Combine(ordner, "configo_setup1_13_0_0.exe"))
+                                  Setup_schreiben(ordner, marke)
+                                  angeboten = File.ReadAllBytes(Path.Combine(ordner, Setup_datei))
                               End Sub,
                               Sub()
                                   Dim programm = Programmstart()
@@ -147,9 +149,9 @@ Public Class ExtrasTests
     End Sub
 
     ''' <summary>A setup program that writes the word "setup" to marke when it runs.</summary>
-    Private Shared Sub Setup_schreiben(ByVal ordner As String, ByVal datei As String, ByVal marke As String)
+    Private Shared Sub Setup_schreiben(ByVal ordner As String, ByVal marke As String)
         Dim bau = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("setup"), Reflection.Emit.AssemblyBuilderAccess.Save, ordner)
-        Dim typ = bau.DefineDynamicModule("setup", datei).DefineType("Setup")
+        Dim typ = bau.DefineDynamicModule("setup", Setup_datei).DefineType("Setup")
         Dim main = typ.DefineMethod("Main", Reflection.MethodAttributes.Public Or Reflection.MethodAttributes.Static)
         Dim il = main.GetILGenerator()
         il.Emit(Reflection.Emit.OpCodes.Ldstr, marke)
@@ -158,7 +160,7 @@ Public Class ExtrasTests
         il.Emit(Reflection.Emit.OpCodes.Ret)
         typ.CreateType()
         bau.SetEntryPoint(main)
-        bau.Save(datei)
+        bau.Save(Setup_datei)
     End Sub
 
     ''' <summary>
@@ -169,9 +171,7 @@ Public Class ExtrasTests
         Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(ordner)
         fuellen(ordner)
-        Dim bau = Process.Start(New ProcessStartInfo("dotnet", "build -nologo -v q """ & Path.Combine(wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """") With {.UseShellExecute = False})
-        bau.WaitForExit()
-        Assert.Equal(0, bau.ExitCode)
+        Ausfuehren("dotnet", "build -nologo -v q """ & Path.Combine(wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """")
         Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         frei.Start()
         Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port

@@ -78,11 +78,21 @@ Public Module Ui
     Public Function Fenster(Of T As Form)(Optional ByVal sekunden As Integer = 15, Optional ByVal auf_thread As Thread = Nothing) As T
         Dim gefunden As T = Nothing
         Warten(Function()
-                   gefunden = Offen().OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (auf_thread Is Nothing OrElse f.Invoke(Function() Thread.CurrentThread) Is auf_thread))
+                   gefunden = Offen().OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Geladen(f) AndAlso (auf_thread Is Nothing OrElse f.Invoke(Function() Thread.CurrentThread) Is auf_thread))
                    Return gefunden IsNot Nothing
                End Function, sekunden)
         Assert.True(gefunden IsNot Nothing, GetType(T).Name & " did not open")
         Return gefunden
+    End Function
+
+    ''' <summary>
+    ''' Mono makes a window Visible before its Load runs, and maps its child windows in between in a
+    ''' message loop of its own, where a test's Invoke may run first: the window counts as open once
+    ''' Mono's private is_loaded is set.
+    ''' </summary>
+    Private Function Geladen(ByVal f As Form) As Boolean
+        Dim feld = GetType(Form).GetField("is_loaded", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return feld Is Nothing OrElse CBool(feld.GetValue(f))
     End Function
 
     ''' <summary>Clicks a button of the window that owns it, without waiting for the click to end.</summary>
@@ -151,10 +161,14 @@ Public Module Ui
             lauf.BeginOutputReadLine()
             lauf.BeginErrorReadLine()
             ' After its summary a run may still wait in the program's closing question; it is ended.
-            Warten(Function() lauf.HasExited OrElse Text_von(ausgabe).Contains("Total: "), 300)
+            ' The results stand before "Finished:": the summary follows the unloading of the run's
+            ' application domain, which can hang on the program's threads, and then is not awaited.
+            Warten(Function() lauf.HasExited OrElse Text_von(ausgabe).Contains("Finished:"), 300)
+            Warten(Function() lauf.HasExited OrElse Text_von(ausgabe).Contains("Total: "), 30)
             If Not lauf.WaitForExit(5000) Then lauf.Kill()
         End Using
-        Assert.True(Text_von(ausgabe).Contains("Total: 1, Errors: 0, Failed: 0"), Text_von(ausgabe))
+        Dim ausgang = Text_von(ausgabe)
+        Assert.True(If(ausgang.Contains("Total: "), ausgang.Contains("Total: 1, Errors: 0, Failed: 0"), ausgang.Contains("Finished:") AndAlso Not ausgang.Contains("[FAIL]")), ausgang)
         Return False
     End Function
 

@@ -188,7 +188,7 @@ Public Class AccessTests
     <Fact>
     Public Sub A_key_read_from_the_key_reader_lands_in_the_project_list()
         If Environment.GetEnvironmentVariable("CYMELIN_PROGRAMMLAUF") <> "1" Then
-            Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs"))
+            Dim stubs = IO.Path.Combine(Wurzel, "stubs")
             Ausfuehren("dotnet", "build """ & IO.Path.Combine(stubs, "KeyReader", "KeyReader.vbproj") & """ -o KeyReader -nologo -v q")
             Eigener_Lauf(GetType(AccessTests), vorladen:=BusTests.Shim_gebaut())
             Return

@@ -10,7 +10,6 @@ Imports CymeLin
 ''' </summary>
 Public Class ExtrasTests
 
-    Private Shared ReadOnly wurzel As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
     ''' <summary>The setup file that the download-page stand-in offers, newer than the program.</summary>
     Private Const Setup_datei As String = "configo_setup1_13_0_0.exe"
 
@@ -171,12 +170,12 @@ Public Class ExtrasTests
         Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(ordner)
         fuellen(ordner)
-        Ausfuehren("dotnet", "build -nologo -v q """ & Path.Combine(wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """")
+        Ausfuehren("dotnet", "build -nologo -v q """ & Path.Combine(Wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """")
         Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         frei.Start()
         Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
         frei.Stop()
-        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(wurzel, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe") & """ " & port & " """ & ordner & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Wurzel, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe") & """ " & port & " """ & ordner & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
             Assert.StartsWith("Download-Seite", server.StandardOutput.ReadLine())
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")

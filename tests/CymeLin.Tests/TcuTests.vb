@@ -34,7 +34,7 @@ Public Class TcuTests
         frei.Start()
         Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
         frei.Stop()
-        Dim ordner = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "camera"))
+        Dim ordner = IO.Path.Combine(Wurzel, "stubs", "camera")
         Process.Start(New ProcessStartInfo("dotnet", "build """ & ordner & """ -nologo -v q") With {.UseShellExecute = False}).WaitForExit()
         Dim prozess = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(ordner, "bin", "Debug", "net48", "camera.exe") & """ " & port & " 60") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try

@@ -6,6 +6,9 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
 
+    ''' <summary>The repository's folder, above the tests' build output.</summary>
+    Public ReadOnly Wurzel As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+
     Private ui_thread As Thread
     Private marshal As Control
 
@@ -204,7 +207,7 @@ Public Module Ui
     Public Function Geoeffnet(ByVal aktion As Action, Optional ByVal anzahl As Integer = 1) As String
         Dim protokoll = IO.Path.GetTempFileName()
         Dim pfad = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "xdg-open")) & ":" & pfad)
+        Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(Wurzel, "stubs", "xdg-open") & ":" & pfad)
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", protokoll)
         Try
             aktion()

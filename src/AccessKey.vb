@@ -224,7 +224,7 @@ Public Class AccessKey
         If MyLeser.Contains(sn) Then
             ret = ret & " --> "
             Dim button As Object = Funktion_auslesen(sn)
-            If button = 0 Then
+            If button IsNot Nothing AndAlso button = 0 Then
                 ret = ret & set_string(756, "Türöffner mit AS-Adresse")
             ElseIf button = 1 Then
                 ret = ret & set_string(757, "Steuerfunktion 1 mit eigener Seriennummer")

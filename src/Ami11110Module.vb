@@ -103,7 +103,7 @@ Public Class Ami11110Module
     Sub registerModul(ByVal modulSN As Integer)
         ' Leaves without change when the serial number is already stored, so a module is not
         ' registered twice.
-        For i As Int16 = 16 To 240
+        For i As Int16 = 16 To 240 Step 16
             If Bin2Dec(o_stoarage.get_bits(1, (i + 1), 7, 24)) = modulSN Then Exit Sub
         Next
 
@@ -122,7 +122,7 @@ Public Class Ami11110Module
     Sub deregisterModul(ByVal modulSN As Integer)
         ' Every matching slot is cleared, not just the first. Setting bytes i to i+15 to 255 makes
         ' the serial field at i+1 read 16777215, so registerModul sees the slot as free again.
-        For i As Int16 = 16 To 240
+        For i As Int16 = 16 To 240 Step 16
             If Bin2Dec(o_stoarage.get_bits(1, (i + 1), 7, 24)) = modulSN Then
                 For ii As Int16 = 0 To 15
                     o_stoarage.set_byte(1, i + ii, 255, True)

@@ -118,6 +118,26 @@ Public Class AmiTests
         Assert.True(station.o_stoarage.get_bit(15, "0", 0))
         Schliessen(station)
     End Sub
+    ''' <summary>
+    ''' Module serials stand in 16-byte slots from byte 16 of page 1. 66303 (01 02 FF) also reads from
+    ''' byte 34 on once slot 32 holds 258 (00 01 02): it neither clears that slot nor counts as stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Ami11110_keeps_each_module_serial_in_its_own_slot()
+        Dim station = Ui.Run(Function()
+                                 Dim s As New Ami11110Module(New obdavio_device)
+                                 s.standard()
+                                 Return s
+                             End Function)
+        Ui.Run(Sub()
+                   station.registerModul(66303)
+                   station.registerModul(258)
+                   station.deregisterModul(66303)
+                   Assert.Equal(258, Bin2Dec(station.o_stoarage.get_bits(1, 33, 7, 24)))
+                   station.registerModul(66303)
+                   Assert.Equal(66303, Bin2Dec(station.o_stoarage.get_bits(1, 17, 7, 24)))
+               End Sub)
+    End Sub
     ''' <summary>An AMI11110 with an AMI11603 display module, its entry tab shown.</summary>
     Private Shared Function Station_mit_Display(Optional ByVal projekt As obdavio_project = Nothing) As Ami11110Module
         Dim station = Oeffnen(Function(d) New Ami11110Module(d), projekt)

@@ -96,6 +96,9 @@ Public Class AmiLayoutModul
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        Do While Panel1.Controls.Count > 0
+            Panel1.Controls(0).Dispose()
+        Loop
         Panel1.Controls.Clear()
         ' The array keeps only 0 to 6. For the station and modules it is reset to 0 below, and
         ' their place is held in x_position/y_position or the item's indexX/indexY.
@@ -243,6 +246,8 @@ Public Class AmiLayoutModul
         ''' top nibble is 0000.
         ''' </summary>
         Sub addtooltip()
+            ' A button disposed by a new combo choice may still be the owner of an open editor.
+            If IsDisposed Then Exit Sub
             Dim erstesbyte = mywindow.myowner.o_stoarage.get_bits(i_side, i_byte, 7, 4)
             If erstesbyte = "0001" Then
                 toolTip1.SetToolTip(Me, set_string(196, "Licht"))
@@ -291,6 +296,11 @@ Public Class AmiLayoutModul
             Else
                 Me.BorderStyle = BorderStyle.FixedSingle
             End If
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then toolTip1.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Private Sub seriennummer_DragDrop(ByVal sender As Object, _

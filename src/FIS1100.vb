@@ -83,29 +83,29 @@ Public Class dialog_fis1100
     End Sub
 
     Private Sub tb_sn_kanal1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_sn_kanal1.Leave
-        If tb_sn_kanal1.Text.Length = 0 Then
-            ' An empty box is stored as 0, because CLng would throw on an empty string.
+        If Not Long.TryParse(tb_sn_kanal1.Text, Nothing) Then
+            ' An empty or non-numeric box is stored as 0, because CLng would throw on it.
             tb_sn_kanal1.Text = 0
         End If
         myowner.o_stoarage.set_bits(0, 8, 7, "0000" & Dec2Bin(CLng(tb_sn_kanal1.Text)), 24)
     End Sub
 
     Private Sub tb_sn_kanal2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_sn_kanal2.Leave
-        If tb_sn_kanal2.Text.Length = 0 Then
+        If Not Long.TryParse(tb_sn_kanal2.Text, Nothing) Then
             tb_sn_kanal2.Text = 0
         End If
         myowner.o_stoarage.set_bits(0, 11, 7, "0000" & Dec2Bin(CLng(tb_sn_kanal2.Text)), 24)
     End Sub
 
     Private Sub tb_sn_kanal3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_sn_kanal3.Leave
-        If tb_sn_kanal3.Text.Length = 0 Then
+        If Not Long.TryParse(tb_sn_kanal3.Text, Nothing) Then
             tb_sn_kanal3.Text = 0
         End If
         myowner.o_stoarage.set_bits(0, 14, 7, "0000" & Dec2Bin(CLng(tb_sn_kanal3.Text)), 24)
     End Sub
 
     Private Sub tb_sn_kanal4_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_sn_kanal4.Leave
-        If tb_sn_kanal4.Text.Length = 0 Then
+        If Not Long.TryParse(tb_sn_kanal4.Text, Nothing) Then
             tb_sn_kanal4.Text = 0
         End If
         myowner.o_stoarage.set_bits(0, 17, 7, "0000" & Dec2Bin(CLng(tb_sn_kanal4.Text)), 24)

@@ -131,7 +131,7 @@ Public Class FVU_dev
     End Sub
     Private Sub As_combobox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles As_combobox2.SelectedIndexChanged
         myowner.kameranames(TextBox2.Tag, 2) = As_combobox2.SelectedIndex
-        If As_combobox2.SelectedIndex = As_combobox2.Items.Count - 2 Then
+        If As_combobox2.SelectedIndex = As_combobox2.Items.Count - 1 Then
             ASwasChaged(TextBox2.Text, 255)
         Else
             ASwasChaged(TextBox2.Text, As_combobox2.SelectedIndex)
@@ -139,7 +139,7 @@ Public Class FVU_dev
     End Sub
     Private Sub As_combobox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles As_combobox3.SelectedIndexChanged
         myowner.kameranames(TextBox3.Tag, 2) = As_combobox3.SelectedIndex
-        If As_combobox3.SelectedIndex = As_combobox3.Items.Count - 3 Then
+        If As_combobox3.SelectedIndex = As_combobox3.Items.Count - 1 Then
             ASwasChaged(TextBox3.Text, 255)
         Else
             ASwasChaged(TextBox3.Text, As_combobox3.SelectedIndex)
@@ -147,7 +147,7 @@ Public Class FVU_dev
     End Sub
     Private Sub As_combobox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles As_combobox4.SelectedIndexChanged
         myowner.kameranames(TextBox4.Tag, 2) = As_combobox4.SelectedIndex
-        If As_combobox4.SelectedIndex = As_combobox4.Items.Count - 4 Then
+        If As_combobox4.SelectedIndex = As_combobox4.Items.Count - 1 Then
             ASwasChaged(TextBox4.Text, 255)
         Else
             ASwasChaged(TextBox4.Text, As_combobox4.SelectedIndex)

@@ -91,6 +91,7 @@ Public Class Ami11110Module
         ' If loading from the device fails, the dialog is neither shown nor stored in myfenster.
         If Not o_stoarage.selected Then
             If o_stoarage.load_from_device() = False Then
+                thiswindow.Dispose()
                 Return False
             End If
         End If

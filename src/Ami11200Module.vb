@@ -74,7 +74,7 @@
         Me.set_mdi_client(dialog1)
         ' If the storage is not selected and loading from the device fails, the window is never
         ' shown or remembered.
-        If (Not (Me.o_stoarage.selected)) AndAlso Not Me.o_stoarage.load_from_device() Then Return False
+        If (Not (Me.o_stoarage.selected)) AndAlso Not Me.o_stoarage.load_from_device() Then dialog1.Dispose() : Return False
         dialog1.Show()
         Me.myfenster = dialog1
         Return True

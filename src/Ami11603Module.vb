@@ -81,7 +81,7 @@ Public Class Ami11603Module
         Me.set_mdi_client(tmp_dialog)
         ' The device is read only when storage is not already selected. A failed read returns
         ' False before the dialog is shown and before myfenster is set.
-        If (Me.o_stoarage.selected = False AndAlso Me.o_stoarage.load_from_device() = False) Then Return False
+        If (Me.o_stoarage.selected = False AndAlso Me.o_stoarage.load_from_device() = False) Then tmp_dialog.Dispose() : Return False
         tmp_dialog.Show()
         ' From here on, setting as_address updates the dialog instead of the bits in cell "0".
         Me.myfenster = tmp_dialog

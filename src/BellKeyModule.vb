@@ -113,7 +113,7 @@
         ' If loading from the device fails, the form is never shown and myfenster keeps its
         ' previous value.
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device Then Return False
+            If Not o_stoarage.load_from_device Then myform.Dispose() : Return False
         End If
         myform.Show()
         myfenster = myform

@@ -25,6 +25,7 @@ Public Class BelsavexAsDevice
         ' shown and False is returned.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device() = False Then
+                d.Dispose()
                 Return False
             End If
         End If

@@ -29,7 +29,7 @@
 
         ' The window opens only if storage is already selected or the load from the device
         ' succeeds.
-        If Not o_stoarage.selected AndAlso Not o_stoarage.load_from_device Then Return False
+        If Not o_stoarage.selected AndAlso Not o_stoarage.load_from_device Then dia.Dispose() : Return False
         dia.Show()
         myfenster = dia
         Return True

@@ -26,6 +26,7 @@ Public Class Bvs30Device
         ' not shown and False is returned.
         If Me.o_stoarage.selected = False Then
             If Me.o_stoarage.load_from_device = False Then
+                o_dialog.Dispose()
                 Return False
             End If
         End If

@@ -243,6 +243,7 @@ Public Class tLeser_M
         ' not shown and False is returned.
         If o_stoarage.selected Then
         ElseIf o_stoarage.load_from_device = False Then
+            dialog.Dispose()
             Return False
         End If
 

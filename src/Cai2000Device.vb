@@ -21,6 +21,7 @@
             ' A failed device read returns False before the window is shown or assigned to
             ' myfenster.
             If Not o_stoarage.load_from_device() Then
+                dialog1.Dispose()
                 Return False
 
             End If

@@ -19,6 +19,7 @@
         If Not o_stoarage.selected Then
             ' If loading fails, False is returned and the window is never shown.
             If Not o_stoarage.load_from_device Then
+                myTAN.Dispose()
                 Return False
             End If
         End If

@@ -32,7 +32,7 @@
 
     ' If reading from the device fails, the dialog is never shown and False is returned.
     If Not o_stoarage.selected Then
-      If Not o_stoarage.load_from_device() Then Return False
+      If Not o_stoarage.load_from_device() Then dialog.Dispose() : Return False
     End If
 
     dialog.Show()

@@ -214,7 +214,7 @@ End Class
         ' If loading from the device fails, False is returned, the dialog is never shown and
         ' myfenster keeps its old window.
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device Then Return False
+            If Not o_stoarage.load_from_device Then dialog.Dispose() : Return False
         End If
         dialog.Show()
         myfenster = dialog

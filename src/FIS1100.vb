@@ -141,6 +141,7 @@ End Class
 
         'Speicher selectiert und laesst sich nicht beim Gerät einlesen?'
         If Not (o_stoarage.selected OrElse o_stoarage.load_from_device) Then
+            dialog_fenster.Dispose()
             Return False
         End If
         dialog_fenster.Show()

@@ -39,6 +39,7 @@
             ' without showing the window.
             If Not o_stoarage.load_from_device() Then
                 show_me = False
+                dia.Dispose()
                 Exit Function
             End If
         End If

@@ -33,6 +33,7 @@
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device() Then
                 show_me = False
+                dia.Dispose()
                 Exit Function
             End If
         End If

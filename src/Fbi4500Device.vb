@@ -28,7 +28,7 @@ Imports System.Math
         ' Without selected memory the data is read from the device; if that fails the window is
         ' not shown and False is returned.
         If o_stoarage.selected = False Then
-            If o_stoarage.load_from_device = False Then Return False
+            If o_stoarage.load_from_device = False Then tempwindow.Dispose() : Return False
         End If
         tempwindow.Show()
         myfenster = tempwindow

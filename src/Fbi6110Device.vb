@@ -29,6 +29,7 @@ Public Class Fbi6110Device
         ' fails, the editor is never shown and myfenster keeps its previous value.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device() = False Then
+                f_edit.Dispose()
                 Return (False)
 
             End If

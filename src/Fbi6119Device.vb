@@ -47,6 +47,7 @@
         ' window is never shown or stored in myfenster.
         If (Me.o_stoarage.selected = False) AndAlso (Me.o_stoarage.load_from_device = False) Then
             show_me = False
+            lb_tmp.Dispose()
             Exit Function
         End If
         lb_tmp.Show()

@@ -11,7 +11,7 @@ Imports System.Windows.Forms
         ' Without a selected memory image, the data is read from the device first. If that read
         ' fails, the dialog is never shown and False is returned.
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device() Then Return False
+            If Not o_stoarage.load_from_device() Then dialog_fbi6131.Dispose() : Return False
         End If
         dialog_fbi6131.Show()
         myfenster = dialog_fbi6131

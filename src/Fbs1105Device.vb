@@ -23,6 +23,7 @@
         ' Memory is read from the unit only when nothing is selected yet; if that read fails,
         ' False is returned and the window is not shown.
         If o_stoarage.selected = False AndAlso o_stoarage.load_from_device() = False Then
+            d.Dispose()
             Return False
         End If
         d.Show()

@@ -109,6 +109,7 @@ Public Class IndoorStation5x10
         ' Reads from the device only when no storage is selected yet; a failed read ends here with
         ' False.
         If (Not o_stoarage.selected) AndAlso (Not Me.o_stoarage.load_from_device()) Then
+            form.Dispose()
             Return False
         End If
 

@@ -27,6 +27,7 @@
         set_mdi_client(myform)
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device() = False Then
+                myform.Dispose()
                 Return False
             End If
         End If

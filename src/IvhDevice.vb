@@ -28,8 +28,9 @@
         fenster.myowner = Me
         set_mdi_client(fenster)
         ' Without a selected storage the data must first load from the device; if that fails, the
-        ' window stays hidden and False is returned.
+        ' window is disposed and False is returned.
         If Not Me.o_stoarage.selected AndAlso Not Me.o_stoarage.load_from_device Then
+            fenster.Dispose()
             Return False
         End If
         fenster.Show()

@@ -25,6 +25,7 @@
         ' returned and the window is not shown.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device = False Then
+                newwindow1.Dispose()
                 Return False
             End If 'eeprom vorhanden und geladen?
         End If

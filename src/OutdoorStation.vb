@@ -58,6 +58,7 @@
         If Not (o_stoarage.selected) Then
             ' If loading fails, the window is never shown and False is returned.
             If Not (o_stoarage.load_from_device()) Then
+                l_fenster.Dispose()
                 Return False
             End If
         End If

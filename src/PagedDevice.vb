@@ -27,7 +27,7 @@
         fenster.myowner = Me
         set_mdi_client(fenster)
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device Then Return False
+            If Not o_stoarage.load_from_device Then fenster.Dispose() : Return False
         End If
         fenster.Show()
         myfenster = fenster

@@ -36,7 +36,7 @@ Public Class PakOutdoorStation
         If o_stoarage.selected = False Then
             ' Memory is read from the device only if not already selected; a failed read returns
             ' False before any dialog is shown.
-            If o_stoarage.load_from_device() = False Then Return False
+            If o_stoarage.load_from_device() = False Then newdialog.Dispose() : Return False
         End If
         ' Button count is read from byte 124 only when bytes 126 and 127 hold the AA/55 marker;
         ' the stored value is one more than the count, so 8 gives 7 buttons. Otherwise version 3

@@ -42,7 +42,7 @@
         fenster.myowner = Me
         set_mdi_client(fenster)
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device Then Return False
+            If Not o_stoarage.load_from_device Then fenster.Dispose() : Return False
             ' Byte 188 holds the number of keys when bytes 190/191 carry the marker AA/55.
             If o_stoarage.get_byte(0, 190) = &HAA And o_stoarage.get_byte(0, 191) = &H55 Then
                 Select Case o_stoarage.get_byte(0, 188)

@@ -32,6 +32,7 @@ Public Class Tc20lDevice
         ' dialog is never shown and False is returned.
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device Then
+                geraetedialog.Dispose()
                 Return False
             End If
         End If

@@ -38,6 +38,7 @@ Public Class Tcu4OutdoorStation
         ' dialog is neither shown nor stored in myfenster.
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device Then
+                df.Dispose()
                 Return False
             End If
         End If

@@ -54,6 +54,7 @@ Public Class TcuDevice
         ' Memory is read from the device only once. If that read fails, no dialog is shown.
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device() Then
+                mydialog.Dispose()
                 Return False
             End If
         End If

@@ -32,6 +32,7 @@
         ' not shown.
         If (Not o_stoarage.selected) Then
             If Not o_stoarage.load_from_device Then
+                fenster.Dispose()
                 Return False
             End If
         End If

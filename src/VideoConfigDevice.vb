@@ -94,6 +94,7 @@ Public Class VideoConfigDevice
 
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device Then
+                myfenster1.Dispose()
                 Return False
             End If
         End If
@@ -101,6 +102,7 @@ Public Class VideoConfigDevice
         If videokonfiguration Then
             If Not o_stoarage2.selected Then
                 If Not o_stoarage2.load_from_device Then
+                    myfenster1.Dispose()
                     Return False
                 End If
             End If

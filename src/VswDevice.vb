@@ -25,6 +25,7 @@
         ' False is returned and the dialog is never shown.
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device Then
+                neu.Dispose()
                 Return False
             End If
         End If

@@ -56,7 +56,7 @@
         Me.set_mdi_client(dlg_w2)
         ' Loads from the device only when no data is selected; if loading fails, no window opens.
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device() Then Return False
+            If Not o_stoarage.load_from_device() Then dlg_w2.Dispose() : Return False
 
         End If
         ' Read after loading, so it reflects the current data.

@@ -20,7 +20,7 @@
 		set_mdi_client(form)
 		If (o_stoarage.selected = False) Then
 			' If the memory read fails, the form is never shown or stored in myfenster.
-			If (Not o_stoarage.load_from_device) Then Return False
+			If (Not o_stoarage.load_from_device) Then form.Dispose() : Return False
 		End If
 		form.Show()
 		Me.myfenster = form

@@ -80,6 +80,7 @@ Public Class ami11400
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device = False Then
 
+                temp_fenster.Dispose()
                 Return False
             End If
         End If

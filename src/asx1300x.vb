@@ -39,6 +39,7 @@ Public Class asx1300x
         ' Storage that is not selected must load from the device first. If that fails, the dialog
         ' is not shown and False is returned.
         If o_stoarage.selected <> True AndAlso Not o_stoarage.load_from_device Then
+            mydialog.Dispose()
             Return False
         End If
         mydialog.Show()

@@ -26,6 +26,7 @@ Public Class cpakl
         ' the window.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device = False Then
+                fen.Dispose()
                 Exit Function
             End If
         End If

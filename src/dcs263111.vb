@@ -37,6 +37,7 @@
         ' False and the window is never shown.
         If o_stoarage.selected = False Then
             If Not o_stoarage.load_from_device() Then
+                f.Dispose()
                 Return False
             End If
         End If

@@ -23,7 +23,7 @@
         ' Without selected storage, data is read from the device first; on failure the window is
         ' not shown.
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device Then Return False
+            If Not o_stoarage.load_from_device Then fenster.Dispose() : Return False
         End If
         fenster.Show()
         myfenster = fenster

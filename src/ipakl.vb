@@ -43,6 +43,7 @@ Public Class ipakl
         ' never shown and myfenster stays unchanged.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device() = False Then
+                fenster.Dispose()
                 Return False
             End If
         End If

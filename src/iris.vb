@@ -33,6 +33,7 @@ Option Compare Text
         If Not o_stoarage.selected Then
             ' If loading fails, the window is never shown.
             If Not o_stoarage.load_from_device() Then
+                myform.Dispose()
                 Return False
             End If
         End If

@@ -27,6 +27,7 @@ Public Class nbv2600
         ' loading from the device fails.
         If o_stoarage.selected = False Then
             If o_stoarage.load_from_device = False Then
+                inh_Fenster.Dispose()
                 Return False
             End If
         End If

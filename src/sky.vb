@@ -21,7 +21,7 @@
         newdialog.myowner = Me
         set_mdi_client(newdialog)
         If Not o_stoarage.selected Then
-            If Not o_stoarage.load_from_device() Then Return False
+            If Not o_stoarage.load_from_device() Then newdialog.Dispose() : Return False
         End If
         newdialog.Show()
         myfenster = newdialog

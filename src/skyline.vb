@@ -25,6 +25,7 @@ Public Class skyline
             ' window is never shown and False is returned.
             If o_stoarage.load_from_device() = False Then
                 'abruch
+                newdialog.Dispose()
                 Return False
             End If
         End If

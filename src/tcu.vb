@@ -31,6 +31,7 @@ Public Class tcu
         ' the dialog is never shown.
         If o_stoarage.selected = False AndAlso o_stoarage.load_from_device() = False Then
             'ist unbestimmt und konnte nicht vom Gerät ausgelesen werden
+            mydialog.Dispose()
             Return False
         End If
 

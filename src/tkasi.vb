@@ -25,6 +25,7 @@ Public Class tkasi
         set_mdi_client(myfenster1)
         If Not o_stoarage.selected Then
             If Not o_stoarage.load_from_device Then
+                myfenster1.Dispose()
                 Return False
             End If
         End If

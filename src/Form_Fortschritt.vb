@@ -420,11 +420,12 @@ Public Class Form_Fortschritt
                             j = j - 1
                             i_retries = 1
                         ElseIf form_main.s_QBuf = "error" Then
-                            ' On the first error since the last good reply, j drops by two, so the
-                            ' previous block is read again as well. Later errors drop j by one and
-                            ' repeat only the current block. A good reply resets error_occured.
+                            ' On the first error since the last good reply, j drops by two (by one on
+                            ' block 0), so the previous block is read again as well. Later errors
+                            ' drop j by one and repeat only the current block. A good reply resets
+                            ' error_occured.
                             If Not error_occured Then
-                                j = j - 1
+                                If j > 0 Then j = j - 1
                                 error_occured = True
                             End If
                             ' The buffer is replaced by a 9-character all-FF reply before the
@@ -568,6 +569,11 @@ Public Class Form_Fortschritt
                                 ElseIf result = "stop" Then
                                     i_retries = 0
                                     MessageBox.Show(Module_MultiLanguage.set_string(428, "Übertragungsfehler"))
+                                    Me.Close()
+                                    Exit Sub
+                                ElseIf result = "needProgM" Then
+                                    i_retries = 0
+                                    MessageBox.Show(Module_MultiLanguage.set_string(1463, "Programmiermodus aktivieren"))
                                     Me.Close()
                                     Exit Sub
                                 ElseIf result = "fertig" Then
@@ -826,6 +832,18 @@ Public Class Form_Fortschritt
                         If myeeprom.c_eepromvalues(i_eeprom_page).Contains((3 + 8 * j).ToString) Then
                             myeeprom.c_eepromvalues(i_eeprom_page).Remove((3 + 8 * j).ToString)
                         End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((4 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((4 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((5 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((5 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((6 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((6 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((7 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((7 + 8 * j).ToString)
+                        End If
 
                         Dim tmp_memory_cell = New memory_cell("FF")
                         myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (8 * j).ToString)
@@ -835,31 +853,59 @@ Public Class Form_Fortschritt
                         myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (2 + 8 * j).ToString)
                         tmp_memory_cell = New memory_cell("FF")
                         myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (3 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (4 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (5 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (6 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (7 + 8 * j).ToString)
                         ProgressBar1.PerformStep()
                         Application.DoEvents()
 
-                    ElseIf ((myeeprom.o_owner.GetType Is GetType(Ami11110Module)) Or (myeeprom.o_owner.GetType Is GetType(W2StationConfig))) AndAlso ((((i >= 16) And (i <= 31)) Or ((i >= 64) And (i <= 79)))) AndAlso deleted(i_eeprom_page, j * 4) Then
-                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((4 * j).ToString) Then
-                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((4 * j).ToString)
+                    ElseIf ((myeeprom.o_owner.GetType Is GetType(Ami11110Module)) Or (myeeprom.o_owner.GetType Is GetType(W2StationConfig))) AndAlso ((((i >= 16) And (i <= 31)) Or ((i >= 64) And (i <= 79)))) AndAlso deleted(i_eeprom_page, j * 8) Then
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((8 * j).ToString)
                         End If
-                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((1 + 4 * j).ToString) Then
-                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((1 + 4 * j).ToString)
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((1 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((1 + 8 * j).ToString)
                         End If
-                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((2 + 4 * j).ToString) Then
-                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((2 + 4 * j).ToString)
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((2 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((2 + 8 * j).ToString)
                         End If
-                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((3 + 4 * j).ToString) Then
-                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((3 + 4 * j).ToString)
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((3 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((3 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((4 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((4 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((5 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((5 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((6 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((6 + 8 * j).ToString)
+                        End If
+                        If myeeprom.c_eepromvalues(i_eeprom_page).Contains((7 + 8 * j).ToString) Then
+                            myeeprom.c_eepromvalues(i_eeprom_page).Remove((7 + 8 * j).ToString)
                         End If
 
                         Dim tmp_memory_cell = New memory_cell("FF")
-                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (4 * j).ToString)
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (8 * j).ToString)
                         tmp_memory_cell = New memory_cell("FF")
-                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (1 + 4 * j).ToString)
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (1 + 8 * j).ToString)
                         tmp_memory_cell = New memory_cell("FF")
-                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (2 + 4 * j).ToString)
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (2 + 8 * j).ToString)
                         tmp_memory_cell = New memory_cell("FF")
-                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (3 + 4 * j).ToString)
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (3 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (4 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (5 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (6 + 8 * j).ToString)
+                        tmp_memory_cell = New memory_cell("FF")
+                        myeeprom.c_eepromvalues(CInt(i_eeprom_page)).Add(tmp_memory_cell, (7 + 8 * j).ToString)
                         ProgressBar1.PerformStep()
                         Application.DoEvents()
                     Else
@@ -868,6 +914,7 @@ Public Class Form_Fortschritt
                         If Not b_continue Then
                             'ursprüngliche eeproms wieder herstellen; die geänderten verwerfen bis nix geschehen ist 
                             myeeprom.c_eepromvalues = CType(old_eepromvalues.Clone, Collection())
+                            SerialPort_senden("(0100")
                             Exit Sub
                         End If
 

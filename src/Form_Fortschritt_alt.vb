@@ -554,6 +554,11 @@ Public Class Form_Fortschritt_alt
                             MessageBox.Show(set_string(428, "Übertragungsfehler"))
                             Me.Close()
                             Exit Sub
+                        ElseIf (str = "needProgM") Then
+                            wdh = 0
+                            MessageBox.Show(Module_MultiLanguage.set_string(1463, "Programmiermodus aktivieren"))
+                            Me.Close()
+                            Exit Sub
                         ElseIf str = "fertig" Then
                             Exit Do
                         End If
@@ -637,8 +642,8 @@ Public Class Form_Fortschritt_alt
     End Sub
     ''' <summary>
     ''' Reads through the FBI1210 adapter in 8-byte blocks, with a fixed 100 ms wait per request and
-    ''' no retries. The adapter is opened with "(0101". "(0100" is sent at the end of a full read
-    ''' and when the chip check fails.
+    ''' no retries. The adapter is opened with "(0101". "(0100" is sent at the end of a full read,
+    ''' on cancel and when the chip check fails.
     ''' </summary>
     Private Sub load_eeprom_fbi1210()
         Dim temp(8) As Collection
@@ -845,6 +850,7 @@ Public Class Form_Fortschritt_alt
                     Application.DoEvents()
                     If b_continue = False Then
                         myeeprom.c_eepromvalues = CType(temp.Clone, Collection())
+                        SerialPort_senden("(0100")
                         Exit Sub
                     End If
                     ' The address is the page, then the offset, each as two hex digits. Page 3,

@@ -415,10 +415,10 @@ Public Class Form_Fortschritt_alt
                         i -= 1
                         wdh = 1
                     ElseIf form_main.s_QBuf = "error" Then
-                        ' The first error after a good block steps back two blocks, so the
-                        ' previous block is read again as well. Further errors in a row repeat
-                        ' only the current block.
-                        If Not (skipped) Then
+                        ' The first error after a good block steps back two blocks (one on block
+                        ' 0), so the previous block is read again as well. Further errors in a
+                        ' row repeat only the current block.
+                        If Not (skipped) AndAlso i > 0 Then
                             i -= 1
                             skipped = True
                         End If
@@ -812,33 +812,45 @@ Public Class Form_Fortschritt_alt
                             myeeprom.c_eepromvalues(ii).Add(temp_cell3, (2 + 8 * i).ToString)
                             Dim temp_cell4 As New memory_cell("FF")
                             myeeprom.c_eepromvalues(ii).Add(temp_cell4, (3 + 8 * i).ToString)
+                            For ic As Integer = 4 To 7
+                                If myeeprom.c_eepromvalues(ii).Contains((ic + 8 * i).ToString) Then
+                                    myeeprom.c_eepromvalues(ii).Remove((ic + 8 * i).ToString)
+                                End If
+                                myeeprom.c_eepromvalues(ii).Add(New memory_cell("FF"), (ic + 8 * i).ToString)
+                            Next
                             ProgressBar1.PerformStep()
                             Application.DoEvents()
                             Continue For
                         End If
                     ElseIf (myeeprom.o_owner.GetType Is GetType(Ami11110Module)) Or (myeeprom.o_owner.GetType Is GetType(W2StationConfig)) Then
                         If ((i_side >= 16 And i_side <= 31) Or (i_side >= 64 And i_side <= 79)) Then
-                            If EEbyte_written(ii, i * 4) = True Then
-                                If myeeprom.c_eepromvalues(ii).Contains((4 * i).ToString) Then
-                                    myeeprom.c_eepromvalues(ii).Remove((4 * i).ToString)
+                            If EEbyte_written(ii, i * 8) = True Then
+                                If myeeprom.c_eepromvalues(ii).Contains((8 * i).ToString) Then
+                                    myeeprom.c_eepromvalues(ii).Remove((8 * i).ToString)
                                 End If
-                                If myeeprom.c_eepromvalues(ii).Contains((1 + 4 * i).ToString) Then
-                                    myeeprom.c_eepromvalues(ii).Remove((1 + 4 * i).ToString)
+                                If myeeprom.c_eepromvalues(ii).Contains((1 + 8 * i).ToString) Then
+                                    myeeprom.c_eepromvalues(ii).Remove((1 + 8 * i).ToString)
                                 End If
-                                If myeeprom.c_eepromvalues(ii).Contains((2 + 4 * i).ToString) Then
-                                    myeeprom.c_eepromvalues(ii).Remove((2 + 4 * i).ToString)
+                                If myeeprom.c_eepromvalues(ii).Contains((2 + 8 * i).ToString) Then
+                                    myeeprom.c_eepromvalues(ii).Remove((2 + 8 * i).ToString)
                                 End If
-                                If myeeprom.c_eepromvalues(ii).Contains((3 + 4 * i).ToString) Then
-                                    myeeprom.c_eepromvalues(ii).Remove((3 + 4 * i).ToString)
+                                If myeeprom.c_eepromvalues(ii).Contains((3 + 8 * i).ToString) Then
+                                    myeeprom.c_eepromvalues(ii).Remove((3 + 8 * i).ToString)
                                 End If
                                 Dim temp_cell As New memory_cell("FF")
-                                myeeprom.c_eepromvalues(ii).Add(temp_cell, (4 * i).ToString)
+                                myeeprom.c_eepromvalues(ii).Add(temp_cell, (8 * i).ToString)
                                 Dim temp_cell2 As New memory_cell("FF")
-                                myeeprom.c_eepromvalues(ii).Add(temp_cell2, (1 + 4 * i).ToString)
+                                myeeprom.c_eepromvalues(ii).Add(temp_cell2, (1 + 8 * i).ToString)
                                 Dim temp_cell3 As New memory_cell("FF")
-                                myeeprom.c_eepromvalues(ii).Add(temp_cell3, (2 + 4 * i).ToString)
+                                myeeprom.c_eepromvalues(ii).Add(temp_cell3, (2 + 8 * i).ToString)
                                 Dim temp_cell4 As New memory_cell("FF")
-                                myeeprom.c_eepromvalues(ii).Add(temp_cell4, (3 + 4 * i).ToString)
+                                myeeprom.c_eepromvalues(ii).Add(temp_cell4, (3 + 8 * i).ToString)
+                                For ic As Integer = 4 To 7
+                                    If myeeprom.c_eepromvalues(ii).Contains((ic + 8 * i).ToString) Then
+                                        myeeprom.c_eepromvalues(ii).Remove((ic + 8 * i).ToString)
+                                    End If
+                                    myeeprom.c_eepromvalues(ii).Add(New memory_cell("FF"), (ic + 8 * i).ToString)
+                                Next
                                 ProgressBar1.PerformStep()
                                 Application.DoEvents()
                                 Continue For

@@ -167,7 +167,7 @@ Public Class IndoorStation5x10
                  "leer", "leer", "leer", "leer", "leer", "leer")
 
             ' These models share one default image.
-            Case 6, 7, 9, 10, 11, 13, 14
+            Case 6, 7, 9, 11, 13, 14
                 'Lademodell
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\isw6031.eep", "leer", "leer", "leer", _
                  "leer", "leer", "leer", "leer", "leer", "leer")
@@ -182,7 +182,7 @@ Public Class IndoorStation5x10
                 o_stoarage.set_cell_unchangeable(0, "47")
 
 
-            Case 8, 15
+            Case 8, 10, 15
                 'Lademodell
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\ivw7510.eep", "leer", "leer", "leer", _
                  "leer", "leer", "leer", "leer", "leer", "leer")

@@ -23,7 +23,7 @@ Public Class TKISV_data_field
             ' focus follows it.
             If MeasureString(TextBox1.Text, TextBox1.Font.Name, TextBox1.Font.Size).Width > 77 And Not einzeilig Then
                 'es geht mehr als eine Zeile
-                TextBox2.Text = TextBox1.Text.Substring(TextBox1.Text.Length - 1)
+                TextBox2.Text = TextBox1.Text.Substring(TextBox1.Text.Length - 1) & TextBox2.Text
                 TextBox1.Text = TextBox1.Text.Substring(0, TextBox1.Text.Length - 1)
                 TextBox2.Focus()
                 TextBox2.SelectionStart = 1
@@ -48,7 +48,7 @@ Public Class TKISV_data_field
             textbox2full = False
             If MeasureString(TextBox2.Text, TextBox2.Font.Name, TextBox2.Font.Size).Width > 77 And Not einzeilig Then
                 'es geht mehr als eine Zeile
-                TextBox3.Text = TextBox2.Text.Substring(TextBox2.Text.Length - 1)
+                TextBox3.Text = TextBox2.Text.Substring(TextBox2.Text.Length - 1) & TextBox3.Text
                 TextBox2.Text = TextBox2.Text.Substring(0, TextBox2.Text.Length - 1)
                 TextBox3.Focus()
                 TextBox3.SelectionStart = 1
@@ -86,6 +86,7 @@ Public Class TKISV_data_field
 
         g.Dispose()
         bmp.Dispose()
+        fnt.Dispose()
     End Function
 
 

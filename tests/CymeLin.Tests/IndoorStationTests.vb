@@ -110,6 +110,36 @@ Public Class IndoorStationTests
         Ui.Run(Sub() w.Close())
     End Sub
 
+    ''' <summary>
+    ''' A TKISV name line that grows too wide hands its last character to the front of the next
+    ''' line, which keeps its text; internal call 1 stores the name from byte 744 of the second image.
+    ''' </summary>
+    <Fact>
+    Public Sub TKISV_name_wrapping_into_the_next_line_keeps_that_line()
+        Dim tkisv As New VideoConfigDevice(New obdavio_device, 2)
+        Dim projekt = Hinzu(tkisv)
+        Dim w = Oeffnen(Of dialog_belsavex_is)(tkisv, projekt)
+        Dim feld = Ui.Run(Function()
+                              w.TabControl1.SelectedTab = w.Tab_Internrufe
+                              w.cbox_internruf_anzahl.SelectedIndex = 1
+                              Return CType(w.Tab_Internrufe.Controls("TkisV_Internruf_data_field1"), TKISV_Internruf_data_field).TkisV_data_field1
+                          End Function)
+        Dim erste = Ui.Run(Function()
+                               feld.TextBox2.Text = "Tor"
+                               ' Typed one character at a time until the first line wraps.
+                               For i = 1 To 20
+                                   If feld.TextBox2.Text <> "Tor" Then Exit For
+                                   feld.TextBox1.Text &= "W"
+                               Next
+                               feld.restore_text()
+                               Return feld.TextBox1.Text
+                           End Function)
+        Assert.Equal("WTor", Ui.Run(Function() feld.TextBox2.Text))
+        Dim name = String.Concat(Enumerable.Range(744, erste.Length + 5).Select(Function(i) ChrW(tkisv.o_stoarage2.get_byte(0, i))))
+        Assert.Equal(erste & vbLf & "WTor", name)
+        Ui.Run(Sub() w.Close())
+    End Sub
+
     ''' <summary>The other windows of the family: each opens and stores the AS ring tone.</summary>
     <Theory>
     <InlineData("TC20L")>

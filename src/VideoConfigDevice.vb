@@ -86,7 +86,8 @@ Public Class VideoConfigDevice
                 form_main.werkszustand_laden = True
             End If
             If Not o_stoarage2.selected And form_main.werkszustand_laden Then
-                standard()
+                o_stoarage2.c_eepromvalues(0).Clear()
+                o_stoarage2.load_standard(Application.StartupPath + "\OBDAVIO Geraete\BELSAVEX_IS\belsavex_isv_s80.eep", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer")
                 o_stoarage2.alles_unveraendert()
                 form_main.werkszustand_laden = True
             End If
@@ -185,7 +186,9 @@ Public Class VideoConfigDevice
         End While
 
         i = 0
+        If Not o_stoarage2 Is Nothing Then
         For maximum = 0 To 9
+            i = 0
             While (o_stoarage2.c_eepromvalues(maximum).Contains(CStr(i)))
                 Dim k As Short
                 Dim changed_feld As Boolean = False
@@ -216,6 +219,7 @@ Public Class VideoConfigDevice
                 i = i + 4
             End While
         Next
+        End If
 
 
         ' Each byte becomes two uppercase hex digits, so bytes 10, 255, 0, 1 give "0AFF0001".

@@ -111,6 +111,24 @@ Public Class IndoorStationTests
     End Sub
 
     ''' <summary>
+    ''' Factory state asked for while only the video image is unselected loads that image alone;
+    ''' the selected first image keeps what the user set.
+    ''' </summary>
+    <Fact>
+    Public Sub TKISV_factory_state_of_the_video_image_keeps_the_first_image()
+        Dim tkisv As New VideoConfigDevice(New obdavio_device, 2)
+        Dim projekt = Hinzu(tkisv)
+        tkisv.o_stoarage.set_byte(0, 12, &HF0)
+        tkisv.o_stoarage2.b_selected = False
+        Ui.Run(Sub() ProjectTests.Hauptfenster().werkszustand_laden = True)
+        Dim w = Oeffnen(Of dialog_belsavex_is)(tkisv, projekt)
+        Ui.Run(Sub() ProjectTests.Hauptfenster().werkszustand_laden = False)
+        Assert.Equal(&HF0, CInt(tkisv.o_stoarage.get_byte(0, 12)))
+        Assert.True(tkisv.o_stoarage2.selected)
+        Ui.Run(Sub() w.Close())
+    End Sub
+
+    ''' <summary>
     ''' A TKISV name line that grows too wide hands its last character to the front of the next
     ''' line, which keeps its text; internal call 1 stores the name from byte 744 of the second image.
     ''' </summary>

@@ -77,6 +77,7 @@
         Dim datei As IO.StreamReader
         Dim fcounter As Short = 0
         datei = New IO.StreamReader(Application.StartupPath & "\OBDAVIO Geraete\W2\W2.eep")
+        Try
         Dim s_text As String
         Dim s_pos As Short
         Do Until datei.EndOfStream
@@ -92,6 +93,9 @@
                 Loop Until s_pos > 26
             End If
         Loop
+        Finally
+            datei.Close()
+        End Try
         ' These run after the file load so they win over its bytes.
         o_stoarage.set_byte(0, 192, &H8, False)
         o_stoarage.set_byte(0, 193, &H88, False)

@@ -298,7 +298,7 @@ Public Class dialog_bvs30
     ''' = 100 with "+3" gives "(100 - 103)". Otherwise it lists four numbers: "(100,101,102,103)".
     ''' </summary>
     Private Sub Seriennummer_AF_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seriennummer_AF.TextChanged
-        If Not Seriennummer_AF.Text.Length = 0 Then
+        If Not Seriennummer_AF.Text.Length = 0 AndAlso Integer.TryParse(Seriennummer_AF.Text, 0) Then
             Dim x As Integer
 
             If myowner.fw_version >= 306 And (myowner.s_name.Contains("BVS30") = True Or myowner.s_name.Contains("VBVS30") = True) Then
@@ -418,7 +418,10 @@ Public Class dialog_bvs30
     ''' Writes the same 20-bit field that Load reads from byte 5 bit 3.
     ''' </summary>
     Private Sub Seriennummer_AF_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seriennummer_AF.Leave
-        myowner.o_stoarage.set_bits(0, 5, 3, Dec2Bin(CInt(Seriennummer_AF.Text)), 20)
+        Dim x As Integer
+        If Integer.TryParse(Seriennummer_AF.Text, x) Then
+            myowner.o_stoarage.set_bits(0, 5, 3, Dec2Bin(x), 20)
+        End If
     End Sub
 
     Private Sub GroupBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox2.Enter

@@ -217,13 +217,15 @@ Public Class dialog_add_amiModul
         Me.ListBox2.Items.Add("AMI11603")
         Me.ListBox2.Items.Add("AMI11400")
         Me.ListBox2.Items.Add("AMI11200")
-        Me.ListBox2.Items.Add("ASI31000")
+        Me.ListBox2.Items.Add("AMI11100")
     End Sub
 
     ' # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # #
     Private Sub OK_aktivieren()
         If Seriennummer1.Text <> "" And Me.ListBox2.SelectedItems.Count = 1 Then
             Add_Button.Enabled = True
+        Else
+            Add_Button.Enabled = False
         End If
     End Sub
 

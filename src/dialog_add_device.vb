@@ -42,6 +42,10 @@ Public Class dialog_add_device
                     ' example "TKASAL114WW" becomes "BELSAVEX AS 1-4" and "TKASVAL128A" becomes "BELSAVEX
                     ' ASV 2-8". Names starting with "TKIS" become "BELSAVEX ISV", "ISW42x0" or "BELSAVEX
                     ' IS". Every other name passes through unchanged.
+                    If ListBox2.SelectedItem Is Nothing Then
+                        MessageBox.Show(set_string(13, "Gerät wählen:"))
+                        Exit Sub
+                    End If
                     Dim geraetestring As String = CStr(ListBox2.SelectedItem)
                     'Kuddelmuddel zu anderen Bezeichnungen in der Konfigsoftware konvertieren
                     If geraetestring.StartsWith("TKAS") And Not (geraetestring.Contains("TKASLS914W") OrElse geraetestring.Contains("TKASLS914WW") OrElse geraetestring.Contains("TKASLS914LG") OrElse geraetestring.Contains("TKASLS914SW") OrElse geraetestring.Contains("TKASAL2914") OrElse geraetestring.Contains("TKASES2914") OrElse geraetestring.Contains("TKASAL2914AN")) Then

@@ -78,8 +78,17 @@ Public Class dialog_ami2_klingeltaste
 
                 'auf den eprommspeicher schreiben
                 speicher.set_bits(startside, startbyte, 7, "0001", 4)
-                ' Assignment 2 is always written as "1111" here, whatever cbox_funktion2 shows.
-                speicher.set_bits(startside, startbyte + 3, 7, "1111", 4)
+                ' Assignment 2 is written as cbox_funktion2 shows.
+                Select Case cbox_funktion2.SelectedIndex
+                    Case 0 'Türruf Belegung 2
+                        If tb_seriennr2.Text = "" Then
+                            tb_seriennr2.Text = 0
+                        End If
+                        speicher.set_bits(startside, startbyte + 3, 7, "0000", 4)
+                        speicher.set_bits(startside, startbyte + 3, 3, Modul_OBDAVIO.Dec2Bin(CInt(tb_seriennr2.Text)), 20)
+                    Case 1 'keine Funktion - Belegung 2
+                        speicher.set_bits(startside, startbyte + 3, 7, "1111", 4)
+                End Select
 
             Case 2 'Steuerfunktion
 
@@ -93,7 +102,16 @@ Public Class dialog_ami2_klingeltaste
                 speicher.set_bits(startside, startbyte + 1, 7, Modul_OBDAVIO.Dec2Bin(CLng(Steuerfunktion1.Text)), 8)
 
 
-                speicher.set_bits(startside, startbyte + 3, 7, "1111", 4)
+                Select Case cbox_funktion2.SelectedIndex
+                    Case 0 'Türruf Belegung 2
+                        If tb_seriennr2.Text = "" Then
+                            tb_seriennr2.Text = 0
+                        End If
+                        speicher.set_bits(startside, startbyte + 3, 7, "0000", 4)
+                        speicher.set_bits(startside, startbyte + 3, 3, Modul_OBDAVIO.Dec2Bin(CInt(tb_seriennr2.Text)), 20)
+                    Case 1 'keine Funktion - Belegung 2
+                        speicher.set_bits(startside, startbyte + 3, 7, "1111", 4)
+                End Select
 
 
             ' This index exists only when dooropen added the extra item in Load.

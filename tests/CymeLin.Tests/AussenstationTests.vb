@@ -91,6 +91,27 @@ Public Class AussenstationTests
         Schliessen(w)
     End Sub
 
+    ''' <summary>A light button keeps the door call chosen for its second assignment.</summary>
+    <Fact>
+    Public Sub A_bell_button_editor_keeps_the_second_assignment_of_a_light_button()
+        Dim pes = Neu(Function(b) New VpesDevice(b))
+        Dim w = Oeffnen(Of dialog_pes)(pes)
+        Dim ed = Tasteneditor(Of dialog_pes_klingel)(Tasten(w)(2))
+        Auf(ed, Sub()
+                        ed.cbox_funktion1.SelectedIndex = 1
+                        ed.cbox_funktion2.SelectedIndex = 0
+                        ed.tb_seriennr2.Text = "54321"
+                    End Sub)
+        Klick(ed.OK_Button)
+        Assert.True(Warten(Function() Not ProjectTests.Hauptfenster().tastendialog))
+        Ui.Run(Sub()
+                   Assert.Equal("0001", pes.o_stoarage.get_bits(0, 18, 7, 4))
+                   Assert.Equal("0000", pes.o_stoarage.get_bits(0, 21, 7, 4))
+                   Assert.Equal(54321, Bin2Dec(pes.o_stoarage.get_bits(0, 21, 3, 20)))
+               End Sub)
+        Schliessen(w)
+    End Sub
+
     <Fact>
     Public Sub A_PDS_choosing_a_PES_mode_reopens_as_PES()
         Dim pds = Neu(Function(b) New PdsStation(b), Sub(p) p.fw_version = 2624)

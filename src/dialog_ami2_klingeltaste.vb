@@ -38,6 +38,15 @@ Public Class dialog_ami2_klingeltaste
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If cbox_funktion1.SelectedIndex = 0 AndAlso tb_seriennr1.Text <> "" Then
+            Try
+                CInt(tb_seriennr1.Text).ToString()
+            Catch ex As InvalidCastException
+                tb_seriennr1.Focus()
+                tb_seriennr1.SelectAll()
+                Exit Sub
+            End Try
+        End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
         ' Each assignment slot starts with a 4-bit code from bit 7. Assignment 2 uses the same
@@ -46,7 +55,6 @@ Public Class dialog_ami2_klingeltaste
             Case 0 'Türruf Belegung 1
 
                 ' CInt of an empty string throws, so an empty field is stored as serial 0.
-                ' Non-numeric text still throws here.
                 If tb_seriennr1.Text = "" Then
                     tb_seriennr1.Text = 0
                 End If

@@ -127,6 +127,7 @@ Public Class dialog_asi31000
         For i_p = 0 To 7
             thegrath.DrawLine(mypen, Scale * (4 + i_p * 5), Scale * (5 - 4 + 0), Scale * (4 + i_p * 5), Scale * (23 - 2))
         Next
+        thegrath.Dispose()
     End Sub
 
     Private Sub dialog_pet_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint

@@ -299,6 +299,8 @@ Public Class dialog_belsavex_is
             Next
         End If
 
+        g.Dispose()
+
 
     End Sub
 

@@ -139,6 +139,7 @@ Public Class dialog_e60
                 e60tasten.Add(New e60taste(i + 1 & set_string(318, ". Taste rechts"), f * 43, f * (80 + i * 32), f, 0, Me))
             Next
         End If
+        g.Dispose()
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint

@@ -443,8 +443,8 @@ Public Class dialog_bre
 
     ''' <summary>
     ''' Unchecking the boxes clears the flag bits at once through their CheckedChanged handlers. The
-    ''' serial boxes are written only by their Leave handlers, so setting their text to 0 here does
-    ''' not write to o_stoarage by itself.
+    ''' serial boxes are written only by their Leave handlers, so after setting their text to 0 this
+    ''' calls those handlers to write the cleared values to o_stoarage.
     ''' </summary>
     Private Sub b_snloeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_snloeschen.Click
         cb_steuer8_el.Checked = False
@@ -462,6 +462,16 @@ Public Class dialog_bre
         tb_sn8_el.Text = CStr(0)
         tb_sn9_el.Text = CStr(0)
         tb_sn10_el.Text = CStr(0)
+        tb_sn1_el_Leave(sender, e)
+        tb_sn2_el_Leave(sender, e)
+        tb_sn3_el_Leave(sender, e)
+        tb_sn4_el_Leave(sender, e)
+        tb_sn5_el_Leave(sender, e)
+        tb_sn6_el_Leave(sender, e)
+        tb_sn7_el_Leave(sender, e)
+        tb_sn8_el_Leave(sender, e)
+        tb_sn9_el_Leave(sender, e)
+        tb_sn10_el_Leave(sender, e)
 
     End Sub
 

@@ -36,7 +36,8 @@ Public Class dialog_clipboard_import
         ' blank lines.
         Dim datensaetze() As String = Clipboard.GetText.Split(New Char() {ControlChars.Lf, ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
         For Each zeile In datensaetze
-            Dim eintrag() As String = zeile.Trim.Split(ControlChars.Tab)
+            Dim eintrag() As String = zeile.Trim(" "c).Split(ControlChars.Tab)
+            If eintrag(0) = "" Then eintrag(0) = Nothing
             ' Resize pads missing fields with Nothing and cuts off fields past the seventh, so
             ' every row has exactly seven values.
             If eintrag.Length <> 7 Then

@@ -179,13 +179,16 @@ Public Class AmiTests
         Assert.Equal(1, amifenster.myeintraege.Count)
         Assert.Equal("Adler", CType(amifenster.myeintraege("0"), dialog_ami11110.displayeintrag).Name)
 
-        Ui.Run(Sub() Clipboard.SetText("Name" & vbTab & "x" & vbCrLf & "Berger" & vbTab & set_string(57, "Türruf") & vbTab & "815" & vbTab & "" & vbTab & "" & vbTab & "3"))
+        ' A row without a name (it starts with a tab) is skipped, not shifted left.
+        Ui.Run(Sub() Clipboard.SetText("Name" & vbTab & "x" & vbCrLf & "Berger" & vbTab & set_string(57, "Türruf") & vbTab & "815" & vbTab & "" & vbTab & "" & vbTab & "3" & vbCrLf &
+                                       vbTab & set_string(57, "Türruf") & vbTab & "816" & vbTab & "" & vbTab & "" & vbTab & "4"))
         Ui.Post(Sub() amifenster.b_clipboard.PerformClick())
         Dim import = Fenster(Of dialog_clipboard_import)()
         Auf(import, Sub() import.b_laden.PerformClick())
         Auf(import, Sub() import.b_all_ds_add.PerformClick())
         Assert.True(Warten(Function() Not import.Visible))
         ' Sorted by name: Adler (slot 0) before Berger (slot 1).
+        Assert.Equal(2, amifenster.myeintraege.Count)
         Assert.Equal(1, CInt(speicher.get_byte(0, "129")))
         Assert.Equal(815, CType(amifenster.myeintraege("1"), dialog_ami11110.displayeintrag).SN1)
 

@@ -110,13 +110,15 @@ Public Class dialog_eintrag
             mygridview.SelectedRows(0).Cells(4).Value = ApartmentBox.Text
             mygridview.Sort(mygridview.Columns(0), ComponentModel.ListSortDirection.Ascending)
 
+            Dim vorher = myeintrag
             myeintrag.mywindow.eintrag_hinzufuegen()
-        Catch
+
+            ' Set only when a new entry was added, so a later Cancel removes that row.
+            If myeintrag IsNot vorher Then neweintrag = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
-
-        ' Runs even if applying failed, so a later Cancel removes the row then selected.
-        neweintrag = True
         tb_name.Focus()
     End Sub
 

@@ -179,12 +179,14 @@ Public Class dialog_eintrag_ami11110
             mygridview.Sort(mygridview.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
 
-            ' This runs inside the same Try, so a failure anywhere above skips it silently.
+            ' This runs inside the same Try, so a failure anywhere above skips it and is reported.
+            Dim vorher = myeintrag
             myeintrag.mywindow.eintrag_hinzufuegen()
-        Catch
+            ' Once a new entry was added, Cancel treats the selected row as newly added.
+            If myeintrag IsNot vorher Then neweintrag = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-        ' From here on, Cancel treats the selected row as newly added.
-        neweintrag = True
         tb_name.Focus()
     End Sub
 

@@ -259,6 +259,10 @@ Public Class dialog_fba4100
                     myowner.o_stoarage.set_byte(0, 32 + i, 255, True)
                 Next
             End If
+        ElseIf tb_display4.TextLength = 0 And tb_display3.TextLength = 0 And tb_display2.TextLength = 0 Then
+            For i = 0 To 63
+                myowner.o_stoarage.set_byte(0, 32 + i, 255, True)
+            Next
         End If
     End Sub
 

@@ -412,7 +412,7 @@ Partial Class dialog_fbo1100
             ' dropped, and what is left is parsed as decimal. For example &H1A gives "10", &H25
             ' gives 25 and &H3F gives 3. A byte with no digits left makes CInt throw, and that is
             ' caught as -1 so nothing is selected.
-            blknrMinusBlock16DataBlockNr = CInt(Hex(myowner.o_stoarage.get_byte(offsetMinusBlock16ByteAdress, myowner.offset + 16 + 4 * (myowner.WahlspeicherGroesse + 1) - offsetMinusBlock16ByteAdress * 256)).Replace("A", "0").Split("F"c)(0))
+            blknrMinusBlock16DataBlockNr = CInt(Hex(myowner.o_stoarage.get_byte(offsetMinusBlock16ByteAdress, myowner.offset + 4 + 16 * (myowner.WahlspeicherGroesse + 1) - offsetMinusBlock16ByteAdress * 256)).Replace("A", "0").Split("F"c)(0))
         Catch ex As Exception
             blknrMinusBlock16DataBlockNr = -1
         End Try

@@ -265,9 +265,15 @@ Public Class dialog_fil
         ' 0x01, 0xA2. A seven-character input keeps only its last six characters.
         tb_mastercode.Text = Modul_OBDAVIO.Right("000000" & tb_mastercode.Text, 6)
         Dim b1, b2, b3 As Byte
-        b1 = CByte(CInt("&h" & tb_mastercode.Text.Substring(0, 2)))
-        b2 = CByte(CInt("&h" & tb_mastercode.Text.Substring(2, 2)))
-        b3 = CByte(CInt("&h" & tb_mastercode.Text.Substring(4, 2)))
+        Try
+            b1 = CByte(CInt("&h" & tb_mastercode.Text.Substring(0, 2)))
+            b2 = CByte(CInt("&h" & tb_mastercode.Text.Substring(2, 2)))
+            b3 = CByte(CInt("&h" & tb_mastercode.Text.Substring(4, 2)))
+        Catch ex As Exception
+            ' Text that is not six hex digits is replaced by the stored code.
+            tb_mastercode.Text = myowner.o_stoarage.get_byte_hex(0, 24) & myowner.o_stoarage.get_byte_hex(0, 25) & myowner.o_stoarage.get_byte_hex(0, 26)
+            Exit Sub
+        End Try
         myowner.o_stoarage.set_byte(0, 24, b1, True)
         myowner.o_stoarage.set_byte(0, 25, b2, True)
         myowner.o_stoarage.set_byte(0, 26, b3, True)
@@ -302,8 +308,8 @@ Public Class dialog_fil
     End Sub
 
     Private Sub comb_ringtone_profile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comb_ringtone_profile.SelectedIndexChanged
-        ' The profile index is written as the whole byte 14.
-        myowner.o_stoarage.set_byte(0, 14, CByte(comb_ringtone_profile.SelectedIndex), True)
+        ' The profile index is written as the two-bit field at bit 1 of byte 14.
+        myowner.o_stoarage.set_bits(0, 14, 1, Dec2Bin(comb_ringtone_profile.SelectedIndex), 2)
         Dim control As rufton_cb
         For Each control In my_ringtone_boxes
             Select Case comb_ringtone_profile.SelectedIndex
@@ -498,8 +504,12 @@ Public Class dialog_fil
 
     Private Sub cb_blink_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_blinkmode_9.SelectedIndexChanged, cb_blinkmode_8.SelectedIndexChanged, cb_blinkmode_7.SelectedIndexChanged, cb_blinkmode_6.SelectedIndexChanged, cb_blinkmode_5.SelectedIndexChanged, cb_blinkmode_4.SelectedIndexChanged, cb_blinkmode_3.SelectedIndexChanged, cb_blinkmode_2.SelectedIndexChanged, cb_blinkdauer_sub4.SelectedIndexChanged, cb_blinkdauer_sub3.SelectedIndexChanged, cb_blinkdauer_sub2.SelectedIndexChanged, cb_blinkdauer_sub1.SelectedIndexChanged, cb_blinkdauer_gfa.SelectedIndexChanged, cb_blinkdauer_etagenruf.SelectedIndexChanged, cb_blinkdauer_internruf.SelectedIndexChanged, cb_blinkdauer_as2.SelectedIndexChanged, cb_blinkdauer_as.SelectedIndexChanged, cb_blinkmode_1.SelectedIndexChanged
         Dim thiscbox As ComboBox = CType(sender, ComboBox)
-        ' Both mode and duration boxes write their index as a whole byte at the address parsed
-        ' from the Tag.
-        myowner.o_stoarage.set_byte(0, CInt(thiscbox.Tag.ToString.Split("#"c)(0)), CByte(thiscbox.SelectedIndex), True)
+        ' Mode boxes write their index as the three-bit field at bit 2, duration boxes as a whole
+        ' byte, at the address parsed from the Tag.
+        If thiscbox.Name.Contains("cb_blinkmode_") Then
+            myowner.o_stoarage.set_bits(0, CInt(thiscbox.Tag.ToString.Split("#"c)(0)), 2, Dec2Bin(thiscbox.SelectedIndex), 3)
+        Else
+            myowner.o_stoarage.set_byte(0, CInt(thiscbox.Tag.ToString.Split("#"c)(0)), CByte(thiscbox.SelectedIndex), True)
+        End If
     End Sub
 End Class

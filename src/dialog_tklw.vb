@@ -145,7 +145,7 @@ Public Class dialog_tklw
     End Sub
 
     Private Sub comb_ringtone_profile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comb_ringtone_profile.SelectedIndexChanged
-        myowner.o_stoarage.set_byte(0, 14, CByte(comb_ringtone_profile.SelectedIndex), True)
+        myowner.o_stoarage.set_bits(0, 14, 1, Dec2Bin(comb_ringtone_profile.SelectedIndex), 2)
 
         Dim lcbox As rufton_cb
 

@@ -188,4 +188,24 @@ Public Class IndoorStationTests
         Ui.Run(Sub() w.Close())
     End Sub
 
+    ''' <summary>
+    ''' FIL1101: the ring tone profile and a blink mode are written into the bit fields the window
+    ''' reads them from, keeping the other bits of their bytes.
+    ''' </summary>
+    <Fact>
+    Public Sub FIL1101_profile_and_blink_mode_keep_the_other_bits_of_their_bytes()
+        Dim fil As New DeviceConfig(New obdavio_device)
+        Dim projekt = Hinzu(fil)
+        fil.o_stoarage.set_byte(0, 14, &HA0)
+        fil.o_stoarage.set_byte(0, 48, &HA0)
+        Dim w = Oeffnen(Of dialog_fil)(fil, projekt)
+        Ui.Run(Sub()
+                   w.comb_ringtone_profile.SelectedIndex = 1
+                   w.cb_blinkmode_1.SelectedIndex = 3
+               End Sub)
+        Assert.Equal(&HA1, CInt(fil.o_stoarage.get_byte(0, 14)))
+        Assert.Equal(&HA3, CInt(fil.o_stoarage.get_byte(0, 48)))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
 End Class

@@ -533,6 +533,7 @@ Public Class FvuUnit
         Me.set_mdi_client(my_FVU1401)
         If Not Me.o_stoarage.selected Then
             If Not Me.o_stoarage.load_from_device Then
+                my_FVU1401.Dispose()
                 Return False
             End If
         End If

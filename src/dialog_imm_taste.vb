@@ -69,6 +69,12 @@ Public Class dialog_imm_taste
                 speicher.set_bits(side, startbyte, 3, Dec2Bin(sn_feld.Text), 20)
 
             Case 4 'steuerfunktion senden
+                Dim stf1, stf2 As Integer
+                If Not Integer.TryParse(Steuerfunktion1.Text, stf1) OrElse stf1 < 0 OrElse stf1 > 255 _
+                    OrElse Not Integer.TryParse(Steuerfunktion2.Text, stf2) OrElse stf2 < 0 OrElse stf2 > 255 Then
+                    MessageBox.Show(ControlFunction1Label.Text & " / " & ControlFunction2Label.Text & ": 0 - 255")
+                    Exit Sub
+                End If
                 speicher.set_bits(side, startbyte, 7, "1010", 4)
                 speicher.set_bits(side, startbyte, 3, Dec2Bin(sn_feld.Text), 20)
 
@@ -78,10 +84,10 @@ Public Class dialog_imm_taste
                 speicher.set_bits(side, startbyte + 3, 7, "00000000", 8)
                 speicher.set_bit(side, startbyte + 3, 0, MaxRingVolumeCheckBox.Checked)
                 speicher.set_bit(side, startbyte + 3, 1, UseBaseRingToneCheckBox.Checked)
-                ' Each control function fills a whole byte, so the values must fit 0 to 255. CInt
-                ' fails on an empty field.
-                speicher.set_bits(side, startbyte + 4, 7, Dec2Bin(CInt(Steuerfunktion1.Text)), 8)
-                speicher.set_bits(side, startbyte + 5, 7, Dec2Bin(CInt(Steuerfunktion2.Text)), 8)
+                ' Each control function fills a whole byte, so the values must fit 0 to 255; they
+                ' are checked above before anything is written.
+                speicher.set_bits(side, startbyte + 4, 7, Dec2Bin(stf1), 8)
+                speicher.set_bits(side, startbyte + 5, 7, Dec2Bin(stf2), 8)
 
             Case 5 'nicht belegt
                 speicher.set_bits(side, startbyte, 7, "1111", 4)

@@ -72,6 +72,10 @@ Public Class dialog_iris_preset
     Private Sub dialog_preset_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Restores the initial value 99.
         index = 99
+        If mymjpegdecoder IsNot Nothing Then
+            RemoveHandler mymjpegdecoder.FrameReady, AddressOf _mjpeg_FrameReady
+            mymjpegdecoder.StopStream()
+        End If
     End Sub
 
     Private Sub B_fbi6110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_fbi6110.Click

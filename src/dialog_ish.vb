@@ -197,6 +197,7 @@ Public Class dialog_ish
         oGraphic.DrawArc(mypen, myMaßstab * (39), myMaßstab * 0, myMaßstab * (10), myMaßstab * (10), 270, 90)
 
         oGraphic.DrawArc(mypen, myMaßstab * (5), myMaßstab * 170, myMaßstab * (44), myMaßstab * (30), 0, 180)
+        oGraphic.Dispose()
 
     End Sub
     ''' <summary>
@@ -234,7 +235,11 @@ Public Class dialog_ish
         ' An empty box is stored as 0 so that the Int32 conversion gets digits. Assigning "0"
         ' raises TextChanged once more with that value.
         If (sn_parallel.Text = "") Then sn_parallel.Text = "0"
-        myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(CType(sn_parallel.Text, Int32)), 20)
+        Try
+            myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(CType(sn_parallel.Text, Int32)), 20)
+        Catch ex As InvalidCastException
+        Catch ex As OverflowException
+        End Try
     End Sub
 
     Private Sub Panel2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lautspr2.Click

@@ -40,6 +40,7 @@ Public Class dialog_ish3030
                 g.FillEllipse(Brushes.Gray, f * (29 + j * 8), f * (30 + i * 8), f * 3, f * 3)
             Next
         Next
+        g.Dispose()
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Panel1.Paint

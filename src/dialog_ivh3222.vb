@@ -142,16 +142,20 @@ Public Class dialog_ivh3222
     End Sub
 
     ''' <summary>
-    ''' This runs on every keystroke as well as on Leave. Empty text becomes "0" because CInt of an
-    ''' empty string throws. That assignment re-enters this handler once, and the value written is
-    ''' 0.
+    ''' This runs on every keystroke as well as on Leave. Empty text becomes "0". That assignment
+    ''' re-enters this handler once, and the value written is 0. Text that is not a number in the
+    ''' 20-bit range is not written.
     ''' </summary>
     Private Sub sn_parallel_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles sn_parallel.Leave, sn_parallel.TextChanged
 
         If sn_parallel.Text = "" Then
             sn_parallel.Text = "0"
         End If
-        myowner.o_stoarage.set_bits(0, CStr(9), 3, Dec2Bin(CInt(sn_parallel.Text)), 20)
+        Dim sn As Integer
+        If Not Integer.TryParse(sn_parallel.Text, sn) OrElse sn < 0 OrElse sn > &HFFFFF Then
+            Exit Sub
+        End If
+        myowner.o_stoarage.set_bits(0, CStr(9), 3, Dec2Bin(sn), 20)
 
     End Sub
 

@@ -122,9 +122,7 @@ Public Class dialog_key_add
     End Sub
 
     Private Sub tb_key_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_key.TextChanged
-        If tb_key.TextLength > 0 Then
-            OK_Button.Enabled = True
-        End If
+        OK_Button.Enabled = tb_key.TextLength > 0
     End Sub
 
     Private Sub dialog_key_add_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -103,10 +103,13 @@ Public Class AccessTests
                          eingabe.tb_key.Text = "0123456789AB"
                          eingabe.tb_bezeichnung.Text = "Haustür"
                          eingabe.OK_Button.PerformClick()
+                         ' Adding empties the field; OK again adds no all-zero key.
+                         eingabe.OK_Button.PerformClick()
                          eingabe.Close()
                      End Sub)
         Ui.Run(Sub()
                    Dim key As AccessKey = Projekt.AC_Keylist("0123456789AB")
+                   Assert.False(Projekt.AC_Keylist.Contains("000000000000"))
                    Assert.Same(key, dialog.lb_n_key.SelectedItem)
                    dialog.b_einlernen.PerformClick()
                    Assert.Equal({key}, dialog.lb_key.Items.Cast(Of Object).ToArray())

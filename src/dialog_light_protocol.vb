@@ -164,7 +164,7 @@ Public Class dialog_light_protocol
 
     Private Sub dialog_melder_protokoll_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Telegrams containing "X" are not parsed, and the fields stay as they are.
-        If tb_melderprotokoll IsNot Nothing And Not tb_melderprotokoll.Text.Contains("X") Then
+        If tb_melderprotokoll IsNot Nothing AndAlso Not tb_melderprotokoll.Text.Contains("X") Then
             ' 4 characters mean a short telegram: a two-digit prefix plus an address byte. 8
             ' characters mean a long one: a prefix digit, a 5-hex-digit serial and a final byte.
             If tb_melderprotokoll.Text.Length = 4 Then   'Kurzrufprotokoll
@@ -236,15 +236,15 @@ Public Class dialog_light_protocol
                     End If
                 End If
             End If
-            ' The enable flags are applied after parsing, so a telegram of a disabled type is
-            ' still loaded into the fields.
-            r_licht.Enabled = _shortEnabled
-            DoorOpenerShortRadio.Enabled = _shortEnabled
-            r_steuer.Enabled = lang
-            r_tueroeffner_lang.Enabled = lang
-            r_tuerruf.Enabled = lang
-            r_internruf.Enabled = lang
-            r_etagenruf.Enabled = lang
         End If
+        ' The enable flags are applied after parsing, so a telegram of a disabled type is
+        ' still loaded into the fields.
+        r_licht.Enabled = _shortEnabled
+        DoorOpenerShortRadio.Enabled = _shortEnabled
+        r_steuer.Enabled = lang
+        r_tueroeffner_lang.Enabled = lang
+        r_tuerruf.Enabled = lang
+        r_internruf.Enabled = lang
+        r_etagenruf.Enabled = lang
     End Sub
 End Class

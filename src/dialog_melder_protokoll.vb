@@ -210,8 +210,8 @@ Public Class dialog_melder_protokoll
 
     Private Sub dialog_melder_protokoll_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        ' Codes containing "X" are not parsed. In that case, or with no target field, kurz and
-        ' lang are not applied to the radio buttons either.
+        ' Codes containing "X" are not parsed; kurz and lang are applied to the radio buttons
+        ' in any case.
         If Not tb_melderprotokoll Is Nothing AndAlso Not (tb_melderprotokoll.Text.Contains("X")) Then
             If tb_melderprotokoll.Text.Length = 4 Then
                 If tb_melderprotokoll.Text.StartsWith("11") Then
@@ -305,16 +305,16 @@ Public Class dialog_melder_protokoll
 
             End If
 
-            r_licht.Enabled = kurz
-            r_tueroeffnerkurz.Enabled = kurz
-
-            r_steuer.Enabled = lang
-            r_tueroeffner_lang.Enabled = lang
-            r_tuerruf.Enabled = lang
-            r_internruf.Enabled = lang
-            r_etagenruf.Enabled = lang
-
         End If
+
+        r_licht.Enabled = kurz
+        r_tueroeffnerkurz.Enabled = kurz
+
+        r_steuer.Enabled = lang
+        r_tueroeffner_lang.Enabled = lang
+        r_tuerruf.Enabled = lang
+        r_internruf.Enabled = lang
+        r_etagenruf.Enabled = lang
 
     End Sub
 End Class

@@ -228,8 +228,8 @@ Public Class dialog_aussenstation
         End If
     End Sub
 
-    Private Sub dialog_aussenstation_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
-        ' Leaving with programming mode on switches it off through the click handler.
+    Private Sub dialog_aussenstation_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave, MyBase.FormClosing
+        ' Leaving or closing with programming mode on switches it off through the click handler.
         If form_main.SP_Bus.IsOpen And progmod Then
             b_progmod_Click(sender, e)
         End If

@@ -76,6 +76,7 @@ Public Class dialog_pdt
         g.DrawLine(mypen, _scale * 25, _scale * l_y, _scale * 107, _scale * l_y)
         l_y = l_y + h_tasten
         g.DrawRectangle(mypen, 0, _scale * l_y, _scale * 132, _scale * 5)
+        g.Dispose()
     End Sub
     Private Sub dialog_init()
         speicherklingel(1) = 54
@@ -138,8 +139,9 @@ Public Class dialog_pdt
 
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
-        ' Leaving with programming mode on sends the off command through the click handler.
+    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
+        ' Leaving or closing with programming mode on sends the off command through the click
+        ' handler. FormClosing comes before the main window closes the port when the program ends.
         If form_main.SP_Bus.IsOpen And progmod Then
             b_progmod_Click(sender, e)
         End If

@@ -241,9 +241,10 @@ Public Class dialog_pet
     End Sub
 
     ''' <summary>
-    ''' Leaving the dialog with programming mode on reuses the click handler to switch it off.
+    ''' Leaving or closing the dialog with programming mode on reuses the click handler to switch it
+    ''' off.
     ''' </summary>
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave, MyBase.FormClosing
         If form_main.SP_Bus.IsOpen = True And progmod = True Then
             b_progmod_Click(sender, e)
         End If

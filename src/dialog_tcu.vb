@@ -91,7 +91,7 @@ Public Class dialog_tcu
         SerialPort_senden(If(progmod, " 5041", " 5040"))
     End Sub
 
-    Private Sub dialog_tcu_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub dialog_tcu_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
         If form_main.SP_Bus.IsOpen And progmod Then b_progmod_Click(sender, e)
     End Sub
 

@@ -71,6 +71,9 @@ Public Class dialog_pet
     Private Sub dialog_pet_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.is_visible = False
     End Sub
+    Private Sub dialog_pet_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        mypen.Dispose()
+    End Sub
     Private Sub draw_pet()
         Dim i As Short = 0
         ' There are SelectedIndex + 6 rows of 18 units, plus two 5-unit end caps. For index 0:
@@ -99,6 +102,7 @@ Public Class dialog_pet
 
         Next
         p_zeichnung.DrawRectangle(mypen, 0, ScaleFactor * i, ScaleFactor * 132, ScaleFactor * 5)
+        p_zeichnung.Dispose()
 
     End Sub
     Private Sub dialog_init()
@@ -115,7 +119,7 @@ Public Class dialog_pet
         speicherklingel(5, 1) = 66
         speicherklingel(6, 0) = 36
         speicherklingel(6, 1) = 96
-        speicherklingel(7, 0) = 120
+        speicherklingel(7, 0) = 42
         speicherklingel(7, 1) = 102
         speicherklingel(8, 0) = 48
         speicherklingel(8, 1) = 108

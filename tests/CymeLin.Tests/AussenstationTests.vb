@@ -167,6 +167,24 @@ Public Class AussenstationTests
     End Function
 
     <Fact>
+    Public Sub PET_with_fourteen_buttons_writes_row_seven_left_at_its_own_slot()
+        Dim pes = Neu(Function(b) New OutdoorStation(b))
+        Dim pet As New PetExtension(pes)
+        Ui.Run(Sub() pes.childs.Add(pet))
+        Ui.Run(Sub() pet.display(pes.myprojekt))
+        Dim w = Fenster(Of dialog_pet)()
+        Auf(w, Sub() w.cbox_pet.SelectedIndex = 1)
+        Dim taste = Tasten(w).First(Function(t) t.myname = "Klingeltaste Nr. 7 links")
+        Dim ed = Tasteneditor(Of dialog_pes_klingel)(taste)
+        Auf(ed, Sub() ed.tb_seriennr1.Text = "777")
+        Klick(ed.OK_Button)
+        Assert.True(Warten(Function() Not ProjectTests.Hauptfenster().tastendialog))
+        Assert.Equal(777, Ui.Run(Function() Bin2Dec(pet.o_stoarage.get_bits(0, 42, 3, 20))))
+        Schliessen(w)
+        Schliessen(Fenster(Of dialog_pes)())
+    End Sub
+
+    <Fact>
     Public Sub Extensions_of_a_station_open_after_it_and_their_buttons_open_the_editors()
         Dim pes = Neu(Function(b) New OutdoorStation(b))
         Dim haupt = ProjectTests.Hauptfenster()

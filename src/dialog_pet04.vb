@@ -245,6 +245,7 @@ End Class
             AddHandler Me.Paint, AddressOf drawme
 
             _graphics2 = Me.CreateGraphics
+            AddHandler Me.Disposed, AddressOf releasegraphics
             mywindow.Panel1.Controls.Add(Me)
 
         End Sub
@@ -292,6 +293,13 @@ End Class
                 mydie.Show(mywindow)
             End If
 
+        End Sub
+
+        Private Sub releasegraphics(ByVal sender As Object, ByVal e As System.EventArgs)
+            If _graphics2 IsNot Nothing Then
+                _graphics2.Dispose()
+                _graphics2 = Nothing
+            End If
         End Sub
 
         Private Sub drawme(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)

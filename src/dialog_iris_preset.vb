@@ -94,11 +94,13 @@ Public Class dialog_iris_preset
 
     Private Sub b_videostreamer_laden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_videostreamer_laden.Click
         Dim ip As String = tb_ip1.Text & "." & tb_ip2.Text & "." & tb_ip3.Text & "." & tb_ip4.Text
+        Dim streamUri As Uri = Nothing
+        If Not Uri.TryCreate("http://" & ip & ":" & tb_port.Text & "/stream", UriKind.Absolute, streamUri) Then Exit Sub
         ' mymjpegdecoder is created in Load; the running stream is stopped and the UI thread waits
         ' 500 ms before the new one starts.
         mymjpegdecoder.StopStream()
         System.Threading.Thread.Sleep(500)
-        mymjpegdecoder.ParseStream(New Uri("http://" & ip & ":" & tb_port.Text & "/stream"))
+        mymjpegdecoder.ParseStream(streamUri)
     End Sub
 
     Private Sub dialog_preset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -115,6 +115,7 @@ Public Class dialog_preset
 
     Private Sub dialog_preset_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         index = 99
+        If mymjpegdecoder IsNot Nothing Then mymjpegdecoder.StopStream()
 
     End Sub
 
@@ -138,9 +139,11 @@ Public Class dialog_preset
 
     Private Sub b_videostreamer_laden_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles b_videostreamer_laden.Click
         Dim ipstring As String = IpOctet1Box.Text & "." & IpOctet2Box.Text & "." & IpOctet3Box.Text & "." & IpOctet4Box.Text
+        Dim streamUri As Uri = Nothing
+        If Not Uri.TryCreate("http://" & ipstring & ":" & tb_port.Text & "/stream", UriKind.Absolute, streamUri) Then Exit Sub
         mymjpegdecoder.StopStream()
         Threading.Thread.Sleep(500)
-        mymjpegdecoder.ParseStream(New Uri("http://" & ipstring & ":" & tb_port.Text & "/stream"))
+        mymjpegdecoder.ParseStream(streamUri)
 
     End Sub
 
@@ -155,6 +158,10 @@ Public Class dialog_preset
         myas = myowner.o_stoarage.get_byte_hex(0, 0)
 
 
+        If mymjpegdecoder IsNot Nothing Then
+            mymjpegdecoder.StopStream()
+            RemoveHandler mymjpegdecoder.FrameReady, AddressOf _mjpeg_FrameReady
+        End If
         mymjpegdecoder = New MjpegProcessor.MjpegDecoder
         AddHandler mymjpegdecoder.FrameReady, AddressOf _mjpeg_FrameReady
     End Sub

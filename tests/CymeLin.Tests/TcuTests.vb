@@ -88,6 +88,22 @@ Public Class TcuTests
     End Sub
 
     <Fact>
+    Public Sub FBI4500_camera_preset_window_stays_open_when_a_port_above_65535_is_loaded()
+        Dim fbi = Geraet(Function(d) New Fbi4500Device(d))
+        Dim preset = Ui.Run(Function() New dialog_preset With {.myowner = fbi})
+        Ui.Post(Sub() preset.ShowDialog())
+        Assert.True(Warten(Function() preset.Visible))
+        Auf(preset, Sub()
+                        preset.FbiToggleButton.PerformClick()
+                        preset.tb_port.Text = "70000"
+                        preset.b_videostreamer_laden.PerformClick()
+                    End Sub)
+        Assert.True(preset.Invoke(Function() preset.Visible))
+        Auf(preset, Sub() preset.Close())
+        Schliessen(fbi)
+    End Sub
+
+    <Fact>
     Public Sub CAE2002_opens_the_IRIS_preset_window_which_shows_the_camera_stream()
         MitKamera(Sub(port)
                     Dim cae = Geraet(Function(d) New iris(d, "CAE2002"))

@@ -71,6 +71,7 @@ Public Class dialog_pukerw
         g.FillRectangle(Brushes.White, 0, 0, _scale * 150, _scale * 208 + h_tast)
         g.DrawRectangle(mypen, my_posX, my_posY, _scale * 150, _scale * 208 + h_tast)
         g.DrawRectangle(mypen, _scale * 30, _scale * 85, _scale * 70, _scale * 90 + h_tast)
+        g.Dispose()
     End Sub
 
     Private Sub dialog_init()
@@ -135,9 +136,9 @@ Public Class dialog_pukerw
         End If
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
-        ' Leaving while programming mode is on goes through the click handler, which sends the off
-        ' command and resets the button text.
+    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
+        ' Leaving or closing while programming mode is on goes through the click handler, which
+        ' sends the off command and resets the button text.
         If form_main.SP_Bus.IsOpen = True And progmod = True Then
             b_progmod_Click(sender, e)
         End If

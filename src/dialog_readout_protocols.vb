@@ -272,7 +272,7 @@ Public Class dialog_readout_protocols
                 iEndRound = &H20
             End If
             ' Used only as ProgressBar1.Maximum; a page counts as 255 bytes here.
-            byteAnz = ((-CShort(vs_in(0))) + ((iEndRound - vs_in(1)) * 255)) / 4
+            byteAnz = ((-CShort(vs_in(0))) + ((iEndRound - vs_in(1)) * 255) + If(vs_in(4) > 0 And vs_in(4) < &HFF, CInt(vs_in(4)), &HFF)) / 4
             byteAnz = byteAnz + (vs_in(2) + (vs_in(3) - 1) * 255) / 4
             beyondZero = True
         Else
@@ -344,6 +344,7 @@ Public Class dialog_readout_protocols
                         iTraceLength = 1
                     ElseIf form_main.s_QBuf = "error" Then
                         form_main.s_QBuf = "%FFFFFFFF"
+                        bytelist.AddRange(New Byte() {&HFF, &HFF, &HFF, &HFF})
                         form_main.b_QOk = True
                         iTraceLength = 1
                     End If

@@ -20,7 +20,9 @@ Public Class dialog_scope
         If cb_Trigger.Checked Then
             ' Starting from empty, the trace fills to 1500 samples before a trigger can restart
             ' it.
-            myValues.Clear()
+            SyncLock myValues
+                myValues.Clear()
+            End SyncLock
         End If
     End Sub
     Private Sub b_schliessen_Click(sender As System.Object, e As System.EventArgs) Handles b_schliessen.Click
@@ -76,6 +78,8 @@ Public Class dialog_scope
         Dim myCon As Graphics = panel_scope.CreateGraphics()
         myCon.DrawImage(pixMap, 0, 0)
         myGraphic.Dispose()
+        myPen.Dispose()
+        If lastBitmap IsNot Nothing Then lastBitmap.Dispose()
         lastBitmap = pixMap
         myCon.Dispose()
 
@@ -182,6 +186,7 @@ Public Class dialog_scope
 
     Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Try
+            SyncLock myValues
             Do While SerialPort1.BytesToRead > 0 And SerialPort1.IsOpen = True
                 Dim val As Byte = SerialPort1.ReadByte
                 ' While held, bytes are still read and dropped, so the picture stays frozen.
@@ -224,7 +229,9 @@ Public Class dialog_scope
 
             ' One repaint per batch of received bytes.
             paint_scope()
+            End SyncLock
         Catch ex As Exception
+            Console.WriteLine(ex.Message)
         End Try
     End Sub
 
@@ -268,8 +275,10 @@ Public Class dialog_scope
         sd.Title = "Save an Image File"
         sd.FileName = "ScopeImage"
         ' FilterIndex counts from 1 in the order of the filter string.
-        If sd.ShowDialog() = DialogResult.OK AndAlso sd.FileName <> "" Then
+        If sd.ShowDialog() = DialogResult.OK AndAlso sd.FileName <> "" AndAlso lastBitmap IsNot Nothing Then
             Dim fs As System.IO.FileStream = CType(sd.OpenFile(), System.IO.FileStream)
+            Try
+            SyncLock myValues
             Select Case sd.FilterIndex
                 Case 1
 
@@ -290,8 +299,10 @@ Public Class dialog_scope
 
                     Exit Select
             End Select
-
+            End SyncLock
+            Finally
             fs.Close()
+            End Try
         End If
     End Sub
 End Class

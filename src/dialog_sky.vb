@@ -85,6 +85,7 @@ Public Class dialog_sky
                 If taste IsNot Nothing Then skytasten.Add(taste)
             Next
         End If
+        g.Dispose()
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Panel1.Paint

@@ -59,13 +59,13 @@ Public Class dialog_skyline
                     End With
                 Case 0 ' Menu Taste
 
-                    MessageBox.Show(set_string(1042, "Menütaste"), set_string(1043, "Skyline Taste 2"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show(set_string(1042, "Menütaste"), set_string(1044, "Skyline Taste 1"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     isclicked = False
                     Refresh()
 
                 Case 1 ' Bildtaste
 
-                    MessageBox.Show(set_string(414, "Bildtaste"), set_string(1044, "Skyline Taste 1"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show(set_string(414, "Bildtaste"), set_string(1043, "Skyline Taste 2"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     isclicked = False
                     Refresh()
 
@@ -231,6 +231,8 @@ Public Class dialog_skyline
         g.DrawLine(kreuz, f * 20, f * 149, f * 60, f * 189)
         g.DrawLine(kreuz, f * 20, f * 189, f * 60, f * 149)
         g.FillEllipse(Brushes.Gray, f * 25, f * 154, f * 30, f * 30)
+        kreuz.Dispose()
+        g.Dispose()
         ' Keys are created only once, so repeated calls to draw_sky add no duplicate keys.
         If skytasten.Count = 0 Then
             skytasten.Add(New skylinetaste(0, f * 32, f * 161, f, 0, Me)) ' menü

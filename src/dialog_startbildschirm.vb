@@ -14,8 +14,8 @@ Public Class dialog_startbildschirm
         Dim addr As Integer
         Dim wert As Short
 
-        ' Load sets newbitmap before reading memory, so OK writes all 1560 bytes back even when
-        ' nothing was transformed.
+        ' Load keeps newbitmap only when all memory was read, so OK writes all 1560 bytes back
+        ' even when nothing was transformed, but never a partly read image.
         If Not (newbitmap Is Nothing) Then
             ' 1560 bytes, 20 per row (160 pixels) times 78 rows; offset 21 is row 1, byte 1,
             ' pixels 8 to 15.
@@ -71,8 +71,8 @@ Public Class dialog_startbildschirm
 
         ' No scaling: only the top-left area is used, so a 100x50 picture gives a 100x50 result.
         ' Row 0 and column 0 stay white because the loops start at 1.
-        Dim zeile_max As Short = Math.Min(78, b.Height - 1)
-        Dim spalten_max As Short = Math.Min(160, b.Width - 1)
+        Dim zeile_max As Short = Math.Min(77, b.Height - 1)
+        Dim spalten_max As Short = Math.Min(159, b.Width - 1)
 
         newbitmap = New Bitmap(spalten_max + 1, zeile_max + 1)
 
@@ -105,7 +105,10 @@ Public Class dialog_startbildschirm
             Next
         Next
 
+        b.Dispose()
+        Dim altesBild As Image = PictureBox_neu.Image
         PictureBox_neu.Image = newbitmap
+        If altesBild IsNot Nothing Then altesBild.Dispose()
 
 
     End Sub
@@ -163,6 +166,7 @@ Public Class dialog_startbildschirm
 
             PictureBox_neu.Image = newbitmap
         Catch ex As Exception
+            newbitmap = Nothing
             Console.WriteLine(ex.ToString)
         End Try
 

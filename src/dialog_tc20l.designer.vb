@@ -270,7 +270,7 @@ Partial Class dialog_tc20l
 		'
 		Me.cbox_ertruf.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		Me.cbox_ertruf.FormattingEnabled = true
-		Me.cbox_ertruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
+		Me.cbox_ertruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
 		Me.cbox_ertruf.Location = New System.Drawing.Point(96, 158)
 		Me.cbox_ertruf.Name = "cbox_ertruf"
 		Me.cbox_ertruf.Size = New System.Drawing.Size(135, 21)
@@ -280,7 +280,7 @@ Partial Class dialog_tc20l
 		'
 		Me.cbox_intruf.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		Me.cbox_intruf.FormattingEnabled = true
-		Me.cbox_intruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
+		Me.cbox_intruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
 		Me.cbox_intruf.Location = New System.Drawing.Point(96, 119)
 		Me.cbox_intruf.Name = "cbox_intruf"
 		Me.cbox_intruf.Size = New System.Drawing.Size(135, 21)
@@ -290,7 +290,7 @@ Partial Class dialog_tc20l
 		'
 		Me.cbox_as2ruf.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		Me.cbox_as2ruf.FormattingEnabled = true
-		Me.cbox_as2ruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "wie as=0"})
+		Me.cbox_as2ruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "wie as=0"})
 		Me.cbox_as2ruf.Location = New System.Drawing.Point(96, 77)
 		Me.cbox_as2ruf.Name = "cbox_as2ruf"
 		Me.cbox_as2ruf.Size = New System.Drawing.Size(135, 21)
@@ -300,7 +300,7 @@ Partial Class dialog_tc20l
 		'
 		Me.cbox_asruf.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		Me.cbox_asruf.FormattingEnabled = true
-		Me.cbox_asruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2", "Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
+		Me.cbox_asruf.Items.AddRange(New Object() {"Alphaton 1", "Alphaton 2", "Alphaton 3", "Alphaton 4", "Alphaton 5", "Alphaton 6", "Gong einfach", "Zweiklangton 1", "Zweiklangton 2", "Dreiklangton", "Alphaton dreifach", "Gong mehrfach 1", "Gong mehrfach 2"})
 		Me.cbox_asruf.Location = New System.Drawing.Point(96, 35)
 		Me.cbox_asruf.Name = "cbox_asruf"
 		Me.cbox_asruf.Size = New System.Drawing.Size(135, 21)

@@ -116,6 +116,7 @@ Public Class dialog_tc20l
 			tmp.DrawLine(Me.mypen, 19 * ScaleFactor, (120 + (a * 12)) * ScaleFactor, 71 * ScaleFactor, (120 + (a * 12)) * ScaleFactor)
 			tmp.DrawLine(Me.mypen, 19 * ScaleFactor, (125 + (a * 12)) * ScaleFactor, 71 * ScaleFactor, (125 + (a * 12)) * ScaleFactor)
 		Next
+		tmp.Dispose()
 	End Sub
 
 	Private Sub dialog_tc20x_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
@@ -143,7 +144,12 @@ Public Class dialog_tc20l
 	Private Sub sn_parallel_Leave(sender As System.Object, e As System.EventArgs) Handles sn_parallel_1.Leave
 		' An empty box is written as 0 rather than passed to CInt.
 		If Me.sn_parallel_1.Text = "" Then Me.sn_parallel_1.Text = "0"
-		Me.myowner.o_stoarage.set_bits(0, 3, 3, Dec2Bin(CInt(sn_parallel_1.Text)), 20)
+		Dim sn As Integer
+		If Not Integer.TryParse(Me.sn_parallel_1.Text, sn) OrElse sn < 0 OrElse sn > 1048575 Then
+			Me.sn_parallel_1.Text = Bin2Dec(Me.myowner.o_stoarage.get_bits(0, 3, 3, 20))
+			Return
+		End If
+		Me.myowner.o_stoarage.set_bits(0, 3, 3, Dec2Bin(sn), 20)
 	End Sub
 	Private Sub lautspr1_Click(sender As System.Object, e As System.EventArgs) Handles lautspr1.Click
 		Me.cbox_asruf.Play()
@@ -181,6 +187,11 @@ Public Class dialog_tc20l
 
 	Private Sub sn_parallel_2_Leave(sender As System.Object, e As System.EventArgs) Handles sn_parallel_2.Leave
 		If Me.sn_parallel_2.Text = "" Then Me.sn_parallel_2.Text = "0"
-		Me.myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(CInt(sn_parallel_2.Text)), 20)
+		Dim sn As Integer
+		If Not Integer.TryParse(Me.sn_parallel_2.Text, sn) Then
+			Me.sn_parallel_2.Text = Bin2Dec(Me.myowner.o_stoarage.get_bits(0, 9, 3, 20))
+			Return
+		End If
+		Me.myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(sn), 20)
 	End Sub
 End Class

@@ -165,6 +165,7 @@ Public Class dialog_tc20x
         Lichtsymbol(g, 78, 135, Me.Scale, mypen)
         Schluesselsymbol(g, 78, 122, Me.Scale, mypen)
         Lautsprechersymbol(g, 79, 146, Me.Scale, mypen)
+        g.Dispose()
     End Sub
     Private Sub dialog_tc20x_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         draw_tc20x()
@@ -201,7 +202,9 @@ Public Class dialog_tc20x
         ' Empty text is stored as 0. Setting Text here re-enters this handler through TextChanged,
         ' and the second pass writes the same value.
         If sn_parallel.Text = "" Then sn_parallel.Text = "0"
-        myowner.o_stoarage.set_bits(0, "9", 3, Dec2Bin(CInt(sn_parallel.Text)), 20)
+        Dim sn As Integer
+        If Not Integer.TryParse(sn_parallel.Text, sn) Then Exit Sub
+        myowner.o_stoarage.set_bits(0, "9", 3, Dec2Bin(sn), 20)
     End Sub
 
     Private Sub lautspr1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lautspr1.Click
@@ -409,6 +412,11 @@ Public Class dialog_tc20x
 
                     End Select
             End Select
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso g IsNot Nothing Then g.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Sub drawme(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)

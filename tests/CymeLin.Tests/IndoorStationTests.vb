@@ -61,6 +61,34 @@ Public Class IndoorStationTests
         Ui.Run(Sub() w.Close())
     End Sub
 
+    ''' <summary>Text that is no number in a parallel serial box leaves the stored serial as it was.</summary>
+    <Theory>
+    <InlineData("TC20P", "sn_parallel", 9)>
+    <InlineData("TC20L", "sn_parallel_1", 3)>
+    <InlineData("ISH1030", "sn_parallel", 9)>
+    <InlineData("IVH3222", "sn_parallel", 9)>
+    Public Sub Parallel_serial_box_ignores_text_that_is_no_number(ByVal modell As String, ByVal feld As String, ByVal adresse As Integer)
+        Dim geraet As obdavio_device = Nothing
+        Select Case modell
+            Case "TC20P" : geraet = New tc20x(New obdavio_device) : geraet.s_name = "TC20P:"
+            Case "TC20L" : geraet = New Tc20lDevice(New obdavio_device)
+            Case "ISH1030" : geraet = New IshDeviceConfig(New obdavio_device, 0)
+            Case "IVH3222" : geraet = New IvhDevice(New obdavio_device, 0)
+        End Select
+        Dim projekt = Hinzu(geraet)
+        Dim w = Oeffnen(Of Form)(geraet, projekt)
+        Ui.Run(Sub()
+                   Dim box = DirectCast(w.Controls.Find(feld, True)(0), TextBox)
+                   Dim verlassen = box.GetType().GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   box.Text = "4711"
+                   verlassen.Invoke(box, New Object() {EventArgs.Empty})
+                   box.Text = "12a"
+                   verlassen.Invoke(box, New Object() {EventArgs.Empty})
+               End Sub)
+        Assert.Equal(4711, Bin2Dec(Gespeichert(projekt).o_stoarage.get_bits(0, adresse, 3, 20)))
+        Ui.Run(Sub() w.Close())
+    End Sub
+
     <Fact>
     Public Sub ISW42x0_shows_no_video_tabs_and_its_key_editor_writes_the_function()
         Dim isw As New EepromDevice(New obdavio_device)

@@ -114,6 +114,7 @@ Public Class dialog_tcke
             myg.DrawLine(mypen, 19 * DrawScale, (i * 4 + 24) * DrawScale, 64 * DrawScale, (i * 4 + 24) * DrawScale)
             myg.DrawLine(mypen, (4 + i * 5) * DrawScale, 36 * DrawScale, (19) * DrawScale, (24 + i * 4) * DrawScale)
         Next
+        myg.Dispose()
     End Sub
 
     Private Sub dialog_init()
@@ -196,7 +197,7 @@ Public Class dialog_tcke
         End If
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
         If form_main.SP_Bus.IsOpen = True And progmod = True Then
             ' Calls the click handler, which turns programming mode off because progmod is True
             ' here.

@@ -71,6 +71,7 @@ Public Class dialog_tcu
         For ii As Short = 0 To 7
             myg.DrawLine(mypen, (4 + ii * 5) * DrawScale, 1 * DrawScale, (4 + ii * 5) * DrawScale, 19 * DrawScale)
         Next
+        myg.Dispose()
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint

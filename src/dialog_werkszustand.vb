@@ -16,7 +16,7 @@ Public Class dialog_werkszustand
     ''' </summary>
     Private Sub dialog_werkszustand_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rb_werkszustand.Text = set_string(1185, "Erstinbetriebnahme (Werkszustand)")
-        l_ladezeiten1.Text = set_string(1186, "Ladezeiten pro TKISV &lt; 5 sec.")
+        l_ladezeiten1.Text = set_string(1186, "Ladezeiten pro TKISV < 5 sec.")
         rb_auslesen.Text = set_string(1187, "Programmierte Geräte auslesen")
         l_ladezeiten2.Text = set_string(1188, "Ladezeiten pro TKISV > 5 min.")
         b_weiter.Text = set_string(1189, "Weiter")

@@ -95,6 +95,7 @@ Public Class ds_fbo1000
         ' Order matters: 0 must become A before D becomes 0, or a typed D would end up as A.
         ' Example "0D#" becomes "A0CFFF…", stored as bytes A0, CF, FF and so on.
         line = line.Replace("0", "A").Replace("#", "C").Replace("*", "B").Replace("D", "0")
+        If Not System.Text.RegularExpressions.Regex.IsMatch(line, "^[0-9A-Fa-f]{18}$") Then Return
 
         For i = 0 To 8
             myowner.o_stoarage.set_byte(side, startbyte + 4 + i, CInt("&H" & line.Substring(i * 2, 2)), True)
@@ -144,7 +145,7 @@ Public Class ds_fbo1000
             tb_Telefonnummer.Text = ""
         Else
             Select Case cboxAPortSchaltzeit.SelectedIndex
-                Case 0 '0 = deaktiviert
+                Case -1, 0 '0 = deaktiviert
                     myowner.o_stoarage.set_byte(side, startbyte + 2, &HFF, True)
                 Case 1 To 9 '1 bis 9 Sekunden
                     myowner.o_stoarage.set_byte(side, startbyte + 2, cboxAPortSchaltzeit.SelectedIndex, True)
@@ -158,8 +159,8 @@ Public Class ds_fbo1000
 
         cboxAPortSchaltzeit.Visible = Not cb_TueroeffnerAutomatik.Checked
         tb_Telefonnummer.Visible = Not cb_TueroeffnerAutomatik.Checked
-        cbox_Nachfolger.Enabled = Not cb_TueroeffnerAutomatik.Checked
-        cbox_Nachtziel.Enabled = Not cb_TueroeffnerAutomatik.Checked
+        cbox_Nachfolger.Enabled = (Not cb_TueroeffnerAutomatik.Checked) AndAlso myowner.fbo_typ <> 4
+        cbox_Nachtziel.Enabled = (Not cb_TueroeffnerAutomatik.Checked) AndAlso myowner.fbo_typ <> 4
         cbox_Rufzeit.Enabled = Not cb_TueroeffnerAutomatik.Checked
     End Sub
 

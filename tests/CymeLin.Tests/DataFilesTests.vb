@@ -80,6 +80,29 @@ Public Class DataFilesTests
     End Sub
 
     ''' <summary>
+    ''' FBO1100: a speed-dial entry loaded with door opener automatic (88) and then unchecked is
+    ''' stored as switch time "deaktiviert" (FF).
+    ''' </summary>
+    <Fact>
+    Public Sub Unchecking_door_opener_automatic_clears_it_in_the_image()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim geraet As New FboDevice(New obdavio_device, 1, 0)
+        Dim fenster = Ui.Run(Function()
+                                 Dim projekt As New obdavio_project("Automatik", "default")
+                                 haupt.o_projektliste.Add(projekt, projekt.s_name)
+                                 projekt.geraeteliste.Add(geraet, "4711")
+                                 geraet.standard()
+                                 geraet.serialnumber = "4711"
+                                 geraet.o_stoarage.set_byte(0, geraet.offset + 2, 88)
+                                 geraet.display(projekt)
+                                 Return DirectCast(geraet.myfenster, dialog_fbo1100)
+                             End Function)
+        Ui.Run(Sub() DirectCast(fenster.Controls.Find("Wahlspeicher1", True)(0), ds_fbo1000).cb_TueroeffnerAutomatik.Checked = False)
+        Assert.Equal(&HFF, Ui.Run(Function() CInt(geraet.o_stoarage.get_byte(0, geraet.offset + 2))))
+        Ui.Run(Sub() fenster.Close())
+    End Sub
+
+    ''' <summary>
     ''' The monitor names an outgoing telegram and the answer that follows it, in German.
     ''' </summary>
     <Fact>

@@ -21,7 +21,7 @@ Public Class dummy
       Case 2
         ' Option Compare Text makes the "TKI:" check case-insensitive. StartsWith is not affected
         ' by it.
-        If name.StartsWith("TK") And name <> "TKI:" Then
+        If name.StartsWith("TK") And name <> "TKI:" And name <> "TKI" Then
           icon = 16
         Else
           icon = 4

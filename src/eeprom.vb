@@ -87,7 +87,7 @@ Public Class eeprom
     ''' Creates pages 10 up to sides and keeps existing ones. With sides below 10 nothing happens.
     ''' </summary>
     Sub initsides(ByVal sides As Byte)
-        For i As Byte = 10 To sides
+        For i As Short = 10 To sides
             If c_eepromvalues(i) Is Nothing Then
                 c_eepromvalues(i) = New Collection
             End If
@@ -155,6 +155,7 @@ Public Class eeprom
                 Next
             End If
         End While
+        sr.Close()
         Me.lenght1 = index
 
         If myfile2 <> "leer" Then
@@ -174,6 +175,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
         Me.lenght2 = index
 
@@ -194,6 +196,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile4 <> "leer" Then
@@ -213,6 +216,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile5 <> "leer" Then
@@ -232,6 +236,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile6 <> "leer" Then
@@ -251,6 +256,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile7 <> "leer" Then
@@ -270,6 +276,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile8 <> "leer" Then
@@ -289,6 +296,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile9 <> "leer" Then
@@ -308,6 +316,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         If myfile10 <> "leer" Then
@@ -327,6 +336,7 @@ Public Class eeprom
                     Next
                 End If
             End While
+            sr.Close()
         End If
 
         ' This overwrites the value set after file 2. lenght2 ends up as the cell count of the
@@ -380,6 +390,8 @@ Public Class eeprom
             ' Any error ends the load with the cells read so far kept; the error is only written
             ' to the console.
             Console.WriteLine(ex)
+        Finally
+            sr.Close()
         End Try
 
 
@@ -437,7 +449,7 @@ Public Class eeprom
         ' address past 255 is carried onto the next page, except in a virtual side, which keeps
         ' all its pages in page 0.
         If l_s_adresse > 255 And virtualside = 0 Then
-            l_s_adresse = l_s_adresse - 255
+            l_s_adresse = l_s_adresse - 256
             l_i_side += 1
         End If
         Dim zelle As memory_cell = DirectCast(Me.c_eepromvalues(l_i_side).Item(l_s_adresse), memory_cell)
@@ -615,8 +627,8 @@ Public Class eeprom
                         MessageBox.Show(set_string(446, "Fehler beim Beschreiben"))
                         Exit Sub
                     End If
-                    geraet.grundzustand = False
                 End While
+                geraet.grundzustand = False
 
 
 
@@ -995,7 +1007,7 @@ Public Class eeprom
                     SerialPort_senden(" " & "580" & Me.o_owner.s_class)
                     Thread.Sleep(500)
                     'Sende die 8er Kennung
-                    SerialPort_senden(" 81" & step1 & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
+                    SerialPort_senden(" 81" & Hex(step1) & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
                     Thread.Sleep(400)
                     For step3 = 0 To Me.c_eepromvalues(step1).Count - 1 Step 4
                         'Kurz überprüfen, ob die Zelle Veränderungen erfahren hat. Nur dann senden
@@ -1013,7 +1025,7 @@ Public Class eeprom
                                     SerialPort_senden(" " & "580" & Me.o_owner.s_class)
                                     Thread.Sleep(250)
                                     'Sende die 8er Kennung
-                                    SerialPort_senden(" 81" & step1 & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
+                                    SerialPort_senden(" 81" & Hex(step1) & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
                                     Thread.Sleep(400)
                                 End If
                                 'Send both values, if one has changed. Will not resend the one not changed though
@@ -1043,7 +1055,7 @@ Public Class eeprom
                                         SerialPort_senden(" " & "580" & Me.o_owner.s_class)
                                         Thread.Sleep(250)
                                         'Sende die 8er Kennung
-                                        SerialPort_senden(" 81" & step1 & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
+                                        SerialPort_senden(" 81" & Hex(step1) & Right("00000" & Hex(Me.o_owner.serialnumber), 5))
                                         Thread.Sleep(250)
                                     End If
                                 End If
@@ -1308,6 +1320,7 @@ Public Class eeprom
                         End If
                     End If
                     If z3.b_changed Or z4.b_changed Then
+                        form_main.s_QBuf = ""
                         SerialPort_senden(" 82" & Right("00" & Hex(laufa + 2), 2) & z3.hexvalue & z4.hexvalue)
                         cs.AddValue(2, z3.value)
                         cs.AddValue(3, z4.value)

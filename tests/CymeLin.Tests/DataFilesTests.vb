@@ -13,6 +13,21 @@ Public Class DataFilesTests
         Assert.True(speicher.selected)
     End Sub
 
+    ''' <summary>A bit field that runs past cell 255 goes on at cell 0 of the next page.</summary>
+    <Fact>
+    Public Sub A_bit_field_past_cell_255_goes_on_at_cell_0_of_the_next_page()
+        Dim speicher As New eeprom(New obdavio_device, 256)
+        For seite = 0 To 1
+            For zelle = 0 To 255
+                speicher.c_eepromvalues(seite).Add(New memory_cell("00"), CStr(zelle))
+            Next
+        Next
+        speicher.set_byte(0, "255", &HA5)
+        speicher.set_byte(1, "0", &H3C)
+        speicher.set_byte(1, "1", &HFF)
+        Assert.Equal("0101" & "00111100", speicher.get_bits(0, "255", 3, 12))
+    End Sub
+
     ''' <summary>
     ''' Some texts in the language that the domain's data "lang" names, English without it. Runs in
     ''' a fresh application domain, because the language table is read once per process.

@@ -41,9 +41,10 @@ Partial Public Class form_main
 
     End Sub
     Private Function GetUSBPortName() As String
-        ' Mono has no WMI: there the USB serial devices among the port names stand for them.
+        ' Mono has no WMI: there the USB serial devices among the port names stand for them, each
+        ' in parentheses like the port in a WMI name ("... (COM3)").
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
-            Return String.Concat(SerialPort.GetPortNames().Where(Function(p) p.Contains("ttyUSB") Or p.Contains("ttyACM")).Select(Function(p) p & ", "))
+            Return String.Concat(SerialPort.GetPortNames().Where(Function(p) p.Contains("ttyUSB") Or p.Contains("ttyACM")).Select(Function(p) "(" & p & "), "))
         End If
         Try
 
@@ -58,6 +59,7 @@ Partial Public Class form_main
             Return usbPort
         Catch e As ManagementException
             MsgBox(e.Message)
+            Return ""
         End Try
 
     End Function
@@ -93,7 +95,7 @@ Partial Public Class form_main
             Dim fn As String
             Dim portNamesUsb As String = GetUSBPortName()
             For Each fn In SerialPort.GetPortNames()
-                If portNamesUsb.Contains(fn) Then
+                If portNamesUsb.Contains("(" & fn & ")") Then
                     Try
                         SP_Bus.PortName = fn
                         Console.WriteLine("com port: " & SP_Bus.PortName)
@@ -113,6 +115,7 @@ Partial Public Class form_main
                             SP_Bus.Close()
                         End If
                     Catch ex As Exception
+                        status = 255
                         If status = 255 Then
                             error_connect = True
                         End If
@@ -186,7 +189,7 @@ Partial Public Class form_main
 
     Private Sub SP_Bus_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SP_Bus.DataReceived
         Dim c As Byte
-        While SP_Bus.BytesToRead > 0 And SP_Bus.IsOpen
+        While SP_Bus.IsOpen AndAlso SP_Bus.BytesToRead > 0
             c = SP_Bus.ReadByte()
 
             Select Case c
@@ -247,7 +250,9 @@ Partial Public Class form_main
                             Dim protocol1 As protocolWithDate = New protocolWithDate
                             protocol1.text = s_RecDmy
                             protocol1.time = DateTime.Now
-                            protocolListMonitor.Add(protocol1)
+                            SyncLock protocolListMonitor
+                                protocolListMonitor.Add(protocol1)
+                            End SyncLock
                         End If
                     End If
 
@@ -260,19 +265,27 @@ Partial Public Class form_main
     Private Sub startMonitorThread()
         Dim monitortext As String = ""
         While True
-            If protocolListMonitor.Count = 0 Then
+            Dim isEmpty As Boolean
+            SyncLock protocolListMonitor
+                isEmpty = (protocolListMonitor.Count = 0)
+            End SyncLock
+            If isEmpty Then
                 Thread.Sleep(500)
                 Continue While
             End If
             'anfang der umrechnung bus_protokoll zu monitor 
-            Dim protokoll As String = protocolListMonitor(0).text
+            Dim entry As protocolWithDate
+            SyncLock protocolListMonitor
+                entry = protocolListMonitor(0)
+            End SyncLock
+            Dim protokoll As String = entry.text
             If protokoll.Length > 0 Then
                 If protokoll.StartsWith("--!") Then
                     monitortext = monitortext & protokoll & vbCrLf
                 ElseIf ((protokoll.Substring(0, 1) = ".") Or (protokoll.Substring(0, 1) = ",") Or (protokoll.Substring(0, 1) = "#")) Then
 
                 Else
-                    Dim prot64 As New busprotocol(protokoll, protocolListMonitor(0).time)
+                    Dim prot64 As New busprotocol(protokoll, entry.time)
                     monitortext = monitortext & prot64.discription
                 End If
             End If
@@ -280,8 +293,11 @@ Partial Public Class form_main
 
 
             'ausgabe des monitortextes
-            protocolListMonitor.RemoveAt(0)
-            If protocolListMonitor.Count = 0 Then
+            SyncLock protocolListMonitor
+                protocolListMonitor.RemoveAt(0)
+                isEmpty = (protocolListMonitor.Count = 0)
+            End SyncLock
+            If isEmpty Then
                 INtoMonitor(monitortext)
                 monitortext = ""
             End If
@@ -494,7 +510,11 @@ Partial Public Class form_main
             Dim myBinaryformatter As New BinaryFormatter
             Dim TempProj As obdavio_project
             Dim TempStream As New FileStream(myFileName, FileMode.Open)
-            TempProj = myBinaryformatter.Deserialize(TempStream)
+            Try
+                TempProj = myBinaryformatter.Deserialize(TempStream)
+            Finally
+                TempStream.Close()
+            End Try
             If TempProj.configoversion Is Nothing Then
                 ReDim TempProj.configoversion(2)
 
@@ -551,8 +571,11 @@ Partial Public Class form_main
                 cloneProj.prepare2store()
                 Dim myStream As New FileStream(cloneProj.datei, FileMode.Create)
                 Dim myBinary As New BinaryFormatter
-                myBinary.Serialize(myStream, cloneProj)
-                myStream.Close()
+                Try
+                    myBinary.Serialize(myStream, cloneProj)
+                Finally
+                    myStream.Close()
+                End Try
             Else
                 Return DialogResult.Cancel
             End If
@@ -561,8 +584,11 @@ Partial Public Class form_main
             cloneProj.prepare2store()
             Dim myStream As New FileStream(cloneProj.datei, FileMode.Create)
             Dim myBinary As New BinaryFormatter
-            myBinary.Serialize(myStream, cloneProj)
-            myStream.Close()
+            Try
+                myBinary.Serialize(myStream, cloneProj)
+            Finally
+                myStream.Close()
+            End Try
         End If
 
 

@@ -417,8 +417,11 @@ Partial Public Class form_main
             ' serialized classes makes existing .obdavio files unreadable. FileMode.Create
             ' overwrites an existing file.
             Dim aFormatter As BinaryFormatter = New BinaryFormatter
-            aFormatter.Serialize(aFS, myproject)
-            aFS.Close()
+            Try
+                aFormatter.Serialize(aFS, myproject)
+            Finally
+                aFS.Close()
+            End Try
         End If
     End Sub
 #End Region
@@ -628,8 +631,11 @@ Partial Public Class form_main
                                 myproject.prepare2store()
                                 Dim aFS As FileStream = New FileStream(myproject.datei, FileMode.Create)
                                 Dim aFormatter As BinaryFormatter = New BinaryFormatter
-                                aFormatter.Serialize(aFS, myproject)
-                                aFS.Close()
+                                Try
+                                    aFormatter.Serialize(aFS, myproject)
+                                Finally
+                                    aFS.Close()
+                                End Try
 
                             Else
                                 e.Cancel = True
@@ -641,8 +647,11 @@ Partial Public Class form_main
                             myproject.prepare2store()
                             Dim aFS As FileStream = New FileStream(myproject.datei, FileMode.Create)
                             Dim aFormatter As BinaryFormatter = New BinaryFormatter
-                            aFormatter.Serialize(aFS, myproject)
-                            aFS.Close()
+                            Try
+                                aFormatter.Serialize(aFS, myproject)
+                            Finally
+                                aFS.Close()
+                            End Try
 
                         End If
                     Next aproject

@@ -362,7 +362,9 @@ Partial Public Class form_main
             Dim prot As New protocolWithDate
             prot.text = protokoll
             prot.time = DateTime.Now
-            protocolListMonitor.Add(prot)
+            SyncLock protocolListMonitor
+                protocolListMonitor.Add(prot)
+            End SyncLock
         End If
     End Sub
 

@@ -57,6 +57,7 @@ Partial Public Class form_main
         ' Lifts the drop target to its project node: a level 2 node goes up one level, a level 3
         ' node up two. Drops on the root or on level 4 and deeper fail the level 1 check below and
         ' do nothing.
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         If TreeView1.SelectedNode.Level = 2 Then
             TreeView1.SelectedNode = TreeView1.SelectedNode.Parent
         End If
@@ -77,7 +78,7 @@ Partial Public Class form_main
                 ' project.
                 Dim neudevice As New obdavio_device
                 neudevice = aktDevice.Clone
-                neudevice.myprojekt = aktDevice.myprojekt
+                neudevice.myprojekt = TreeView1.SelectedNode.Tag
                 neudevice.is_visible = False
                 Dim zielProject As obdavio_project = TreeView1.SelectedNode.Tag
                 ' geraeteliste is keyed by serial number, and Collection.Add throws on a duplicate
@@ -120,9 +121,9 @@ Partial Public Class form_main
 
     Private Sub TreeView1_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles TreeView1.ItemDrag
         Try
-            ' Only device nodes (level 4) can be dragged. The empty Catch swallows errors such as
-            ' no node being selected.
-            If TreeView1.SelectedNode.Level = 4 Then
+            ' Only device nodes (level 4) can be dragged. The empty Catch swallows any error
+            ' raised here.
+            If CType(e.Item, TreeNode).Level = 4 Then
 
                 DoDragDrop(e.Item, DragDropEffects.Move)
             End If
@@ -663,6 +664,7 @@ Partial Public Class form_main
             End Select
         End If
 
+        If e.Cancel Then Exit Sub
         If SP_Bus.IsOpen Then
             SP_Bus.Close()
         End If

@@ -56,6 +56,24 @@ Public Class ProjectTests
         Ui.Run(Sub() fenster.Close())
     End Sub
 
+    ''' <summary>A device dropped on the empty space of the tree, where dragging leaves no node selected, changes nothing.</summary>
+    <Fact>
+    Public Sub A_device_dropped_on_empty_tree_space_changes_nothing()
+        Dim haupt = Hauptfenster()
+        Ui.Run(Sub()
+                   Dim projekt As New obdavio_project("Ziehprobe", "default")
+                   haupt.o_projektliste.Add(projekt, projekt.s_name)
+                   Dim geraet As New dummy(New obdavio_device With {.serialnumber = "4712"}, "VME")
+                   projekt.geraeteliste.Add(geraet, geraet.serialnumber)
+                   haupt.UpdateTree(False)
+                   haupt.TreeView1.SelectedNode = Nothing
+                   Dim knoten As New TreeNode("VME") With {.Tag = geraet}
+                   Dim ablegen = GetType(form_main).GetMethod("TreeView1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   ablegen.Invoke(haupt, {haupt.TreeView1, New DragEventArgs(New DataObject(knoten), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)})
+                   Assert.Equal(1, projekt.geraeteliste.Count)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Info_shows_the_program_version()
         Dim haupt = Hauptfenster()

@@ -243,7 +243,7 @@ Partial Public Class form_main
 
             ' Leaving here keeps the same device for the next page. The step to children or to the
             ' next device below runs only after a device's last page.
-            If i < printArray.Length - 1 Then
+            If i < printArray.Length Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -330,7 +330,7 @@ Partial Public Class form_main
                 End If
             Next
 
-            If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            If list2Print.Count > 0 AndAlso PrintDialog1.ShowDialog() = DialogResult.OK Then
                 PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
                 PrintDocument1.DocumentName = TreeView1.SelectedNode.Text
                 PrintPreviewDialog1.Document = PrintDocument1

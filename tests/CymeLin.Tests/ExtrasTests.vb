@@ -285,6 +285,29 @@ Public Class ExtrasTests
         Assert.Contains(vbCrLf & "Version" & vbCrLf & "nicht ausgelesen" & vbCrLf, texte(0))
     End Sub
 
+    ''' <summary>
+    ''' "Projekt drucken" on a project whose devices are not read yet has nothing to print: no print
+    ''' dialog opens, whose print would fail on the first page.
+    ''' </summary>
+    <Fact>
+    Public Sub Printing_a_project_without_a_read_device_opens_no_print_dialog()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim name = Projekt(haupt, "Ungelesen")
+        Auf(haupt, Sub()
+                       CType(haupt.o_projektliste(name), obdavio_project).geraeteliste.Add(New obdavio_device("4712", "0", "6"), "4712")
+                       haupt.UpdateTree()
+                       haupt.TreeView1.SelectedNode = Knoten(haupt, name)
+                   End Sub)
+        haupt.BeginInvoke(New Action(AddressOf haupt.ProjektDruckenToolStripMenuItem.PerformClick))
+        Dim druckdialog As Form = Nothing
+        Dim offen = Warten(Function()
+                               druckdialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Text = "Print")
+                               Return druckdialog IsNot Nothing
+                           End Function, 3)
+        If offen Then Klick(druckdialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Cancel"))
+        Assert.False(offen, "a print dialog with nothing to print")
+    End Sub
+
     Friend Shared Function Projekt(ByVal haupt As form_main, ByVal anfang As String) As String
         Dim name = anfang & Guid.NewGuid.ToString("N").Substring(0, 6)
         Auf(haupt, Sub()

@@ -69,7 +69,7 @@ Public Class hexfield
         If isloaded = False Then Exit Sub
         If Not Me.Text = oldtext Then
             ' Short input is left-padded with zeros, so "1F" with a length of 2 becomes "001F".
-            Me.Text = Modul_OBDAVIO.Right("00000000" & Me.Text, MaxLength)
+            Me.Text = Modul_OBDAVIO.Right(New String("0"c, MaxLength) & Me.Text, MaxLength)
             Dim out As Byte
             For i As Integer = 1 To mylenght
                 ' Byte i comes from characters 2i-1 and 2i, and the first pair goes to the lowest

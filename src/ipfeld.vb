@@ -65,11 +65,11 @@ Public Class ipfeld
                 oldtext = Text
                 Dim i As Short
                 For i = 0 To Text.Length - 1
-                    myeeprom.set_byte(0, myaddress + i, Asc(Text(i)), True)
+                    myeeprom.set_byte(myside, myaddress + i, Asc(Text(i)), True)
                 Next
                 ' After the loop i equals Text.Length, so the zero lands right after the last
                 ' character.
-                myeeprom.set_byte(0, myaddress + i, 0, True) 'trailing 0
+                myeeprom.set_byte(myside, myaddress + i, 0, True) 'trailing 0
             Else
                 Text = oldtext
             End If

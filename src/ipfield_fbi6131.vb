@@ -64,11 +64,11 @@ Public Class ipfield_fbi6131
                 Dim parts() As String = Text.Split(".")
                 Dim i As Short
                 For i = 0 To 3
-                    myeeprom.set_byte(0, myaddress + i, CInt(parts(i)), True)
+                    myeeprom.set_byte(myside, myaddress + i, CInt(parts(i)), True)
 
                 Next
                 ' After the loop i is 4, so the zero goes to the fifth byte.
-                myeeprom.set_byte(0, myaddress + i, 0, True) 'trailing 0
+                myeeprom.set_byte(myside, myaddress + i, 0, True) 'trailing 0
             Else
                 Text = oldtext
             End If

@@ -160,4 +160,12 @@ Public Class klingeltaste
         Next
         Return stext
     End Function
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _graphics IsNot Nothing Then
+            _graphics.Dispose()
+            _graphics = Nothing
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 End Class

@@ -274,7 +274,8 @@ Public Class dialog_tcke
         ''' Only one button dialog can be open at a time: form_main.tastendialog is set here and
         ''' checked before any other button opens one.
         ''' </summary>
-        Private Sub myClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Private Sub myClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If e.Button <> MouseButtons.Left Then Exit Sub
             'wenn kein anderer Klingeltastendialog offen
             If form_main.tastendialog <> True Then
                 'Dialog Lock
@@ -298,14 +299,14 @@ Public Class dialog_tcke
 
         Public Sub drawme(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
             'fläche Grau
-            _graphics.Clear(Color.DarkGray)
+            e.Graphics.Clear(Color.DarkGray)
 
             mypen.Color = Color.White
 
-            _graphics.FillEllipse(Brushes.White, 0 * mywindow.DrawScale, 0 * mywindow.DrawScale, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale)
-            _graphics.FillEllipse(Brushes.White, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale)
-            _graphics.DrawLine(mypen, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale)
-            _graphics.DrawLine(mypen, 2 * mywindow.DrawScale, 1 * mywindow.DrawScale, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale)
+            e.Graphics.FillEllipse(Brushes.White, 0 * mywindow.DrawScale, 0 * mywindow.DrawScale, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale)
+            e.Graphics.FillEllipse(Brushes.White, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale)
+            e.Graphics.DrawLine(mypen, 1 * mywindow.DrawScale, 1 * mywindow.DrawScale, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale)
+            e.Graphics.DrawLine(mypen, 2 * mywindow.DrawScale, 1 * mywindow.DrawScale, 2 * mywindow.DrawScale, 2 * mywindow.DrawScale)
         End Sub
 
         ''' <summary>

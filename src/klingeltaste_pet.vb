@@ -46,7 +46,7 @@ Public Class klingeltaste_pet
         Else
             myeeprom = l_mywindow.myowner.o_stoarage_ew_2
         End If
-        ' The immediate drawing is not kept. drawme repaints through the same cached Graphics.
+        ' The immediate drawing is not kept. drawme repaints through the Graphics of the Paint event.
         _graphics = Me.CreateGraphics
         _graphics.FillEllipse(Brushes.DarkGray, 0, 0, ScaleFactor * 15, ScaleFactor * 15)
         _graphics.FillPie(Brushes.Gray, 0, 0, ScaleFactor * 15, ScaleFactor * 15, -45, 200)
@@ -67,6 +67,7 @@ Public Class klingeltaste_pet
         addtooltip()
     End Sub
     Protected Sub myClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
         _graphics.FillEllipse(Brushes.DarkGray, 0, 0, ScaleFactor * 15, ScaleFactor * 15)
         _graphics.FillPie(Brushes.Gray, 0, 0, ScaleFactor * 15, ScaleFactor * 15, -45, 200)
         ' The shared flag lets only one button dialog open at a time. Clicks are ignored while it
@@ -108,9 +109,9 @@ Public Class klingeltaste_pet
 
     End Sub
     Protected Sub drawme(ByVal sender As Object, ByVal e As PaintEventArgs)
-        _graphics.Clear(Color.White)
-        _graphics.DrawEllipse(mypen, 0, 0, ScaleFactor * 15, ScaleFactor * 15)
-        _graphics.FillPie(Brushes.LightGray, 0, 0, ScaleFactor * 15, ScaleFactor * 15, -45, 200)
+        e.Graphics.Clear(Color.White)
+        e.Graphics.DrawEllipse(mypen, 0, 0, ScaleFactor * 15, ScaleFactor * 15)
+        e.Graphics.FillPie(Brushes.LightGray, 0, 0, ScaleFactor * 15, ScaleFactor * 15, -45, 200)
     End Sub
 
     Protected Sub InitializeComponent()

@@ -38,13 +38,14 @@ Option Compare Text
         Public WriteOnly Property mehrzeilig As String
             Set(ByVal value As String)
                 If value.Contains(vbNewLine) Then
-                    Dim liste = value.Split(vbNewLine)
+                    Dim liste = value.Split(New String() {vbNewLine}, StringSplitOptions.None)
                     For i As Short = 0 To liste.Length - 1
                         ' Breaks each line longer than 50 characters at the last space within its
-                        ' first 50 characters; that space is dropped and the rest is carried to
-                        ' the next line.
+                        ' first 50 characters, or at its first space if there is none there; that
+                        ' space is dropped and the rest is carried to the next line.
                         While liste(i).Length > 50 And liste(i).Contains(" ")
                             Dim position As Short = liste(i).Substring(0, 50).LastIndexOf(" ")
+                            If position < 0 Then position = liste(i).IndexOf(" ")
                             _value &= liste(i).Substring(0, position) & vbNewLine
                             liste(i) = liste(i).Substring(position + 1)
                         End While
@@ -415,6 +416,7 @@ Option Compare Text
                                 Else
                                     r &= "Checkbox: "
                                 End If
+                            Else
                                 r &= "Checkbox: "
                             End If
                         Else
@@ -474,7 +476,7 @@ Option Compare Text
                             ' for each visible cell.
                             For Each geintrag As DataGridViewCell In grow.Cells
                                 If geintrag.Visible Then
-                                    r &= dgv.Columns(geintrag.ColumnIndex).HeaderText & ": " & geintrag.Value.ToString & vbNewLine
+                                    r &= dgv.Columns(geintrag.ColumnIndex).HeaderText & ": " & Convert.ToString(geintrag.Value) & vbNewLine
                                 End If
                             Next
                             r &= vbNewLine
@@ -622,6 +624,11 @@ Option Compare Text
                                         Exit For
                                     Else
                                         Continue For
+                                    End If
+                                ElseIf mycontrol.GetType Is GetType(MaskedTextBox) Or mycontrol.GetType Is GetType(TrackBar) Or mycontrol.GetType Is GetType(DataGridView) Then
+                                    If mycontrol.Visible And mycontrol.Enabled = True Then
+                                        b = True
+                                        Exit For
                                     End If
                                 ElseIf mycontrol.GetType Is GetType(ListBox) Then
                                     If mycontrol.Visible And mycontrol.Enabled = True Then

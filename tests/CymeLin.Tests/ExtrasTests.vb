@@ -277,12 +277,17 @@ Public Class ExtrasTests
         Assert.Equal(geraete, Vorschau(haupt, haupt.ProjektDruckenToolStripMenuItem))
 
         Auf(haupt, Sub() haupt.TreeView1.SelectedNode = Knoten(haupt, "BRE2-SG:202"))
+        ' The remark keeps its lines; a line whose first blank comes after 50 characters, such as
+        ' a long link, is broken at that blank.
+        Dim link = "http://example.org/" & New String("x"c, 50)
+        Ui.Run(Sub() geraete(1).bemerkung = "Keller" & vbNewLine & link & " Tür")
         Dim texte As New List(Of String)
         Assert.Equal({geraete(1)}, Vorschau(haupt, haupt.DruckenToolStripMenuItem, texte))
         Assert.Contains("Programmiersperre: nicht aktiviert", texte(0))
         Assert.Contains("Ein-/ Ausschalter: aktiviert", texte(0))
         Assert.Contains("Anzugsverzögerung: deaktiviert", texte(0))
         Assert.Contains(vbCrLf & "Version" & vbCrLf & "nicht ausgelesen" & vbCrLf, texte(0))
+        Assert.Contains("Keller" & vbNewLine & link & vbNewLine & "Tür" & vbNewLine, texte(0))
     End Sub
 
     ''' <summary>

@@ -166,9 +166,9 @@ Public Class obdavio_project
                                 Select Case erw_item.o_stoarage.Status
                                     Case "a"c, "g"c
                                         If item.o_stoarage.b_selected Then
-                                            locnode.Nodes(item.i_treenode).LastNode.ForeColor = Color.Blue
+                                            locnode.Nodes(item.i_treenode).LastNode.LastNode.ForeColor = Color.Blue
                                         Else
-                                            locnode.Nodes(item.i_treenode).LastNode.ForeColor = Color.FromArgb(39, 160, 190)
+                                            locnode.Nodes(item.i_treenode).LastNode.LastNode.ForeColor = Color.FromArgb(39, 160, 190)
                                         End If
                                     Case "e"c
                                         locnode.Nodes(item.i_treenode).LastNode.LastNode.ForeColor = Color.Red

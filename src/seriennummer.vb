@@ -115,7 +115,7 @@ Public Class seriennummer
         End Try
     End Sub
     Sub store()
-        If isloaded Then myeeprom.set_bits(myside, myaddress, 3, Dec2Bin(CInt(Text)), 20)
+        If isloaded And Text <> "" Then myeeprom.set_bits(myside, myaddress, 3, Dec2Bin(CInt(Text)), 20)
     End Sub
   
 

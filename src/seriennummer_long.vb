@@ -105,8 +105,8 @@ Public Class seriennummer_long
         If Text.Length = 0 Then
             ' An empty box writes &HFFFFFFFF back, which mirrors the empty case on load.
             wert = &HFFFFFFFFUL
-        Else
-            wert = CInt(Text)
+        ElseIf Not UInt64.TryParse(Text, wert) Then
+            Exit Sub
         End If
         Dim b0 As Byte
         Dim b1 As Byte
@@ -125,11 +125,11 @@ Public Class seriennummer_long
     End Sub
 
     Sub store()
-        If isloaded Then myeeprom.set_bits(myside, myaddress, 3, Dec2Bin(CInt(Text)), 20)
+        If isloaded Then seriennummer_TextChanged(Me, EventArgs.Empty)
     End Sub
 
     Public Function get_hex() As String
         ' Five hex digits, so 1000000 gives "F4240".
-        Return Modul_OBDAVIO.Right("00000" & Hex(Text), 5)
+        Return Modul_OBDAVIO.Right("00000" & Hex(If(Text.Length = 0, &HFFFFFFFFUL, CULng(Text))), 5)
     End Function
 End Class

@@ -113,6 +113,7 @@ Public Class dialog_tcke3
         For i = 0 To 7
             mygraphics.DrawLine(mypen, Scale * (4 + i * 5), Scale * 1, Scale * (4 + i * 5), Scale * 21)
         Next
+        mygraphics.Dispose()
 
 
     End Sub

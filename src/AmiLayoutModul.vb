@@ -303,7 +303,7 @@ Public Class AmiLayoutModul
             MyBase.Dispose(disposing)
         End Sub
 
-        Private Sub seriennummer_DragDrop(ByVal sender As Object, _
+        Private Sub klingeltaste_DragDrop(ByVal sender As Object, _
             ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
 
             Dim mynode = DirectCast(e.Data.GetData("System.Windows.Forms.TreeNode"), Windows.Forms.TreeNode)
@@ -331,7 +331,7 @@ Public Class AmiLayoutModul
             End With
         End Sub
 
-        Private Sub seriennummer_DragEnter(ByVal sender As Object, _
+        Private Sub klingeltaste_DragEnter(ByVal sender As Object, _
             ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
 
             ' Data other than a tree node keeps the effect at None, so DragDrop only receives tree

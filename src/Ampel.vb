@@ -145,11 +145,11 @@ Public Class ampel
     ''' <summary>
     ''' All sizes come from the control's size, so a resize must repaint.
     ''' </summary>
-    Private Sub TrafficLight_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub ampel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Invalidate()
     End Sub
 
-    Private Sub TrafficLight_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles MyBase.Layout
+    Private Sub ampel_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles MyBase.Layout
         ' Height follows width on every bounds change, so a height set directly is replaced.
         If e.AffectedProperty = "Bounds" Then
             Height = CInt(Width * 0.3333)

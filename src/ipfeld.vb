@@ -52,7 +52,7 @@ Public Class ipfeld
 
     End Sub
 
-    Private Sub steuerfunktion_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub ipfeld_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         If isloaded = False Then Exit Sub
 
         If Not oldtext = Text Then
@@ -77,7 +77,7 @@ Public Class ipfeld
    
     End Sub
 
-    Private Sub steuerfunktion_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+    Private Sub ipfeld_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
         oldtext = Me.Text
     End Sub
 

@@ -51,7 +51,7 @@ Public Class ipfield_fbi6131
 
     End Sub
 
-    Private Sub steuerfunktion_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub ipfield_fbi6131_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         If isloaded = False Then Exit Sub
 
         If Not oldtext = Text Then
@@ -75,7 +75,7 @@ Public Class ipfield_fbi6131
         End If
     End Sub
 
-    Private Sub steuerfunktion_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+    Private Sub ipfield_fbi6131_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
         oldtext = Me.Text
     End Sub
 

@@ -114,7 +114,7 @@ Public Class klingeltaste
         End If
     End Sub
 
-    Private Sub seriennummer_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub klingeltaste_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim newgerät As obdavio_device
         Dim aktuellesgerät As TreeNode
         aktuellesgerät = e.Data.GetData("System.Windows.Forms.TreeNode")
@@ -137,7 +137,7 @@ Public Class klingeltaste
         Me.OnLeave(e)
     End Sub
 
-    Private Sub seriennummer_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub klingeltaste_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", True) Then
             e.Effect = DragDropEffects.Move
         End If

@@ -82,7 +82,7 @@ Public Class seriennummer_long
     End Sub
 
 
-    Private Sub seriennummer_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub seriennummer_long_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim a As TreeNode = e.Data.GetData("System.Windows.Forms.TreeNode")
         Dim device As obdavio_device = a.Tag
         Text = device.serialnumber
@@ -91,13 +91,13 @@ Public Class seriennummer_long
 
     End Sub
 
-    Private Sub seriennummer_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub seriennummer_long_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", True) Then
             e.Effect = DragDropEffects.Move
         End If
     End Sub
 
-    Private Sub seriennummer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
+    Private Sub seriennummer_long_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
         ' TextChanged fires during load_my_address, before isloaded is set, and is ignored then.
         If Not isloaded Then Exit Sub
 
@@ -125,7 +125,7 @@ Public Class seriennummer_long
     End Sub
 
     Sub store()
-        If isloaded Then seriennummer_TextChanged(Me, EventArgs.Empty)
+        If isloaded Then seriennummer_long_TextChanged(Me, EventArgs.Empty)
     End Sub
 
     Public Function get_hex() As String

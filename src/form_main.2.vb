@@ -28,7 +28,7 @@ Partial Public Class form_main
 
     End Sub
 
-    Public Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Public Sub form_main_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If demo = False Then
             online(False)
         Else

@@ -5,7 +5,7 @@ Public Class dialog_fis1100
     ''' <summary>
     ''' Handles MyBase.Load wires this handler; its name plays no part.
     ''' </summary>
-    Private Sub dialog_tc20x_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_fis1100_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'übersetzen
         cb_progsperre.Text = set_string(63, "Programmiersperre")
         Label1.Text = set_string(708, "Seriennummer E1:")

@@ -27,7 +27,7 @@ Public Class Form_Fortschritt_alt
     End Sub
 
 
-    Private Sub Form_Fortschritt_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_Fortschritt_alt_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         b_continue = True
         loadOK = False
         b_abbrechen.Text = set_string(8, "Abbrechen")
@@ -50,7 +50,7 @@ Public Class Form_Fortschritt_alt
         End If
 
     End Sub
-    Private Sub Form_Fortschritt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form_Fortschritt_alt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing during a read makes the loop stop at its next check and restore the snapshot.
         b_continue = False
     End Sub

@@ -69,7 +69,7 @@ Public Class dialog_FunksensorPruefmode
         Me.Close()
     End Sub
 
-    Private Sub dialog_tastenpruefmodus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_FunksensorPruefmode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         cancel_button.Text = set_string(8, "Abbrechen")
 
@@ -115,7 +115,7 @@ Public Class dialog_FunksensorPruefmode
 
     End Sub
 
-    Private Sub dialog_tastenpruefmodus_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub dialog_FunksensorPruefmode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         If SP_Testing.IsOpen Then SP_Testing.Write(Chr(&H1) & " 6FFFFFCC" & Chr(&H4))
 

@@ -193,7 +193,7 @@ Public Class dialog_add_amiModul
     End Sub
 
     ' # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # # #
-    Private Sub dialog_add_device_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_add_amiModul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Close_Button.Text = set_string(8, "Abbrechen")
         Me.Text = set_string(6, "Gerät hinzufügen")
         Label2.Text = set_string(13, "Gerät wählen:")

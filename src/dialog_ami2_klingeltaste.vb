@@ -168,7 +168,7 @@ Public Class dialog_ami2_klingeltaste
         Me.Close()
     End Sub
 
-    Private Sub dialog_ami_klingel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dialog_ami2_klingeltaste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
         ' The items are replaced in place, so their indices keep matching the Select Case numbers
@@ -326,7 +326,7 @@ Public Class dialog_ami2_klingeltaste
 
     End Sub
 
-    Private Sub dialog_ami_klingel_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_ami2_klingeltaste_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Not myowner Is Nothing Then
             myowner.isclicked = False
             myowner.Refresh()

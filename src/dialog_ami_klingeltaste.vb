@@ -81,7 +81,7 @@ Public Class dialog_ami_klingeltaste
         Me.Close()
     End Sub
 
-    Private Sub dialog_ami_klingel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_ami_klingeltaste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cancel_Button.Text = set_string(8, "Abbrechen")
 
         cbox_funktion1.Items(0) = set_string(57, "Türruf")
@@ -178,7 +178,7 @@ Public Class dialog_ami_klingeltaste
     ''' <summary>
     ''' This runs after both OK and Cancel, so the owner's flags are reset either way.
     ''' </summary>
-    Private Sub dialog_ami_klingel_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_ami_klingeltaste_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.isclicked = False
         myowner.Refresh()
         My.Forms.form_main.tastendialog = False

@@ -32,7 +32,7 @@ Public Class dialog_asi31000
         form_main.UpdateTree(False)
     End Sub
 
-    Private Sub dialog_tcke3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_asi31000_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         l_pes.Text = set_string(223, "Klicken Sie auf den zu programmierenden Matrixpunkt!")
         Label1.Text = set_string(761, "Bezeichnung: ")   'set bezeichnung
         Label2.Text = set_string(717, "Bemerkung: ")   'set bemerkung
@@ -53,7 +53,7 @@ Public Class dialog_asi31000
 
     End Sub
 
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_asi31000_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.is_visible = False
     End Sub
 
@@ -134,7 +134,7 @@ Public Class dialog_asi31000
         draw_tcke3()
     End Sub
 
-    Private Sub dialog_pet_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
+    Private Sub dialog_asi31000_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
 
         draw_tcke3()
     End Sub

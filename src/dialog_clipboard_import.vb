@@ -14,7 +14,7 @@ Public Class dialog_clipboard_import
         Me.Close()
     End Sub
 
-    Private Sub dialog_import_ds_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub dialog_clipboard_import_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         For Each ami1 As obdavio_device In importami11110.myprojekt.geraeteliste
             If ami1.GetType Is GetType(Ami11110Module) Then
                 Dim ami11110eintrag As Ami11110Module = ami1
@@ -264,7 +264,7 @@ Public Class dialog_clipboard_import
         Me.Close()
     End Sub
 
-    Private Sub dialog_import_ds_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dialog_clipboard_import_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = set_string(1473, "Datensätze aus anderen Displaymodulen importieren")
         Me.b_all_ds_add.Text = set_string(1474, "Alle Datensätze importieren")
         Me.b_select_ds_add.Text = set_string(1475, "Markierte Datensätze importieren")

@@ -90,7 +90,7 @@ Public Class dialog_dcs_klingeltaste
         Me.Close()
     End Sub
 
-    Private Sub dialog_ami_klingel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_dcs_klingeltaste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cancel_Button.Text = set_string(8, "Abbrechen")
         Me.cbox_funktion1.Items.Item(0) = set_string(57, "Türruf")
         Me.cbox_funktion1.Items.Item(1) = set_string(196, "Licht")
@@ -187,7 +187,7 @@ Public Class dialog_dcs_klingeltaste
     ''' <summary>
     ''' This runs on OK, Cancel and closing the window alike, so the owner's flags are always reset.
     ''' </summary>
-    Private Sub dialog_ami_klingel_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_dcs_klingeltaste_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.isclicked = False
         myowner.Refresh()
         form_main.tastendialog = False

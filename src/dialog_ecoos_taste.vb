@@ -82,7 +82,7 @@ Public Class dialog_ecoos_taste
         Me.Close()
     End Sub
 
-    Private Sub dialog_e60_taste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_ecoos_taste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cancel_Button.Text = set_string(8, "Abbrechen")
         cb_licht.Text = set_string(880, "Lichtschalten")
         Label1.Text = set_string(130, "Seriennummer: ")
@@ -163,7 +163,7 @@ Public Class dialog_ecoos_taste
     ''' <summary>
     ''' Runs after OK and after Cancel, so these flags are reset whatever the result.
     ''' </summary>
-    Private Sub dialog_tc_taste_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_ecoos_taste_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim s1 As String = myowner.s_name.Replace(":", "")
         If (s1 = "IVW2210 (Ecoos)" Or s1 = "IVW2211 (Ecoos)" Or s1 = "IVW2212 (Ecoos)" Or s1 = "IVW2210-GFA (Ecoos)") Then
             myecoosbutton.isclicked = False

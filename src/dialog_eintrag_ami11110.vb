@@ -74,7 +74,7 @@ Public Class dialog_eintrag_ami11110
         Me.Close()
     End Sub
 
-    Private Sub dialog_eintrag_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_eintrag_ami11110_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Load has no such check, so myeintrag must be set before the dialog is shown.
         If myeintrag IsNot Nothing Then
             myeintrag.mywindow.b_bearbeiten.Enabled = True
@@ -84,7 +84,7 @@ Public Class dialog_eintrag_ami11110
         End If
     End Sub
 
-    Private Sub dialog_eintrag_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_eintrag_ami11110_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Füge Werte ein
         cbox_funktion1.Items.Clear()
         cbox_funktion1.Items.Add(myeintrag.mywindow.fkt_display_eintrag(0))

@@ -5,11 +5,11 @@
 Public Class dialog_fba4100
     Public myowner As Fba4100Device
     Dim ondisplaychanging = False
-    Private Sub dialog_fbc2000_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_fba4100_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
 
-    Private Sub dialog_tc20x_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_fba4100_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         l_Bezeichnung.Text = set_string(111, "Bezeichnung:")
         l_Bemerkung.Text = set_string(110, "Bemerkung:")
         cb_hintergrundbeleuchtung.Text = set_string(1342, "Hintergrundbeleuchtung")

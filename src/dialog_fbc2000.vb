@@ -7,7 +7,7 @@ Public Class dialog_fbc2000
 
     End Sub
 
-    Private Sub dialog_tc20x_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_fbc2000_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim a_byte As Short
         Dim oldstatus As Char

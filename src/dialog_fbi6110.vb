@@ -29,7 +29,7 @@ Public Class dialog_fbi6110
         form_main.UpdateTree(False)
     End Sub
 
-    Private Sub dialog_dummy_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_fbi6110_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'Oberfläche übersetzen
         Label1.Text = set_string(704, "Bezeichnung:")
         Label6.Text = set_string(695, "Bemerkung:")
@@ -49,7 +49,7 @@ Public Class dialog_fbi6110
         End If
     End Sub
 
-    Private Sub dialog_dummy_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_fbi6110_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Clears the owner's flag however the dialog is closed.
         myowner.is_visible = False
     End Sub

@@ -12,13 +12,13 @@ Public Class dialog_fbi6119
 #Region "EventHandles"
 
     ''' <summary> Wird beim Schließen der Dialogbox ausgelöst. </summary>
-    Private Sub dialog_faa1250_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_fbi6119_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Clears the owner's is_visible flag when the window closes.
         Me.myowner.is_visible = False
     End Sub
 
     ''' <summary>Wird beim Laden der Dialogbox ausgelöst und übergibt die Werte aus unserem Eigenschaften-Objekt in die einzelnen Elemete der Benutzerschnittstelle.</summary>
-    Private Sub dialog_tc20x_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dialog_fbi6119_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         'übersetzen der Fenster
         Label6.Text = set_string(111, "Bezeichnung:")

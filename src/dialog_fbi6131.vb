@@ -10,10 +10,10 @@ Public Class dialog_fbi6131
         End Set
     End Property
 
-    Private Sub dialog_faa1250_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_fbi6131_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
-    Private Sub dialog_tc20x_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dialog_fbi6131_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim load As Char
         ' language_support
         Label6.Text = set_string(111, "Bezeichnung:")

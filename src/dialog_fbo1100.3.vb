@@ -3,7 +3,7 @@ Option Compare Text
 Partial Class dialog_fbo1100
     Inherits System.Windows.Forms.Form
 
-    Private Sub dialog_dummy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_fbo1100_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim tempWahlspeicher As ds_fbo1000
         Dim i As Integer = 0

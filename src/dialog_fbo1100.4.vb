@@ -3,7 +3,7 @@ Imports CymeLin.eeprom_storage
 Partial Public Class dialog_fbo1100
     Inherits System.Windows.Forms.Form
 
-    Private Sub dialog_dummy_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_fbo1100_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.is_visible = False
     End Sub
 

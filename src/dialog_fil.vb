@@ -13,7 +13,7 @@ Public Class dialog_fil
     Private Sub dialog_fil_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
-    Private Sub dialog_tc20x_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dialog_fil_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         L_ParalleleSN1.Text = set_string(784, "Parallele Seriennummer 1: ")

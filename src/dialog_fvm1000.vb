@@ -13,7 +13,7 @@ Public Class dialog_fvm1000
         myowner.bezeichung = tb_bezeichnung.Text
         form_main.UpdateTree(False)
     End Sub
-    Private Sub dialog_dummy_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dialog_fvm1000_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         l_Bezeichnung.Text = set_string(704, "Bezeichnung:")
@@ -118,7 +118,7 @@ Public Class dialog_fvm1000
         cbox_DateLayout.Tag = l_Datumsformat.Text
         cbox_TimeBetweenPicture.Tag = l_weitereBilder.Text
     End Sub
-    Private Sub dialog_dummy_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_fvm1000_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the dialog clears the owner's visible flag.
         myowner.is_visible = False
     End Sub

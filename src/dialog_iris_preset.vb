@@ -18,7 +18,7 @@ Public Class dialog_iris_preset
         Me.Close()
     End Sub
 
-    Private Sub dialog_preset_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub dialog_iris_preset_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Me.Text = "Preset " & myowner.s_name & myowner.serialnumber
         Cancel_Button.Text = set_string(8, "Abbrechen")
         OK_Button.Text = set_string(1130, "Übernehmen")
@@ -69,7 +69,7 @@ Public Class dialog_iris_preset
         SerialPort_senden(" 288400" & myas)
     End Sub
 
-    Private Sub dialog_preset_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_iris_preset_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Restores the initial value 99.
         index = 99
         If mymjpegdecoder IsNot Nothing Then
@@ -103,7 +103,7 @@ Public Class dialog_iris_preset
         mymjpegdecoder.ParseStream(streamUri)
     End Sub
 
-    Private Sub dialog_preset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_iris_preset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         b_auf.Text = set_string(1337, "Auf")
         b_ab.Text = set_string(1338, "Ab")
         b_links.Text = set_string(1339, "Links")

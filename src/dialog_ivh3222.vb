@@ -4,11 +4,11 @@ Imports System.ComponentModel
 Public Class dialog_ivh3222
     
     Public myowner As IvhDevice
-    Private Sub dialog_ish_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_ivh3222_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
 
-    Private Sub dialog_ish_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dialog_ivh3222_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Label1.Text = set_string(111, "Bezeichnung:")
         Label2.Text = set_string(1169, "Türruf<=Rufton-AS") & " 15"

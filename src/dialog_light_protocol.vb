@@ -126,7 +126,7 @@ Public Class dialog_light_protocol
         ControlFunctionInput.Visible = True
     End Sub
 
-    Private Sub dialog_melder_protokoll_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dialog_light_protocol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Cancel_Button.Text = set_string(8, "Abbrechen")
         Me.Text = set_string(699, "Sensorprotokoll")
         AddressCaption.Text = set_string(225, "AS-Adresse")
@@ -157,12 +157,12 @@ Public Class dialog_light_protocol
     ''' The flags go back to True on every close, so a caller must set them again before each
     ''' showing.
     ''' </summary>
-    Private Sub dialog_melder_protokoll_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_light_protocol_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         lang = True
         _shortEnabled = True
     End Sub
 
-    Private Sub dialog_melder_protokoll_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub dialog_light_protocol_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Telegrams containing "X" are not parsed, and the fields stay as they are.
         If tb_melderprotokoll IsNot Nothing AndAlso Not tb_melderprotokoll.Text.Contains("X") Then
             ' 4 characters mean a short telegram: a two-digit prefix plus an address byte. 8

@@ -27,7 +27,7 @@ Public Class dialog_pdt
         form_main.UpdateTree(False)
     End Sub
 
-    Private Sub dialog_pet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_pdt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         b_progmod.Text = set_string(713, "Programmiermodus an")
         cbox_pdt.Items(0) = Module_MultiLanguage.set_string(714, "PDT03")
         cbox_pdt.Items(1) = Module_MultiLanguage.set_string(715, "PDT04")
@@ -52,7 +52,7 @@ Public Class dialog_pdt
         draw_pdt()
         Me.cbox_pdt.Tag = Label5.Text
     End Sub
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_pdt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.is_visible = False
     End Sub
     Private Sub draw_pdt()
@@ -117,7 +117,7 @@ Public Class dialog_pdt
         InitializeComponent()
 
     End Sub
-    Private Sub dialog_pet_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles MyBase.Scroll
+    Private Sub dialog_pdt_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles MyBase.Scroll
         draw_pdt()
     End Sub
 
@@ -139,7 +139,7 @@ Public Class dialog_pdt
 
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
+    Private Sub dialog_pdt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
         ' Leaving or closing with programming mode on sends the off command through the click
         ' handler. FormClosing comes before the main window closes the port when the program ends.
         If form_main.SP_Bus.IsOpen And progmod Then

@@ -23,7 +23,7 @@ Public Class dialog_pet04
         form_main.UpdateTree(False)
     End Sub
 
-    Private Sub dialog_pet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_pet04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cbox_pet.Items.Clear()
 
         ' The list is rebuilt here, and the list index is the stored tasten value. Indexes 0 and 1
@@ -73,7 +73,7 @@ Public Class dialog_pet04
         cbox_pet.Tag = Label5.Text
     End Sub
 
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub dialog_pet04_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         myowner.is_visible = False
     End Sub
 

@@ -111,7 +111,7 @@ Public Class dialog_pet2
         ''' <summary>
         ''' Achung nach manuellen Punkt setzen kein delete !!!
         ''' </summary>
-        Private Sub seriennummer_DragDrop(ByVal sender As System.Object, ByVal e As DragEventArgs) Handles Me.DragDrop
+        Private Sub klingeltaste_DragDrop(ByVal sender As System.Object, ByVal e As DragEventArgs) Handles Me.DragDrop
             ' DragEnter only accepts this format, and the node's Tag must hold a obdavio_device.
             Dim sn_t As System.Windows.Forms.TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), System.Windows.Forms.TreeNode)
             Dim l_port As obdavio_device = CType(sn_t.Tag, obdavio_device)
@@ -136,7 +136,7 @@ Public Class dialog_pet2
             End With
             OnLeave(e)
         End Sub
-        Private Sub seriennummer_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+        Private Sub klingeltaste_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
             If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", True) Then
                 e.Effect = DragDropEffects.Move
             End If
@@ -172,7 +172,7 @@ Public Class dialog_pet2
         myowner.bezeichung = tb_bezeichnung.Text
         form_main.UpdateTree(False)
     End Sub
-    Private Sub dialog_tcke3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_pet2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         l_pes.Text = set_string(223, "Klicken Sie auf den zu programmierenden Matrixpunkt!")
         Label1.Text = set_string(761, "Bezeichnung: ")
 
@@ -186,7 +186,7 @@ Public Class dialog_pet2
         draw_pet2()
     End Sub
 
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_pet2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
     Private Sub draw_pet2()

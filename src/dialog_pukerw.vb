@@ -24,7 +24,7 @@ Public Class dialog_pukerw
     Private Sub tb_bezeichnung_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_bezeichnung.Leave
     End Sub
 
-    Private Sub dialog_pet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_pukerw_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         b_progmod.Text = set_string(713, "Programmiermodus an")
         cbox_pukerw.Items(0) = set_string(184, "4 Tasten")
         cbox_pukerw.Items(1) = set_string(185, "5 Tasten")
@@ -52,7 +52,7 @@ Public Class dialog_pukerw
         draw_pdt()
     End Sub
 
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_pukerw_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
 
@@ -114,7 +114,7 @@ Public Class dialog_pukerw
         draw_pdt()
     End Sub
 
-    Private Sub dialog_pet_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
+    Private Sub dialog_pukerw_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
         draw_pdt()
     End Sub
 
@@ -136,7 +136,7 @@ Public Class dialog_pukerw
         End If
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
+    Private Sub dialog_pukerw_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
         ' Leaving or closing while programming mode is on goes through the click handler, which
         ' sends the off command and resets the button text.
         If form_main.SP_Bus.IsOpen = True And progmod = True Then

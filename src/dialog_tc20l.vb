@@ -10,10 +10,10 @@ Public Class dialog_tc20l
 	''' <summary>
 	''' Clears the owner's flag so it knows this dialog is no longer shown.
 	''' </summary>
-	Private Sub dialog_tc20x_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+	Private Sub dialog_tc20l_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		Me.myowner.is_visible = False
 	End Sub
-	Private Sub dialog_tc20x_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+	Private Sub dialog_tc20l_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 		gruppe_ttn.Text = set_string(779, "Alarmgruppe editieren")
 		l_gruppe1.Text = set_string(782, "Gruppe I")
 		l_gruppe2.Text = set_string(781, "Gruppe II")

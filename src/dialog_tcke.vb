@@ -35,7 +35,7 @@ Public Class dialog_tcke
         form_main.UpdateTree(False)
     End Sub
 
-    Private Sub dialog_pet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_tcke_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'MultiLanguage
         b_progmod.Text = set_string(713, "Programmiermodus an")
         l_pes.Text = set_string(180, "Zur Programmierung Klicken Sie auf die zu programmierende Taste!!. Zur Übernahme mit der rechten Maustaste anklicken.")
@@ -60,7 +60,7 @@ Public Class dialog_tcke
         draw_pdt()
     End Sub
 
-    Private Sub dialog_pet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_tcke_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         myowner.is_visible = False
     End Sub
 
@@ -170,7 +170,7 @@ Public Class dialog_tcke
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
     End Sub
 
-    Private Sub dialog_pet_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
+    Private Sub dialog_tcke_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
         draw_pdt()
     End Sub
 
@@ -197,7 +197,7 @@ Public Class dialog_tcke
         End If
     End Sub
 
-    Private Sub dialog_pet_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
+    Private Sub dialog_tcke_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosing
         If form_main.SP_Bus.IsOpen = True And progmod = True Then
             ' Calls the click handler, which turns programming mode off because progmod is True
             ' here.

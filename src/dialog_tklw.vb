@@ -4,12 +4,12 @@ Public Class dialog_tklw
     Public myowner As TKLW
     Private my_ringtone_boxes As New Collection
 
-    Private Sub dialog_fil_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub dialog_tklw_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         'ausgelöst durch Schliessen-X, Alt+F4 oder Steuerungsmenü -> Schliessen
         myowner.is_visible = False      'oder von außen !
     End Sub
 
-    Private Sub dialog_tc20x_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dialog_tklw_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'SETUP Stringtable
         Me.L_ParalleleSN1.Text = set_string(784, "Parallele Seriennummer 1: ")
         Me.l_Bezeichnung.Text = set_string(111, "Bezeichnung:")

@@ -130,7 +130,7 @@ Public Class dialog_asi31000
         thegrath.Dispose()
     End Sub
 
-    Private Sub dialog_pet_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         draw_tcke3()
     End Sub
 

@@ -204,7 +204,7 @@ Public Class dialog_ish
     ''' Drawings made with CreateGraphics are not kept by the panel, so the sketch is redrawn on
     ''' every Paint.
     ''' </summary>
-    Private Sub dialog_ish_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         draw_ish()
     End Sub
 

@@ -119,7 +119,7 @@ Public Class dialog_tc20l
 		tmp.Dispose()
 	End Sub
 
-	Private Sub dialog_tc20x_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+	Private Sub Panel1_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 		Me.draw_tc20x()
 	End Sub
 	Private Sub cbox_ertruf_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbox_ertruf.SelectedIndexChanged

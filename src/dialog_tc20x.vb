@@ -167,7 +167,7 @@ Public Class dialog_tc20x
         Lautsprechersymbol(g, 79, 146, Me.Scale, mypen)
         g.Dispose()
     End Sub
-    Private Sub dialog_tc20x_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         draw_tc20x()
     End Sub
     Public Sub anpassen()

@@ -158,7 +158,7 @@ Public Class dialog_tcke
         speicherklingel(4, 12) = 21
     End Sub
 
-    Private Sub dialog_pet_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         draw_pdt()
     End Sub
 

@@ -235,11 +235,9 @@ Public Class dialog_ish
         ' An empty box is stored as 0 so that the Int32 conversion gets digits. Assigning "0"
         ' raises TextChanged once more with that value.
         If (sn_parallel.Text = "") Then sn_parallel.Text = "0"
-        Try
-            myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(CType(sn_parallel.Text, Int32)), 20)
-        Catch ex As InvalidCastException
-        Catch ex As OverflowException
-        End Try
+        Dim sn As Integer
+        If Not Integer.TryParse(sn_parallel.Text, sn) Then Exit Sub
+        myowner.o_stoarage.set_bits(0, 9, 3, Dec2Bin(sn), 20)
     End Sub
 
     Private Sub Panel2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lautspr2.Click

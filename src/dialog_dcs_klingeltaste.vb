@@ -26,14 +26,11 @@ Public Class dialog_dcs_klingeltaste
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) Handles OK_Button.Click
-        If cbox_funktion1.SelectedIndex = 0 AndAlso tb_seriennr1.Text <> "" Then
-            Try
-                CInt(tb_seriennr1.Text).ToString()
-            Catch ex As InvalidCastException
-                tb_seriennr1.Focus()
-                tb_seriennr1.SelectAll()
-                Exit Sub
-            End Try
+        ' Text that CInt cannot read below keeps the dialog open with the box selected.
+        If cbox_funktion1.SelectedIndex = 0 AndAlso tb_seriennr1.Text <> "" AndAlso Not IsNumeric(tb_seriennr1.Text) Then
+            tb_seriennr1.Focus()
+            tb_seriennr1.SelectAll()
+            Exit Sub
         End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Select Case cbox_funktion1.SelectedIndex

@@ -189,7 +189,7 @@ Public Class StartInfo
         If My.Settings.update Then
             'Daten eines Updates abrufen kann aktuell nur in einer externen sub geschehen, die  Datei von http herunterladen und lokal im Temp-Ordner ablegen. Danach die Lokale Datei starten und dieses Programm beenden
             Try
-                Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://forum.hersteller.example/download/configo/")
+                Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("https://forum.hersteller.example/download/configo/")
                 request.Method = "GET"
                 request.Timeout = 10000 '10 Sekunden lang soll der Datenabruf ausgeführt werden, danach wird der Versuch abgebrochen werden, falls es zu einem Fehler in der Verbindung kommt.
                 Dim httpResponse As System.Net.HttpWebResponse = request.GetResponse
@@ -244,7 +244,7 @@ Public Class StartInfo
 
                                 If dialog_updateinfo.ShowDialog = Windows.Forms.DialogResult.OK Then
                                     ' Mono's progress dialog for the download fails; there it downloads without one.
-                                    My.Computer.Network.DownloadFile("http://forum.hersteller.example/download/configo/" & download_file, System.IO.Path.GetTempPath & download_file, "", "", Type.GetType("Mono.Runtime") Is Nothing, 5000, True)
+                                    My.Computer.Network.DownloadFile("https://forum.hersteller.example/download/configo/" & download_file, System.IO.Path.GetTempPath & download_file, "", "", Type.GetType("Mono.Runtime") Is Nothing, 5000, True)
                                     Shell(System.IO.Path.GetTempPath & download_file)
                                     Application.Exit()
 

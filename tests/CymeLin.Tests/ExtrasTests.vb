@@ -164,26 +164,36 @@ Public Class ExtrasTests
 
     ''' <summary>
     ''' Runs an action against the download page of stubs/UpdateServer (reached through
-    ''' http_proxy), serving a folder that fuellen fills.
+    ''' http_proxy, with a certificate of its own that this run trusts for it), serving a folder
+    ''' that fuellen fills.
     ''' </summary>
     Private Shared Sub Mit_Downloadseite(ByVal fuellen As Action(Of String), ByVal aktion As Action)
         Dim ordner = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(ordner)
         fuellen(ordner)
+        Dim zertifikat = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N"))
+        Ausfuehren("openssl", "req -x509 -newkey rsa:2048 -nodes -subj /CN=forum.hersteller.example -days 1 -keyout " & zertifikat & ".key -out " & zertifikat & ".pem")
+        Ausfuehren("openssl", "pkcs12 -export -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1 -passout pass: -inkey " & zertifikat & ".key -in " & zertifikat & ".pem -out " & zertifikat & ".pfx")
+        Dim fingerabdruck = New Security.Cryptography.X509Certificates.X509Certificate2(zertifikat & ".pem").GetCertHashString
         Ausfuehren("dotnet", "build -nologo -v q """ & Path.Combine(Wurzel, "stubs", "UpdateServer", "UpdateServer.vbproj") & """")
         Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         frei.Start()
         Dim port = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
         frei.Stop()
-        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Wurzel, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe") & """ " & port & " """ & ordner & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Wurzel, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe") & """ " & port & " """ & ordner & """ " & zertifikat & ".pfx") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
             Assert.StartsWith("Download-Seite", server.StandardOutput.ReadLine())
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
+            Net.ServicePointManager.ServerCertificateValidationCallback = Function(s, c, k, fehler) fehler = Net.Security.SslPolicyErrors.None OrElse c.GetCertHashString = fingerabdruck
             aktion()
         Finally
+            Net.ServicePointManager.ServerCertificateValidationCallback = Nothing
             Environment.SetEnvironmentVariable("http_proxy", Nothing)
             server.Kill()
             Directory.Delete(ordner, True)
+            For Each endung In {".key", ".pem", ".pfx"}
+                File.Delete(zertifikat & endung)
+            Next
         End Try
     End Sub
 

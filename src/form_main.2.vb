@@ -507,7 +507,7 @@ Partial Public Class form_main
 
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             myFileName = ofd.FileName
-            Dim myBinaryformatter As New BinaryFormatter
+            Dim myBinaryformatter As New BinaryFormatter With {.Binder = New obdavio_project_binder}
             Dim TempProj As obdavio_project
             Dim TempStream As New FileStream(myFileName, FileMode.Open)
             Try

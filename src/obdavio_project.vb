@@ -240,3 +240,18 @@ Public Class obdavio_project
         End If
     End Function
 End Class
+
+''' <summary>
+''' Binds the types that a project file names: this program's own, and the framework's Collection
+''' and Bitmap that projects hold (values, strings and arrays need no binding). Any other type is
+''' refused, so a project file from elsewhere builds no other objects when it is opened.
+''' </summary>
+Public Class obdavio_project_binder
+    Inherits System.Runtime.Serialization.SerializationBinder
+
+    Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+        Dim typ As Type = Type.GetType(typeName & ", " & assemblyName)
+        If typ IsNot Nothing AndAlso (typ.Assembly Is GetType(obdavio_project).Assembly OrElse typ Is GetType(Collection) OrElse typ Is GetType(Bitmap)) Then Return typ
+        Throw New System.Runtime.Serialization.SerializationException(typeName)
+    End Function
+End Class

@@ -123,6 +123,32 @@ Public Class DeviceTests
         File.Delete(datei)
     End Sub
 
+    ''' <summary>An object of another program, which marks that it was made from a file.</summary>
+    <Serializable>
+    Public Class Fremd
+        Public Shared gebaut As Boolean
+        <Runtime.Serialization.OnDeserialized>
+        Private Sub Gelesen(ByVal kontext As Runtime.Serialization.StreamingContext)
+            gebaut = True
+        End Sub
+    End Class
+
+    ''' <summary>Projekte › öffnen refuses a file that names a type of another program: none is made.</summary>
+    <Fact>
+    Public Sub A_file_naming_another_programs_type_is_not_opened()
+        Dim haupt = ProjectTests.Hauptfenster()
+        Dim datei = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".obdavio")
+        Using s = File.Create(datei)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(s, New Fremd)
+        End Using
+        Ui.Post(Sub() haupt.MenuProjeteOeffnen.PerformClick())
+        Datei_waehlen(datei)
+        Assert.True(Warten(Function() Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible)))
+        Ui.Run(Sub() haupt.UpdateTree())
+        Assert.False(Fremd.gebaut)
+        File.Delete(datei)
+    End Sub
+
     ''' <summary>
     ''' The bus scan's factory turns a plain device of a bus group into the class that its
     ''' identification code names, under the same serial number.

@@ -83,9 +83,6 @@ Public Class ampel
         DrawLight(TrafficLightStatus.statusYellow, grfGraphics)
         DrawLight(TrafficLightStatus.statusRed, grfGraphics)
 
-        ' Ressource freigeben
-        grfGraphics.Dispose()
-
     End Sub
 
     ''' <summary>

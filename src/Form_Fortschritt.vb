@@ -73,9 +73,8 @@ Public Class Form_Fortschritt
 
         'Backupvariable einführen um Rücksetzen zu ermöglichen
         Dim old_eepromvalues(8) As Collection
-        ' Snapshot taken before any page changes, put back on cancel. Array.Clone copies the
-        ' references to the page Collections, not their entries.
-        old_eepromvalues = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        ' Snapshot taken before any page changes, put back on cancel.
+        old_eepromvalues = myeeprom.copy_values()
         Dim i_retries As Short = 0
 
         Dim j As Short
@@ -472,7 +471,7 @@ Public Class Form_Fortschritt
 
         'Backupvariable einführen um Rücksetzen zu ermöglichen
         Dim old_eepromvalues(8) As Collection
-        old_eepromvalues = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        old_eepromvalues = myeeprom.copy_values()
         Dim i_retries As Short = 0
 
         Dim j As Short
@@ -683,7 +682,7 @@ Public Class Form_Fortschritt
     Private Sub load_eeprom_fbi1210()
         'Backupvariable einführen um Rücksetzen zu ermöglichen
         Dim old_eepromvalues(8) As Collection
-        old_eepromvalues = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        old_eepromvalues = myeeprom.copy_values()
 
         Dim j As Short
         Dim side_doesnt_exist As Boolean

@@ -73,7 +73,7 @@ Public Class Form_Fortschritt_alt
 
         ' Snapshot of the page array, put back in place of c_eepromvalues when the user cancels.
         Dim temp(8) As Collection
-        temp = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        temp = myeeprom.copy_values()
         Dim wdh As Short = 0
         Dim ii As Short
         Dim b_skip As Boolean
@@ -456,7 +456,7 @@ Public Class Form_Fortschritt_alt
     ''' </summary>
     Private Sub selective_load()
         Dim temp(8) As Collection
-        temp = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        temp = myeeprom.copy_values()
         Dim wdh As Short = 0
         Dim ii As Short
         Dim b_skip As Boolean
@@ -647,7 +647,7 @@ Public Class Form_Fortschritt_alt
     ''' </summary>
     Private Sub load_eeprom_fbi1210()
         Dim temp(8) As Collection
-        temp = CType(myeeprom.c_eepromvalues.Clone, Collection())
+        temp = myeeprom.copy_values()
         Dim ii As Short
         Dim b_skip As Boolean
         Dim i_side As Short

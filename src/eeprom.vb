@@ -1413,6 +1413,18 @@ Public Class eeprom
     End Sub
 
     ''' <summary>
+    ''' A copy of all pages with new Collections and cells, which later changes to this storage
+    ''' leave as it was.
+    ''' </summary>
+    Function copy_values() As Collection()
+        Dim ms As New System.IO.MemoryStream
+        Dim fm As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        fm.Serialize(ms, Me.c_eepromvalues)
+        ms.Position = 0
+        Return CType(fm.Deserialize(ms), Collection())
+    End Function
+
+    ''' <summary>
     ''' Drops any pending change of the cell and sets the cell's own resistent flag.
     ''' </summary>
     Sub set_cell_unchangeable(ByVal side As Integer, ByVal address As String)

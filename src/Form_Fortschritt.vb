@@ -919,7 +919,7 @@ Public Class Form_Fortschritt
 
                         ' Page and offset as two hex digits each. Example: page 3, j = 3 gives
                         ' "0318".
-                        Dim Side As String = Modul_OBDAVIO.Right("00" & Hex(i), 2) & Modul_OBDAVIO.Right("00" & Hex(j * 8), 2)
+                        Dim Side As String = Modul_OBDAVIO.Right("00" & Hex(i_eeprom_page), 2) & Modul_OBDAVIO.Right("00" & Hex(j * 8), 2)
                         SerialPort_senden("-2" & direktbefehl & "A0" & Side & "0000000000000000")
                         ' Fixed 100 ms wait with no retry. A reply that is not 17 characters
                         ' leaves the block as it was, and the loop moves on.

@@ -763,8 +763,8 @@ Public Class Form_Fortschritt_alt
             b_skip = False
             ii = i_side
             If myeeprom.virtualside > 0 Then
-                ' As in load_eeprom, ii is only the label number. The address sent below uses
-                ' i_side.
+                ' As in load_eeprom, ii is the page read; its bytes go into page 0 at offset
+                ' i_side * 256.
                 ii = 10 * myeeprom.virtualside + i_side
             ElseIf Not myeeprom.sides_are_continual And i_side <> 0 Then
                 If Not myeeprom.sides.ToString.Contains(i_side) Then
@@ -867,7 +867,7 @@ Public Class Form_Fortschritt_alt
                     End If
                     ' The address is the page, then the offset, each as two hex digits. Page 3,
                     ' block 5 gives "0328".
-                    Dim sAdresse As String = Modul_OBDAVIO.Right("00" & Hex(i_side), 2) & Modul_OBDAVIO.Right("00" & Hex(i * 8), 2)
+                    Dim sAdresse As String = Modul_OBDAVIO.Right("00" & Hex(ii), 2) & Modul_OBDAVIO.Right("00" & Hex(i * 8), 2)
                     SerialPort_senden("-2" & temp_ASCII & "A0" & sAdresse & "0000000000000000")
                     Threading.Thread.Sleep(100)
                     If i = 0 Then

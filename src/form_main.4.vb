@@ -82,7 +82,7 @@ Partial Public Class form_main
                     End If
                 End If
             Else
-                o_myger.display(CType(Me.TreeView1.SelectedNode.Parent.Parent.Tag, obdavio_project))
+                o_myger.display(o_project)
             End If
             ' Reset so the factory choice does not carry over to the next readout or double-click.
             werkszustand_laden = False

@@ -199,6 +199,15 @@ Public Class AussenstationTests
                    Next
                End Sub)
         Dim pet As PetExtension = pes.childs(1), tcke As TckeExtension = pes.childs(2)
+        ' "Auslesen" on an extension not read yet (as the bus scan finds one) opens it, after its
+        ' station, in its project.
+        Ui.Run(Sub()
+                   pet.o_stoarage.b_selected = False
+                   haupt.TreeView1.SelectedNode = Knoten(haupt.TreeView1.Nodes, pet)
+                   haupt.AuslesenToolStripMenuItem.PerformClick()
+                   pet.o_stoarage.b_selected = True
+               End Sub)
+        Assert.True(pet.is_visible And pet.myprojekt Is pes.myprojekt)
         For Each erw As obdavio_device In pes.childs
             Ui.Run(Sub() erw.display(pes.myprojekt))
         Next

@@ -97,6 +97,7 @@ Partial Public Class form_main
         If tastendialog = False Then
             'Gerätefenster öffnen
             aktNode = Me.TreeView1.GetNodeAt(e.X, e.Y)
+            If aktNode Is Nothing Then Exit Sub
             aktNode.Expand()
             If Me.TreeView1.SelectedNode.Level = 4 Then
                 Dim o_myger As obdavio_device = Me.TreeView1.SelectedNode.Tag

@@ -56,9 +56,12 @@ Public Class ProjectTests
         Ui.Run(Sub() fenster.Close())
     End Sub
 
-    ''' <summary>A device dropped on the empty space of the tree, where dragging leaves no node selected, changes nothing.</summary>
+    ''' <summary>
+    ''' A device dropped on the empty space of the tree, where dragging leaves no node selected,
+    ''' changes nothing; a double-click there opens nothing.
+    ''' </summary>
     <Fact>
-    Public Sub A_device_dropped_on_empty_tree_space_changes_nothing()
+    Public Sub Dropping_or_double_clicking_on_empty_tree_space_changes_nothing()
         Dim haupt = Hauptfenster()
         Ui.Run(Sub()
                    Dim projekt As New obdavio_project("Ziehprobe", "default")
@@ -71,6 +74,10 @@ Public Class ProjectTests
                    Dim ablegen = GetType(form_main).GetMethod("TreeView1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    ablegen.Invoke(haupt, {haupt.TreeView1, New DragEventArgs(New DataObject(knoten), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)})
                    Assert.Equal(1, projekt.geraeteliste.Count)
+                   haupt.TreeView1.CollapseAll()
+                   Dim doppelklick = GetType(form_main).GetMethod("TreeView1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   doppelklick.Invoke(haupt, {haupt.TreeView1, New MouseEventArgs(MouseButtons.Left, 2, 5, haupt.TreeView1.Height - 5, 0)})
+                   Assert.False(geraet.is_visible)
                End Sub)
     End Sub
 

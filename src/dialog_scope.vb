@@ -61,6 +61,7 @@ Public Class dialog_scope
         Dim aktwert As Byte
         Dim lastwert As Short
         Dim xpos As Short = 0
+        SyncLock myValues
         If myValues.Count > 0 Then
             ' Starting the first segment at the first sample avoids a jump up from zero.
             lastwert = myValues.First.Value
@@ -75,6 +76,7 @@ Public Class dialog_scope
             ' are drawn.
             If xpos + zeitbasis > panel_scope.Width Then Exit For
         Next
+        End SyncLock
         Dim myCon As Graphics = panel_scope.CreateGraphics()
         myCon.DrawImage(pixMap, 0, 0)
         myGraphic.Dispose()
@@ -227,8 +229,8 @@ Public Class dialog_scope
                 End If
             Loop
 
-            ' One repaint per batch of received bytes.
-            paint_scope()
+            ' One repaint per batch of received bytes, on the window's thread.
+            BeginInvoke(New MethodInvoker(AddressOf paint_scope))
             End SyncLock
         Catch ex As Exception
             Console.WriteLine(ex.Message)

@@ -424,26 +424,27 @@ Module Busgeraete
         End Select
     End Sub
 
-    ' FBI1210 socket: "-" operation, EEPROM code, "A0", page, offset, 8 bytes.
+    ' FBI1210 socket: "-" operation, EEPROM code, "A0", page, offset, 8 bytes. The socket sits in
+    ' the interface, so its answers take no bus time.
     Private Sub Sockel_bearbeiten(ByVal rahmen As String)
         Dim s = Convert.ToInt32(rahmen.Substring(5, 2), 16)
         Dim adresse = Convert.ToInt32(rahmen.Substring(7, 2), 16)
         If Not sockel.ContainsKey(s) Then sockel(s) = Leer()
         Select Case rahmen(1)
             Case "0"c
-                Antwort("-00")
+                Antwort("-00", 0)
             Case "1"c
                 For i = 0 To 7
                     sockel(s)((adresse + i) And 255) = Convert.ToByte(rahmen.Substring(9 + 2 * i, 2), 16)
                 Next
                 Bild_schreiben(Path.Combine(bilder, "FBI1210.eep"), sockel)
-                Antwort("-00")
+                Antwort("-00", 0)
             Case "2"c
                 Dim daten = "-"
                 For i = 0 To 7
                     daten &= Hex2(sockel(s)((adresse + i) And 255))
                 Next
-                Antwort(daten)
+                Antwort(daten, 0)
         End Select
     End Sub
 
